@@ -1,0 +1,4 @@
+Partial Class ASPostageDataSet
+
+
+End Class

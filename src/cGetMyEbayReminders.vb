@@ -1,0 +1,44 @@
+Public Class cGetMyEbayReminders
+
+    Public Context As eBay.Service.Core.Sdk.ApiContext
+    Public m_maxpages As Integer = 10
+    Public m_returnall As Boolean = True
+
+    Property ReturnAllResults()
+        Get
+            Return m_returnall
+        End Get
+        Set(ByVal Value)
+            m_returnall = Value
+        End Set
+    End Property
+
+    Property MaxPages()
+        Get
+            Return m_maxpages
+        End Get
+        Set(ByVal Value)
+            m_maxpages = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Returns the whole response so the caller can read both reminder sections. The flags choose
+    ''' which sections the request includes. Nothing means the call threw.
+    ''' </summary>
+    Public Function GetMyEbayReminders(ByVal Buying As Boolean, ByVal Selling As Boolean) As eBay.Service.Core.Soap.GetMyeBayRemindersResponseType
+        Try
+
+            Dim Call_Renamed As New eBay.Service.Call.GetMyeBayRemindersCall(Context)
+            Call_Renamed.SellingReminders.Include = Selling
+            Call_Renamed.BuyingReminders.Include = Buying
+            Call_Renamed.GetMyeBayReminders()
+            Dim retVal As eBay.Service.Core.Soap.GetMyeBayRemindersResponseType = Call_Renamed.ApiResponse
+
+            Return retVal
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+End Class

@@ -1,0 +1,6 @@
+Partial Class dalriraDataSet
+    Partial Public Class ShipGroupsDataTable
+
+    End Class
+
+End Class

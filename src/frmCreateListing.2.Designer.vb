@@ -1,0 +1,4 @@
+Partial Class frmCreateListing
+    Inherits System.Windows.Forms.Form
+
+End Class
