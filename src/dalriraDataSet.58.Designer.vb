@@ -1111,6 +1111,10 @@ Partial Public Class dalriraDataSet
     
     Public Delegate Sub DatabaseVersionRowChangeEventHandler(ByVal sender As Object, ByVal e As DatabaseVersionRowChangeEvent)
     
+    Public Delegate Sub eBayDetails_URLRowChangeEventHandler(ByVal sender As Object, ByVal e As eBayDetails_URLRowChangeEvent)
+    
+    Public Delegate Sub eBayUsersRowChangeEventHandler(ByVal sender As Object, ByVal e As eBayUsersRowChangeEvent)
+    
     Public Delegate Sub FeedbackRowChangeEventHandler(ByVal sender As Object, ByVal e As FeedbackRowChangeEvent)
     
     Public Delegate Sub FeedbackTextRowChangeEventHandler(ByVal sender As Object, ByVal e As FeedbackTextRowChangeEvent)
@@ -1130,5 +1134,79 @@ Partial Public Class dalriraDataSet
     Public Delegate Sub ListedItemsRowChangeEventHandler(ByVal sender As Object, ByVal e As ListedItemsRowChangeEvent)
     
     Public Delegate Sub ListingPicturesRowChangeEventHandler(ByVal sender As Object, ByVal e As ListingPicturesRowChangeEvent)
+    
+    Public Delegate Sub ListingsRowChangeEventHandler(ByVal sender As Object, ByVal e As ListingsRowChangeEvent)
+    
+    Public Delegate Sub LostListRowChangeEventHandler(ByVal sender As Object, ByVal e As LostListRowChangeEvent)
+    
+    Public Delegate Sub MessagesRowChangeEventHandler(ByVal sender As Object, ByVal e As MessagesRowChangeEvent)
+    
+    Public Delegate Sub MyeBayRowChangeEventHandler(ByVal sender As Object, ByVal e As MyeBayRowChangeEvent)
+    
+    Public Delegate Sub MyMessagesRowChangeEventHandler(ByVal sender As Object, ByVal e As MyMessagesRowChangeEvent)
+    
+    Public Delegate Sub PackagingRowChangeEventHandler(ByVal sender As Object, ByVal e As PackagingRowChangeEvent)
+    
+    Public Delegate Sub PaymentInstructionsRowChangeEventHandler(ByVal sender As Object, ByVal e As PaymentInstructionsRowChangeEvent)
+    
+    Public Delegate Sub PaymentsRowChangeEventHandler(ByVal sender As Object, ByVal e As PaymentsRowChangeEvent)
+    
+    Public Delegate Sub PaypalRowChangeEventHandler(ByVal sender As Object, ByVal e As PaypalRowChangeEvent)
+    
+    Public Delegate Sub PicturesRowChangeEventHandler(ByVal sender As Object, ByVal e As PicturesRowChangeEvent)
+    
+    Public Delegate Sub PopularKeywordsRowChangeEventHandler(ByVal sender As Object, ByVal e As PopularKeywordsRowChangeEvent)
+    
+    Public Delegate Sub PopularKeywordsResultsRowChangeEventHandler(ByVal sender As Object, ByVal e As PopularKeywordsResultsRowChangeEvent)
+    
+    Public Delegate Sub PostageRowChangeEventHandler(ByVal sender As Object, ByVal e As PostageRowChangeEvent)
+    
+    Public Delegate Sub PostToLocationsRowChangeEventHandler(ByVal sender As Object, ByVal e As PostToLocationsRowChangeEvent)
+    
+    Public Delegate Sub PreferencesRowChangeEventHandler(ByVal sender As Object, ByVal e As PreferencesRowChangeEvent)
+    
+    Public Delegate Sub PreviousCategoriesRowChangeEventHandler(ByVal sender As Object, ByVal e As PreviousCategoriesRowChangeEvent)
+    
+    Public Delegate Sub ReturnsPolicyRowChangeEventHandler(ByVal sender As Object, ByVal e As ReturnsPolicyRowChangeEvent)
+    
+    Public Delegate Sub SearchesRowChangeEventHandler(ByVal sender As Object, ByVal e As SearchesRowChangeEvent)
+    
+    Public Delegate Sub SearchResultsRowChangeEventHandler(ByVal sender As Object, ByVal e As SearchResultsRowChangeEvent)
+    
+    Public Delegate Sub ShipGroupsRowChangeEventHandler(ByVal sender As Object, ByVal e As ShipGroupsRowChangeEvent)
+    
+    Public Delegate Sub ShipLocationsRowChangeEventHandler(ByVal sender As Object, ByVal e As ShipLocationsRowChangeEvent)
+    
+    Public Delegate Sub SiteInfoRowChangeEventHandler(ByVal sender As Object, ByVal e As SiteInfoRowChangeEvent)
+    
+    Public Delegate Sub SoldItemsRowChangeEventHandler(ByVal sender As Object, ByVal e As SoldItemsRowChangeEvent)
+    
+    Public Delegate Sub SplashesRowChangeEventHandler(ByVal sender As Object, ByVal e As SplashesRowChangeEvent)
+    
+    Public Delegate Sub SubItemsRowChangeEventHandler(ByVal sender As Object, ByVal e As SubItemsRowChangeEvent)
+    
+    Public Delegate Sub SubmissionsRowChangeEventHandler(ByVal sender As Object, ByVal e As SubmissionsRowChangeEvent)
+    
+    Public Delegate Sub SubSearchesRowChangeEventHandler(ByVal sender As Object, ByVal e As SubSearchesRowChangeEvent)
+    
+    Public Delegate Sub TemplateCategoriesRowChangeEventHandler(ByVal sender As Object, ByVal e As TemplateCategoriesRowChangeEvent)
+    
+    Public Delegate Sub TemplateDownloadsRowChangeEventHandler(ByVal sender As Object, ByVal e As TemplateDownloadsRowChangeEvent)
+    
+    Public Delegate Sub TemplateItemsRowChangeEventHandler(ByVal sender As Object, ByVal e As TemplateItemsRowChangeEvent)
+    
+    Public Delegate Sub TemplatesRowChangeEventHandler(ByVal sender As Object, ByVal e As TemplatesRowChangeEvent)
+    
+    Public Delegate Sub UnsoldItemsRowChangeEventHandler(ByVal sender As Object, ByVal e As UnsoldItemsRowChangeEvent)
+    
+    Public Delegate Sub UserPreferencesRowChangeEventHandler(ByVal sender As Object, ByVal e As UserPreferencesRowChangeEvent)
+    
+    Public Delegate Sub UsersRowChangeEventHandler(ByVal sender As Object, ByVal e As UsersRowChangeEvent)
+    
+    Public Delegate Sub WatchListRowChangeEventHandler(ByVal sender As Object, ByVal e As WatchListRowChangeEvent)
+    
+    Public Delegate Sub WinnersRowChangeEventHandler(ByVal sender As Object, ByVal e As WinnersRowChangeEvent)
+    
+    Public Delegate Sub WonListRowChangeEventHandler(ByVal sender As Object, ByVal e As WonListRowChangeEvent)
     
 End Class
