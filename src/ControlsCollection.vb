@@ -10,7 +10,7 @@ Public Class ControlsCollection
 
     Private Shared m_controls As Collection
 
-    Public Sub New(ByVal myForm As Form)
+    Public Sub New(ByVal myForm As Control)
         m_controls = New Collection()
 
         Dim aControlWalker As New ControlWalker(myForm)

@@ -4,7 +4,6 @@ Imports XPTable.Models
 Imports XPTable.Sorting
 Imports XPTable.Editors
 Imports XPTable.Renderers
-Imports System.Enum
 
 Public Class FormGetSellerList
     Dim ShowEnded As Boolean = False
@@ -201,7 +200,7 @@ Public Class FormGetSellerList
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
-        Dim objThread As New Threads
+        Dim objThread As New cProThreads
         Dim sell As New GetSellerList
         Dim varrecid As System.Object
         sell.Context = Context

@@ -91,7 +91,7 @@ Public Class GetMessages
             m_public = Value
         End Set
     End Property
-    Function GetQuestions() As GetMessageType()
+    Function GetMessages() As GetMessageType()
         Try
             Dim tmpmessages() As GetMessageType
             Dim call1 As New eBay.Service.Call.GetMemberMessagesCall(Context)

@@ -334,7 +334,7 @@ Module [Global]
 
     ''' <summary>
     ''' The module's fields are initialised the first time any member of this module is touched.
-    ''' That first access also constructs frmAlert, cAlerts, cBuyingAlerts, Threads and cProThreads
+    ''' That first access also constructs frmAlert, cAlerts, cBuyingAlerts and two cProThreads
     ''' on whichever thread made it, and reads My.Settings.UseThemes.
     ''' </summary>
     Public frm_Alert As New frmAlert
@@ -616,7 +616,7 @@ Module [Global]
     Public GetSearchingRunning As Boolean = False
     Public GetSearchingLastTime As Date = Now.AddDays(-1)
 
-    Public ThreadClass As New Threads
+    Public ThreadClass As New cProThreads
     Public ThreadPro As New cProThreads
 
 #Region "******* Icons *****************"
@@ -974,7 +974,7 @@ Module [Global]
 
         ' Opening the file is outside the Try, so a missing or locked file throws to the caller.
         ' Only a failing service call is turned into "".
-        Dim sendfile As New FileStream(Filename, FileMode.Open, FileAccess.Read)
+        Dim sendfile As New FileStream(Filename, FileMode.Open, IO.FileAccess.Read)
 
 
         Dim fileSize As Long = sendfile.Length

@@ -10,9 +10,9 @@ Public Class ProcessFiles
         Dim tmpimage As Bitmap
 
         tmpimage = Load.LoadBigImage(ImgFilename)
-        ' Only for Vbottom does a portrait image get 96 as the second size argument. Every other
-        ' case passes it as the first.
-        If LastOrientation = OrientationType.Vbottom Then
+        ' Only for Undefined (no EXIF orientation tag) does a portrait image get 96 as the second size
+        ' argument. Every other case passes it as the first.
+        If LastOrientation = ExifReader.Orientations.Undefined Then
             If tmpimage.Width > tmpimage.Height Then
                 Return Load.LoadImageAndRotate(tmpimage, 96, 0, LastOrientation)
             Else

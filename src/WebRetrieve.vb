@@ -57,7 +57,7 @@ Public Class WebRetrieve
             End While
 
             ' FileMode.Create overwrites any earlier file with the same name.
-            loadStream = New FileStream(BuildOutFilename(fileURL), FileMode.Create, FileAccess.Write)
+            loadStream = New FileStream(BuildOutFilename(fileURL), FileMode.Create, IO.FileAccess.Write)
             loadStream.Write(bBuffer, 0, iTotalBytesRead)
 
             ' On success this returns before endDownload is raised. The Finally block still closes

@@ -200,7 +200,7 @@ Public Class cDatabase
 
     End Function
 
-    Public Function CreateWrite(ByVal TName As String, ByVal Conditions As String) As ResultType
+    Public Function CreateWrite(ByVal TName As String, Optional ByVal Conditions As String = "") As ResultType
 
         Dim sql As String, collist As String, x As Integer
         Dim result As New ResultType
@@ -297,7 +297,7 @@ Public Class cDatabase
     End Function
 
 
-    Public Function UpdateOrCreateWrite(ByVal TName As String, ByVal Conditions As String) As ResultType
+    Public Function UpdateOrCreateWrite(ByVal TName As String, Optional ByVal Conditions As String = "") As ResultType
 
         Dim sql As String, collist As String, x As Integer
         Dim result As New ResultType

@@ -41,8 +41,8 @@ Public Class cFieldFiller
         ' Each AddFields call replaces the earlier control list instead of adding to it.
         frmControls = New Collection
         Dim coll As Collection
-        Dim cw As New cControlWalker
-        coll = cw.GetControls(ctl)
+        Dim cw As New ControlsCollection(ctl)
+        coll = cw.Controls
 
         For Each obj As Control In coll
             ' "Is" compares exact types, so a control derived from TextBox or the other listed
@@ -59,8 +59,8 @@ Public Class cFieldFiller
     Public Sub AddFields(ByVal frm As Form)
         frmControls = New Collection
         Dim coll As Collection
-        Dim cw As New cControlWalker
-        coll = cw.GetControls(frm)
+        Dim cw As New ControlsCollection(frm)
+        coll = cw.Controls
 
         For Each obj As Control In coll
             If obj.GetType Is GetType(TextBox) Or obj.GetType Is GetType(CheckBox) Or obj.GetType Is GetType(ComboBox) Or obj.GetType Is GetType(DateTimePicker) Or obj.GetType Is GetType(RadioButton) Then

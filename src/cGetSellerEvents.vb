@@ -213,7 +213,7 @@ Public Class cGetSellerEvents
                     If item.ListingDetails.EndTime.ToUniversalTime > Date.UtcNow Then
                         If item.ListingDetails.HasUnansweredQuestions = True Then
                             getMessages.Itemid = item.ItemID
-                            Dim MessageList() As GetMessages.GetMessageType = getMessages.GetMessageList
+                            Dim MessageList() As GetMessages.GetMessageType = getMessages.GetMessages
                             If Not MessageList Is Nothing Then
                                 Dim i As Integer
                                 SellerListOut(row).MessageCount = UBound(MessageList)

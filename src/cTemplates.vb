@@ -499,8 +499,8 @@ Public Class cTemplates
             Else
                 tTemplate.Keywords = ""
             End If
-            GetTemplatesForCategory(ctr) = New DalriRa.DalriRaWS.TemplateType
-            GetTemplatesForCategory(ctr) = tTemplate
+            GetTemplatesForCategory.SetValue(New DalriRa.DalriRaWS.TemplateType, ctr)
+            GetTemplatesForCategory.SetValue(tTemplate, ctr)
             ctr = ctr + 1
             rs.MoveNext()
         Loop

@@ -22,7 +22,7 @@ Class cZipUnzip
             Return ""
         End If
 
-        Dim fs As New ZipInputStream(New FileStream(zipfileName, FileMode.Open, FileAccess.Read))
+        Dim fs As New ZipInputStream(New FileStream(zipfileName, FileMode.Open, IO.FileAccess.Read))
         Dim entry As ZipEntry
 
         entry = fs.GetNextEntry()
@@ -42,7 +42,7 @@ Class cZipUnzip
                     Directory.CreateDirectory(targetDir)
                 End If
 
-                outstream = New FileStream(target, FileMode.OpenOrCreate, FileAccess.Write)
+                outstream = New FileStream(target, FileMode.OpenOrCreate, IO.FileAccess.Write)
 
                 Dim buffer(4096) As Byte
                 Dim l As Integer = fs.Read(buffer, 0, 4096)
@@ -91,7 +91,7 @@ Class cZipUnzip
             Return ""
         End If
 
-        Dim fs As New ZipInputStream(New FileStream(zipfileName, FileMode.Open, FileAccess.Read))
+        Dim fs As New ZipInputStream(New FileStream(zipfileName, FileMode.Open, IO.FileAccess.Read))
         Dim entry As ZipEntry
 
         entry = fs.GetNextEntry()
@@ -110,7 +110,7 @@ Class cZipUnzip
                     Directory.CreateDirectory(targetDir)
                 End If
 
-                outstream = New FileStream(target, FileMode.OpenOrCreate, FileAccess.Write)
+                outstream = New FileStream(target, FileMode.OpenOrCreate, IO.FileAccess.Write)
 
                 Dim buffer(4096) As Byte
                 Dim l As Integer = fs.Read(buffer, 0, 4096)

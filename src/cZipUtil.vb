@@ -19,7 +19,7 @@ Public Class cZipUtil
         Try
             ' Create a FileStream for the source file.
             sourceStream = New FileStream(sourceFile, _
-                            FileMode.Open, FileAccess.Read, FileShare.Read)
+                            FileMode.Open, IO.FileAccess.Read, FileShare.Read)
 
             ' Create a byte array of the file length and write the file to memory.
             b = New Byte(CInt(sourceStream.Length) - 1) {}
@@ -28,7 +28,7 @@ Public Class cZipUtil
 
             ' Create a FileStream for the target GZip Compressed File
             destinationStream = New FileStream(destinationFile, _
-                     FileMode.OpenOrCreate, FileAccess.Write)
+                     FileMode.OpenOrCreate, IO.FileAccess.Write)
 
             ' Create  a GZipStream for compressing
             compressedStream = New GZipStream(destinationStream, _

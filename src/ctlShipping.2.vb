@@ -184,11 +184,11 @@ Partial Public Class ctlShipping
     Function GetInsuranceOptions() As InsuranceOptionCodeType
         ' Only the option code is returned; the cost from GetInsuranceType is dropped.
         ' ReadAllValues reads the cost separately from txtInsuranceCost1.
-        Return GetInsuranceType(cboInsuranceOptions, txtInsuranceCost1).Insurance
+        Return GetInsuranceType(cboInsuranceOptions, txtInsuranceCost1).InsuranceOption
     End Function
 
     Function GetIntInsuranceOptions() As InsuranceOptionCodeType
-        Return GetInsuranceType(cboIntInsuranceOptions, txtIntInsuranceCost1).Insurance
+        Return GetInsuranceType(cboIntInsuranceOptions, txtIntInsuranceCost1).InsuranceOption
     End Function
 
     Function GetCalculatedShippingOptions() As ShippingServiceOptionsTypeCollection
@@ -208,7 +208,7 @@ Partial Public Class ctlShipping
                 Insurance = GetInsuranceType(cboInsuranceOptions, txtInsuranceCost1)
                 ' Only the first service carries an insurance cost; the second and third are added
                 ' without one.
-                If Insurance.Insurance <> InsuranceOptionCodeType.NotOffered Then CalculatedShippingOption.ShippingInsuranceCost = Insurance.InsuranceCost
+                If Insurance.InsuranceOption <> InsuranceOptionCodeType.NotOffered Then CalculatedShippingOption.ShippingInsuranceCost = Insurance.InsuranceCost
                 'add the shipping option to the shipping options
                 CalculatedShippingOptions.Add(CalculatedShippingOption)
             End If

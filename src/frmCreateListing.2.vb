@@ -481,7 +481,7 @@ Partial Public Class frmCreateListing
             If picItemPicture.Image Is Nothing Then
                 SelectedPicture = ""
             End If
-            Dim loadpics As New frmSelectPictures
+            Dim loadpics As New frmSelectPictures24
             loadpics.OneSelect = True
             GalleryPic = True
             loadpics.ShowDialog()

@@ -389,7 +389,7 @@ Partial Public Class frmCreateListing
                 End If
                 ' NumberStyles.None accepts digits only. Signs, spaces and separators such as
                 ' "1,000" throw, and the Catch then returns Nothing.
-                .Quantity = Int32.Parse(TxtQuantity.Text, Globalization.NumberStyles.None)
+                .Quantity = Int32.Parse(TxtQuantity.Text, System.Globalization.NumberStyles.None)
                 .Location = TxtLocation.Text
                 .ListingDuration = getListingDurationFromDays(CboDuration.SelectedItem.ToString)    ' Days case sensetive
                 .PrimaryCategory = CLng(txtCategory.Text)

@@ -7,7 +7,7 @@ Imports System.Text.RegularExpressions
 
 Partial Public Class frmCreateListing
     Inherits System.Windows.Forms.Form
-    Private WithEvents f_selpics As frmSelectPictures
+    Private WithEvents f_selpics As frmSelectPictures24
 
     Private Sub PicSel() Handles f_selpics.PictureSelectOK
         PicSelected()

@@ -77,7 +77,7 @@ Public Class frmGetMyeBayBuying
         Dim sList() As GetSellerList.SellerListType
 
         ' Asks for listings in a window from 30 days before now to 30 days after now.
-        sList = requestData.List("", Now.AddDays(-30), Now.AddDays(30))
+        sList = requestData.GetSellerList("", Now.AddDays(-30), Now.AddDays(30))
         Dim rowT As XPTable.Models.Row
         For i = 0 To UBound(sList) - 1
 

@@ -573,15 +573,15 @@ Public Class frmProSelling
         ChangeUserInProgress = True
         UpdateTimer.Enabled = False
 
-        ThreadClass.StopChecks()
+        ThreadPro.StopChecks()
 
         cAccounts.SetCurrentUserId(iUserid)
 
         InitializeDalriRa(Context)
         cContext.Context = Context
 
-        ThreadClass.context = Context
-        ThreadClass.StartChecks()
+        ThreadPro.context = Context
+        ThreadPro.RestartChecks()
 
         UpdateTimer.Enabled = True
         ChangeUserInProgress = False

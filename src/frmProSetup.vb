@@ -17,7 +17,7 @@ Public Class frmProSetup
     ''' <summary>
     ''' Filled by GetListMostPopularTemplates and read by RetrieveMostPopularTemplates.
     ''' </summary>
-    Private Templates() As TemplateType
+    Private Templates() As DalriRaWS.TemplateType
 
     Private Sub InitializeTable()
 
@@ -206,7 +206,7 @@ Public Class frmProSetup
             HistoryDate = DateAdd(DateInterval.Year, -10, Now())
         End If
 
-        Dim templates() As TemplateType = cts.LoadAllTemplates(HistoryDate, True)
+        Dim templates() As DalriRaWS.TemplateType = cts.LoadAllTemplates(HistoryDate, True)
         ' No templates returned is treated as success, not failure.
         If templates Is Nothing Then
 

@@ -324,7 +324,7 @@ Public Class frmProSold
             ' leaves the local change in place.
             cnn.Execute("Update Winners set CheckoutStatus='" & CheckoutStatus.ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, CInt(-1))
             rcs.Context = cContext.Context
-            rcs.ReviseStatus(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, CheckoutStatus, PaymentMethod)
+            rcs.shipped(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, CheckoutStatus, PaymentMethod)
         End If
 
         If Col = ColDefs.cImgPaidStatus Then
@@ -407,7 +407,7 @@ Public Class frmProSold
             End If
 
             CompleteSale.Context = cContext.Context
-            CompleteSale.UpdateStatus(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, StatusType)
+            CompleteSale.CompleteSale(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, StatusType)
         End If
         Bind()
     End Sub
@@ -666,7 +666,7 @@ Public Class frmProSold
                 ShowThreadForm(ShowProgress)
                 For t = 0 To Me.TableModel1.Rows.Count - 1
                     If Me.TableModel1.Rows(t).Cells(ColDefs.cSelect).Checked = True Then
-                        ret = CompleteSale.UpdateStatus(TableModel1.Rows(t).Cells(ColDefs.cItemId).Text, TableModel1.Rows(t).Cells(ColDefs.cTransactionId).Text, StatusType)
+                        ret = CompleteSale.CompleteSale(TableModel1.Rows(t).Cells(ColDefs.cItemId).Text, TableModel1.Rows(t).Cells(ColDefs.cTransactionId).Text, StatusType)
                         'UPDATE SHIPPED BIT IN WINNERS TABLE
                         'BE AWARE THAT USER ID MAY CHANGE IF MULTIPLE LOGIN.
                         strSQL = "update Winners set Shipped=true where UserID=" & CurrentUserID.ToString & " and " & _

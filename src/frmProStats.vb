@@ -63,7 +63,7 @@ Public Class frmProStats
                     cItemInfo.Context = cContext.Context
                     ' There is one item lookup for each distinct ItemId. Items whose title comes
                     ' back empty are left out of the combo.
-                    Dim ItemInfo As cItemInfo = cItemInfo.GetItemInfo(strItemId)
+                    Dim ItemInfo As cItemInfo.ItemType = cItemInfo.GetItemInfo(strItemId)
                     Dim strItemTitle As String = ItemInfo.iTitle
                     If strItemTitle <> "" Then
                         cboItem.Items.Add(New ComboListBox(strItemTitle, strItemId))

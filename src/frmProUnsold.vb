@@ -178,7 +178,7 @@ Public Class frmProUnsold
 
     Private Sub tsmiRelist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiRelist.Click
 
-        Dim frmRelistItem As New frmRelistItem
+        Dim frmRelistItem As New frmProRelist
         frmRelistItem.Context = cContext.Context
         Dim itemId As String
 
@@ -227,7 +227,7 @@ Public Class frmProUnsold
     End Function
 
     Private Sub tsbRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRefresh.Click
-        Dim t As New Threads
+        Dim t As New cProThreads
         t.context = cContext.Context
         t.t_GetSelling(Nothing)
 

@@ -138,7 +138,7 @@ Public Class frmSearch
     ''' </summary>
     Private Sub frmSearch_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Dim th = New Threads
+        Dim th = New cProThreads
         th.context = Context
         th.ProcessWatchList()
 
@@ -1276,7 +1276,7 @@ Public Class frmSearch
 
     Private Sub btnAddToWatchList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddToWatchList.Click
 
-        Dim th = New Threads
+        Dim th = New cProThreads
         th.context = Context
         th.ProcessWatchList()
 

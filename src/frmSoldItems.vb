@@ -437,7 +437,7 @@ Public Class frmSoldItems
 
                         If TableModel1.Rows(i).Cells(ColDefs.cSelect).Checked Then
 
-                            PFS = cs.a(TableModel1.Rows(i).Cells(ColDefs.cItemId).Text, TableModel1.Rows(i).Cells(ColDefs.cTransactionId).Text, SIR)
+                            PFS = cs.CompleteSale(TableModel1.Rows(i).Cells(ColDefs.cItemId).Text, TableModel1.Rows(i).Cells(ColDefs.cTransactionId).Text, SIR)
                             qry = "update Winners set Shipped=true where UserID=" & CurrentUserID.ToString & _
                                     " and listingid='" & SqlEscape(TableModel1.Rows(i).Cells(ColDefs.cItemId).Text) & _
                                     "' and transactionid='" & SqlEscape(TableModel1.Rows(i).Cells(ColDefs.cTransactionId).Text) & "'"
@@ -507,7 +507,7 @@ Public Class frmSoldItems
             ' tell ebay
 
             RCS.Context = context
-            RCS.n(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, ecs, PaymentMethod)
+            RCS.shipped(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, ecs, PaymentMethod)
         End If
 
         Dim SIR As CompleteSale.UpdateStatusType
@@ -615,7 +615,7 @@ Public Class frmSoldItems
             End If
 
             cs.Context = Me.context
-            cs.a(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, SIR)
+            cs.CompleteSale(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, SIR)
 
         End If
 
@@ -663,7 +663,7 @@ Public Class frmSoldItems
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
-        Dim thr As New Threads
+        Dim thr As New cProThreads
         thr.context = context
         thr.t_GetSold(Nothing)
         ' Reloads with existing rows kept, so rows are updated in place after the fetch.

@@ -30,7 +30,7 @@ Public Class frmWatch
     Private Sub frmWatch_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         FormIsClosing = True
         'before we go Kids, flush the remove watch item buffer
-        Dim T As New Threads
+        Dim T As New cProThreads
         T.context = Context
         T.ProcessRemoveWatchList()
         Application.DoEvents() '+v2034
