@@ -39,7 +39,7 @@ Public Class frmProUnsold
         Me.TableModel1.Table.ForeColor = Color.Black
         Me.TableModel1.Table.Font = New Font("Tahoma", 7, FontStyle.Regular)
         Me.TableModel1.RowHeight = 25
-        Me.XPTable.EditStartAction = XPTable.Editors.EditStartAction.CustomKey
+        Me.XPTable.EditStartAction = Global.XPTable.Editors.EditStartAction.CustomKey
         Me.XPTable.EndInit()
     End Sub
 

@@ -41,7 +41,7 @@ Public Class sfrmUsers
         Me.TableModel1.RowHeight = 15
 
         ' Cells are never edited in place; users are added only through frmNewUser.
-        Me.XPTable.EditStartAction = XPTable.Editors.EditStartAction.None
+        Me.XPTable.EditStartAction = Global.XPTable.Editors.EditStartAction.None
 
         Me.XPTable.EndInit()
 
