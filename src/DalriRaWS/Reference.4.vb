@@ -178,4 +178,12 @@ Namespace DalriRaWS
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
     Public Delegate Sub UploadImageCompletedEventHandler(ByVal sender As Object, ByVal e As UploadImageCompletedEventArgs)
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
+    Public Delegate Sub UploadVideoCompletedEventHandler(ByVal sender As Object, ByVal e As UploadVideoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
+    Public Delegate Sub testcreatedirCompletedEventHandler(ByVal sender As Object, ByVal e As testcreatedirCompletedEventArgs)
+    
 End Namespace

@@ -1,5 +1,8 @@
 Namespace DebugLogging
 
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.4927")>  _
+Public Delegate Sub HelloWorldCompletedEventHandler(ByVal sender As Object, ByVal e As HelloWorldCompletedEventArgs)
+
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.4927"),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -26,6 +29,9 @@ Partial Public Class HelloWorldCompletedEventArgs
         End Get
     End Property
 End Class
+
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.4927")>  _
+Public Delegate Sub UploadDebugDataCompletedEventHandler(ByVal sender As Object, ByVal e As UploadDebugDataCompletedEventArgs)
 
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.4927"),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _

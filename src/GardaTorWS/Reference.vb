@@ -41,7 +41,7 @@ Namespace GardaTorWS
             MyBase.New
             ' This host is not localhost, so the Else branch runs and the flag starts True. With
             ' this default, later Url changes never reset UseDefaultCredentials.
-            Me.Url = "http://www.sellerhub.example/GardaTorWS/Registration.asmx"
+            Me.Url = Global.DalriRa.My.MySettings.Default.DalriRa_GardaTorWS_Registration
             ' Default credentials are switched on automatically only for a localhost address on
             ' port 1024 or above. They are then marked as not chosen by the caller.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
@@ -465,6 +465,26 @@ Namespace GardaTorWS
     End Class
     
     '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.5420"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.sellerhub.example/")>  _
+    Public Enum SubscriptionProductType
+        
+        '''<remarks/>
+        ASPRO
+        
+        '''<remarks/>
+        DalriRa
+        
+        '''<remarks/>
+        ASError
+    End Enum
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
+    Public Delegate Sub GetAllUsersCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllUsersCompletedEventArgs)
+    
+    '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -492,6 +512,10 @@ Namespace GardaTorWS
     End Class
     
     '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
+    Public Delegate Sub CheckSubscriptionCompletedEventHandler(ByVal sender As Object, ByVal e As CheckSubscriptionCompletedEventArgs)
+    
+    '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -515,6 +539,10 @@ Namespace GardaTorWS
     End Class
     
     '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
+    Public Delegate Sub CheckSubscriptionProCompletedEventHandler(ByVal sender As Object, ByVal e As CheckSubscriptionProCompletedEventArgs)
+    
+    '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -536,6 +564,10 @@ Namespace GardaTorWS
             End Get
         End Property
     End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420")>  _
+    Public Delegate Sub AddSubscriptionProTrialCompletedEventHandler(ByVal sender As Object, ByVal e As AddSubscriptionProTrialCompletedEventArgs)
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.5420"),  _
