@@ -19,7 +19,7 @@ Public Class cInventory
     Public Unsold As Integer = 0
     Public SuccessRatio As Integer = 0 'intSucessRatio
     Public AverageSellingPrice As Decimal = 0.0 'decAverageSellingPrice
-    Public LastSubmitted As Date ' dtLastSumbitted
+    Public LastSubmitted As Date ' dtLastSubmitted
     Public AverageUnitCost As Decimal = 0.0 ' decAverageunitcost
     Public AverageUnitProfit As Decimal = 0.0 ' decAverageunitprofit
     Public RestockAlert As Boolean = False ' brestockalert
@@ -84,7 +84,7 @@ Public Class cInventory
     End Sub
     Public Function Update() As Boolean
         Dim db As New cDatabase
-        Dim rs As ADODB.Recordset
+        Dim rs As cDatabase.ResultType
         Dim count As Integer = 0
         db.UpdateInit()
         db.UpdateAdd("intSavedItemId", SavedItemId)
@@ -102,7 +102,7 @@ Public Class cInventory
         ' The Date default (CDate(Nothing)) means "no date". In that case the column is left out
         ' of the write, so an existing row keeps its stored value.
         If LastSubmitted <> CDate(Nothing) Then
-            db.Updateadd("dtLastSumbitted", LastSubmitted)
+            db.Updateadd("dtLastSubmitted", LastSubmitted)
         End If
         db.UpdateAdd("decAverageUnitCost", AverageUnitCost)
         db.UpdateAdd("decAverageUnitProfit", AverageUnitProfit)
