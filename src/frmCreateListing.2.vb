@@ -27,7 +27,7 @@ Partial Public Class frmCreateListing
 
         ThreadForm = New frmProgress
         Dim AddItem As New cAddItem
-        AddItem.Context() = Me.Context
+        AddItem.Context = Me.Context
 
         ' fillItem builds the item from the form. This pass (first argument False) is only for
         ' verifying and showing fees. The item is rebuilt with True before the real listing.
@@ -228,7 +228,7 @@ Partial Public Class frmCreateListing
             '***************************************************************************************************************
 
             Dim AddItem As New cAddItem
-            AddItem.Context() = Me.Context
+            AddItem.Context = Me.Context
 
             AddItem = fillItem(False, False)
 
