@@ -77,7 +77,7 @@ Public Class frmAdmin
     End Sub
 
     Private Sub btnTemplates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim lfrmTemplates As New frmTemplates
+        Dim lfrmTemplates As New frmTemplatesAdmin
         lfrmTemplates.Show()
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
