@@ -204,6 +204,7 @@ Module [Global]
 
     Public MainTemplateId As Long
     Public LastTemplate As TemplateType
+    Public ItemSpecifics(1) As ItemSpecificsType
 
     Public PrimarySecondary As Integer = 0
     Public DescItems() As cTemplates.DescItemsType

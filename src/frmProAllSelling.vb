@@ -252,7 +252,7 @@ Public Class frmProAllSelling
         If intColumn = ColDefs.cQs Then
             'Open Reply Window
             frmResponse = New frmProMessageResponse
-            frmResponse.Context = Context
+            frmResponse.Context = cContext.Context
             frmResponse.ItemId = TableModel1(intRow, ColDefs.cItemId).Text
             frmResponse.ShowDialog()
         End If
@@ -269,7 +269,7 @@ Public Class frmProAllSelling
         ' 60000 ms, so the list reloads once a minute.
         tmrUpdate.Interval = 60000
         tmrUpdate.Enabled = True
-        Me.CtlProStatusSelling1.Context = Context
+        Me.CtlProStatusSelling1.Context = cContext.Context
         Me.CtlProStatusSelling1.RefreshStatus()
     End Sub
     Public Sub Bind()
@@ -279,7 +279,7 @@ Public Class frmProAllSelling
     Private Sub tsbRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRefresh.Click
         If ChangeUserInProgress Then Exit Sub
         With New cSellingStatus
-            .Context = Context
+            .Context = cContext.Context
             .GetSelling(sender)
         End With
         Bind()
@@ -291,7 +291,7 @@ Public Class frmProAllSelling
             tmrUpdate.Enabled = False
             Exit Sub
         End If
-        Me.CtlProStatusSelling1.Context = Context
+        Me.CtlProStatusSelling1.Context = cContext.Context
         Me.CtlProStatusSelling1.RefreshStatus()
         Bind()
     End Sub

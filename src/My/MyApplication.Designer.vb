@@ -5,7 +5,8 @@ Namespace My
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Public Sub New()
             MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
-            Me.IsSingleInstance = true
+            ' Mono's runtime fails in the single-instance listener, so there the check is left to .NET.
+            Me.IsSingleInstance = Type.GetType("Mono.Runtime") Is Nothing
             Me.EnableVisualStyles = true
             Me.SaveMySettingsOnExit = True
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses

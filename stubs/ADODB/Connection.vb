@@ -53,7 +53,7 @@ Namespace ADODB
         ' A path such as c:\DalriRaData\dalrira.mdb takes its schema from Database/dalrira.sql.
         Private Sub CreateFromSchema(ByVal path As String)
             Dim name As String = path.Substring(Math.Max(path.LastIndexOf("\"c), path.LastIndexOf("/"c)) + 1)
-            Dim schema As String = AppDomain.CurrentDomain.BaseDirectory & "Database/" & IO.Path.GetFileNameWithoutExtension(name) & ".sql"
+            Dim schema As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database", IO.Path.GetFileNameWithoutExtension(name) & ".sql")
             If Not File.Exists(schema) Then Return
             ' Lines that start with -- are comments.
             Dim text As String = String.Join(vbLf, Array.FindAll(File.ReadAllLines(schema), Function(l) Not l.TrimStart.StartsWith("--")))
