@@ -1,7 +1,7 @@
 ' Stands in for the vendor's web-service servers (DalriRaWS, GardaTorWS, DebugLogging) for this program
 ' (README): a small SOAP server on HttpListener at http://127.0.0.1:PORT/ that answers the web methods the
 ' program's own proxies call, from and into its data folder. It also serves the uploaded pictures and
-' videos and the template thumbnails back over HTTP GET.
+' videos, the template thumbnails and its records (records/KIND.xml) back over HTTP GET.
 ' Usage: mono WebServices.exe [PORT (8750)] [DATA FOLDER (./webservices)]
 Imports System.IO
 Imports System.Net
@@ -62,7 +62,7 @@ Module Program
     Sub ServeFile(ByVal ctx As HttpListenerContext)
         Dim rel As String = ctx.Request.Url.AbsolutePath
         Dim full As String = DataPath(rel)
-        If Not (rel.StartsWith("/images/") OrElse rel.StartsWith("/videos/") OrElse rel.StartsWith("/templates/")) OrElse full Is Nothing OrElse Not File.Exists(full) Then
+        If Not (rel.StartsWith("/images/") OrElse rel.StartsWith("/videos/") OrElse rel.StartsWith("/templates/") OrElse rel.StartsWith("/records/")) OrElse full Is Nothing OrElse Not File.Exists(full) Then
             ctx.Response.StatusCode = 404
             Return
         End If

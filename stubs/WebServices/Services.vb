@@ -62,6 +62,13 @@ Module Services
                 Return ReferenceRows("eMailTemplates").Where(Function(r) r.Element("LanguageId").Value = c.Arg("LangId")).Concat({New XElement("eMailTemplateType")})
             Case "GetCharityDomains", "GetCharityRegions", "GetAffiliateLinks"
                 Return ReferenceRows(name.Substring(3))
+            Case "GetAdvertCampaign"
+                Return ReferenceRows("Adverts")
+            Case "LogImpressionsAndClicks"
+                Record("adverts", New XElement("Log", New XAttribute("Time", Now), New XAttribute("CampaignId", c.Arg("CampaignId")),
+                    New XAttribute("UserName", c.Arg("eBayUserName")), c.Request.Elements().First(Function(x) x.Name.LocalName = "LogData").Elements().
+                    Select(Function(a) New XElement("Advert", a.Elements().Select(Function(x) New XElement(x.Name.LocalName, x.Value))))))
+                Return True
             ' GardaTorWS.Registration, the licence server: always refuses. No subscription (SubscriptionId 0,
             ' the free product) and no trial (no new subscription id).
             Case "CheckSubscriptionPro"

@@ -1,0 +1,41 @@
+' Linking an eBay account: frmNewUser signs in for a session, fetches the token and stores the account.
+Public Class NewUserTests
+
+    <Fact>
+    Public Sub LinkingAnAccountStoresItsTokenAndMakesItCurrent()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "NewUserTests" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        eBay.Service.Core.Sdk.StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
+        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(dir, "dalrira.mdb"))
+        Try
+            Dim frm As New frmNewUser
+            frm.Context = New eBay.Service.Core.Sdk.ApiContext
+            frm.SiteId = eBay.Service.Core.Soap.SiteCodeType.UK
+            frm.eBayUserName = "uk_seller"
+            Assert.True(frm.LinkAccount())
+
+            ' One Users row with the token the context now holds, current now and at the next start.
+            Dim rs As ADODB.Recordset = cDatabase.GetRecordSet("Select * from Users")
+            Assert.Equal("uk_seller", rs.Fields("UserName").Value)
+            Assert.Equal(frm.Context.ApiCredential.eBayToken, rs.Fields("Token").Value)
+            Assert.Equal(CInt(eBay.Service.Core.Soap.SiteCodeType.UK), CInt(rs.Fields("SiteId").Value))
+            Dim userId As Long = rs.Fields("UserID").Value
+            rs.Close()
+            Assert.Equal(userId, [Global].CurrentUserID)
+            Assert.Equal(userId, CLng(cDatabase.GetScalar("Select NewUserID from CurrentSettings")))
+            Assert.Equal(eBay.Service.Core.Soap.SiteCodeType.UK, frm.Context.Site)
+            Assert.Equal("Active", New eBay.Service.Call.GetTokenStatusCall(frm.Context).GetTokenStatus().Status)
+
+            ' Renewing the token keeps the same row and replaces the token on it.
+            Dim oldToken As String = frm.Context.ApiCredential.eBayToken
+            Assert.True(frm.LinkAccount())
+            Assert.Equal(1, CInt(cDatabase.GetScalar("Select count(*) from Users")))
+            Assert.NotEqual(oldToken, frm.Context.ApiCredential.eBayToken)
+            Assert.Equal(frm.Context.ApiCredential.eBayToken, cDatabase.GetScalar("Select Token from Users"))
+            frm.Dispose()
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+End Class

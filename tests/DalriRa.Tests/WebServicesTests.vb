@@ -1,0 +1,182 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports System.Xml.Linq
+
+' The vendor's web services through the program's own proxies, against the stand-in that the test run starts
+' (stubs/WebServices, which serves back what it recorded); the licence server always refuses.
+Public Class WebServicesTests
+
+    ''' <summary>A fresh database of the program's own, as the installer put it in place.</summary>
+    Private Shared Function OpenNewDatabase() As String
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "WebServicesTests" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(dir, "dalrira.mdb"))
+        GetType(modInitialize).GetMethod("CheckCreateDBEntries", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+        Return dir
+    End Function
+
+    Private Shared Function Recorded(ByVal kind As String) As IEnumerable(Of XElement)
+        Dim server As String = New Uri(Global.DalriRa.My.MySettings.Default.DalriRa_DalriRaWS_Service1).GetLeftPart(UriPartial.Authority)
+        Return XElement.Load(server & "/records/" & kind & ".xml").Elements()
+    End Function
+
+    Private Shared Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    <Fact>
+    Public Sub AcceptingTheEULARegistersTheUserOnlineAndLocally()
+        OpenNewDatabase()
+        Try
+            Dim user As String = "reg_" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Dim frm As New frmRegister
+            frm.SiteId = 3
+            frm.GetType().GetField("EULAVersion", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, "UK")
+            frm.radAccept.Checked = True
+            frm.txteBayAccount.Text = user
+            frm.txtName.Text = "Ann Seller"
+            frm.txtEmailAddress.Text = "ann@example.com"
+            Invoke(frm, "btnOK_Click", frm.btnOK, EventArgs.Empty)
+
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Dim reg As XElement = Recorded("registrations").Single(Function(r) r.Element("UserId").Value = user)
+            Assert.Equal("3", reg.Element("SiteId").Value)
+            Assert.Equal("Ann Seller", reg.Element("UserName").Value)
+            Assert.Equal("ann@example.com", reg.Element("eMailAddress").Value)
+            Assert.Equal("UK", reg.Element("EULAVersion").Value)
+            Assert.Equal(user, cDatabase.GetScalar("Select ebayusername from EULA"))
+            Assert.Equal("UK", cDatabase.GetScalar("Select EULAVersion from EULA"))
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InitialSetupDownloadsTheTemplateCatalogueIntoTheDatabase()
+        OpenNewDatabase()
+        Try
+            Dim frm As New frmInitialSetup
+            Assert.True(Invoke(frm, "RetrieveCategories"))
+            Assert.True(Invoke(frm, "GetListMostPopularTemplates"))
+            Assert.True(Invoke(frm, "RetrieveMostPopularTemplates"))
+            Assert.Equal("Seasonal", cTemplates.GetCategoryNameForId(2))
+            Assert.Equal(3, CInt(cDatabase.GetScalar("Select count(*) from Templates")))
+
+            ' The full download adds nothing new but the HTML of each template, and records when it ran.
+            Assert.True(Invoke(frm, "GetAllTemplates"))
+            Assert.Equal(3, CInt(cDatabase.GetScalar("Select count(*) from Templates")))
+            Assert.Contains("<html", cTemplates.GetTemplateString(3).ToLower)
+            Assert.True(cDatabase.GetScalar("Select TemplateFilename from Templates where TemplateId=3").ToString.EndsWith("/templates/Seasonal/Winter.jpg"))
+            Assert.Equal(1, CInt(cDatabase.GetScalar("Select count(*) from TemplateDownloads where TemplateId=0")))
+            frm.Dispose()
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnUploadedPictureIsServedBackFromItsUrl()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".png")
+        Using bmp As New Bitmap(40, 30)
+            Graphics.FromImage(bmp).Clear(Color.OrangeRed)
+            bmp.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        [Global].CurrentUserName = "pic_seller"
+        Dim remote As String = [Global].GetRemoteImageFilename()
+        Dim url As String = [Global].UploadImage(file, remote)
+
+        Assert.Equal(remote, url)
+        Dim sent As New IO.MemoryStream
+        Drawing.Image.FromFile(file).Save(sent, Imaging.ImageFormat.Jpeg)
+        Assert.Equal(sent.ToArray(), New Net.WebClient().DownloadData(url))
+    End Sub
+
+    <Fact>
+    Public Sub RequestingATrialIsRefusedAndTheFormStaysOpen()
+        Dim dir As String = OpenNewDatabase()
+        Try
+            eBay.Service.Core.Sdk.StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
+            Dim linking As New frmNewUser
+            linking.Context = New eBay.Service.Core.Sdk.ApiContext
+            linking.SiteId = eBay.Service.Core.Soap.SiteCodeType.UK
+            linking.eBayUserName = "trial_seller"
+            Assert.True(linking.LinkAccount())
+            cAccounts.GetAllAccounts()
+            Assert.False(cSubscriptions.HasValidSubscription())
+
+            Dim frm As New frmGoPro
+            frm.Show()
+            frm.btnRequestTrial.PerformClick()
+            Application.DoEvents()
+
+            Assert.False(frm.IsDisposed)
+            Assert.True(frm.btnRequestTrial.Visible)
+            Assert.False(cSubscriptions.ValidProSubscription)
+            Assert.Equal(0, cSubscriptions.Subscription.SubscriptionId)
+            Assert.Equal("DalriRa", cDatabase.GetScalar("Select LicensedVersion from CurrentSettings"))
+            frm.Close()
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    Private Shared Function NewAdCommerce(ByVal user As String) As frmAdCommerce
+        cContext.Context = New eBay.Service.Core.Sdk.ApiContext
+        cContext.Context.Site = eBay.Service.Core.Soap.SiteCodeType.UK
+        cContext.Context.ApiCredential.eBayAccount.UserName = user
+        [Global].CurrentUserName = user
+        Return New frmAdCommerce
+    End Function
+
+    <Fact>
+    Public Sub AdCommerceShowsTheCampaignAndLogsWhatWasShownOnClosing()
+        Dim user As String = "ads_" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim frm As frmAdCommerce = NewAdCommerce(user)
+        frm.Show()
+        frm.btnNext.PerformClick()
+        frm.btnNext.PerformClick()
+        Assert.True(frm.btnNext.Enabled)
+        frm.Close()
+
+        ' Three shown in turn from a campaign of two: the first twice, the second once.
+        Dim log As XElement = Recorded("adverts").Single(Function(l) l.Attribute("UserName").Value = user)
+        Assert.Equal("1", log.Attribute("CampaignId").Value)
+        Assert.Equal({"1:2", "2:1"}, log.Elements("Advert").Select(Function(a) a.Element("AdvertId").Value & ":" & a.Element("NumImpressions").Value).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AdvertCountsAreSentInBatchesOfTenAndThenCleared()
+        Dim user As String = "adb_" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        NewAdCommerce(user).Dispose()
+        Dim ads As New cAdverts
+        ads.Context = cContext.Context
+        ads.Initialize()
+        For i As Integer = 1 To 19
+            ads.GetNextAdvert()
+            ads.LogImpression()
+        Next
+        ' The first advert reached ten impressions on the 19th: one batch, the second advert's nine with it.
+        Dim batch As XElement = Recorded("adverts").Single(Function(l) l.Attribute("UserName").Value = user)
+        Assert.Equal({"10", "9"}, batch.Elements("Advert").Select(Function(a) a.Element("NumImpressions").Value).ToArray())
+        ads.LogAllData()
+        Dim logs As XElement() = Recorded("adverts").Where(Function(l) l.Attribute("UserName").Value = user).ToArray()
+        Assert.Equal({"0", "0"}, logs(1).Elements("Advert").Select(Function(a) a.Element("NumImpressions").Value).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub WithoutTheServiceAdCommerceSaysNoAdvertsAreAvailable()
+        Dim frm As frmAdCommerce = NewAdCommerce("ads_offline")
+        Dim saved As Object = Global.DalriRa.My.MySettings.Default.Item("DalriRa_DalriRaWS_Service1")
+        Global.DalriRa.My.MySettings.Default.Item("DalriRa_DalriRaWS_Service1") = "http://127.0.0.1:9/DalriRaWS/Service1.asmx"
+        Try
+            frm.Show()
+            Assert.Equal("No adverts are available at the moment.", frm.lblInfo.Text)
+            Assert.False(frm.btnNext.Enabled)
+            frm.Close()
+        Finally
+            Global.DalriRa.My.MySettings.Default.Item("DalriRa_DalriRaWS_Service1") = saved
+        End Try
+    End Sub
+
+End Class
