@@ -88,14 +88,13 @@ Namespace ADODB
         End Function
 
         ' Runs a SELECT and reads all its rows, so that RecordCount and MoveLast hold on every cursor.
-        Friend Sub Query(ByVal sql As String, ByVal params As Parameters, ByVal names As List(Of String), ByVal rows As List(Of Object()))
+        Friend Sub Query(ByVal sql As String, ByVal params As Parameters, ByVal names As List(Of String), ByVal rows As List(Of Object()), ByVal tables As List(Of String))
             Using cmd As SqliteCommand = NewCommand(sql, params)
                 Using r As SqliteDataReader = cmd.ExecuteReader()
                     Dim n As Integer = r.FieldCount
-                    Dim tables(n - 1) As String
                     Dim schema As DataTable = r.GetSchemaTable()
                     For i As Integer = 0 To n - 1
-                        tables(i) = schema.Rows(i)("BaseTableName").ToString
+                        tables.Add(schema.Rows(i)("BaseTableName").ToString)
                         names.Add(r.GetName(i))
                     Next
                     ' A column that more than one table gives is named Table.Column, as Jet names it.

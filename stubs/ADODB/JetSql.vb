@@ -92,6 +92,9 @@ Namespace ADODB
                     Return "TEXT COLLATE NOCASE"
                 Case "LONGBINARY"
                     Return "BLOB"
+                Case "YESNO", "BIT"
+                    ' A Jet Yes/No field is never Null: a row that leaves it out holds No.
+                    Return word & " DEFAULT 0"
                 Case "TEXT"
                     ' Jet compares text without regard to case.
                     Dim m As Match = Regex.Match(sql.Substring(i), "^\s*\(\s*\d+\s*\)")

@@ -7,6 +7,7 @@ Namespace ADODB
     Public Class Recordset
 
         Private names As New List(Of String)
+        Private tables As New List(Of String)
         Private rows As New List(Of Object())
         Private pos As Integer
         Private isOpen As Boolean
@@ -28,9 +29,10 @@ Namespace ADODB
 
         Friend Sub Load(ByVal cn As Connection, ByVal sql As String, ByVal params As Parameters)
             If cn Is Nothing Then Throw New InvalidOperationException("The connection cannot be used to perform this operation.")
-            Dim n As New List(Of String), r As New List(Of Object())
-            cn.Query(sql, params, n, r)
+            Dim n As New List(Of String), r As New List(Of Object()), t As New List(Of String)
+            cn.Query(sql, params, n, r, t)
             names = n
+            tables = t
             rows = r
             pos = 0
             isOpen = True
@@ -40,6 +42,7 @@ Namespace ADODB
             isOpen = False
             rows = New List(Of Object())
             names = New List(Of String)
+            tables = New List(Of String)
         End Sub
 
         Public ReadOnly Property State As ObjectStateEnum
@@ -85,12 +88,16 @@ Namespace ADODB
             End Get
         End Property
 
-        ' Names ignore case; a column that two tables of a join give is read as Table.Column.
+        ' Names ignore case; a column that two tables of a join give is read as Table.Column, and
+        ' any other column of a table may be read as Table.Column too.
         Friend Function IndexOf(ByVal Index As Object) As Integer
             If TypeOf Index Is String Then
                 Dim name As String = CStr(Index)
                 Dim i As Integer = names.FindIndex(Function(n) String.Equals(n, name, StringComparison.OrdinalIgnoreCase))
                 If i >= 0 Then Return i
+                Dim dot As Integer = name.LastIndexOf("."c)
+                i = names.FindIndex(Function(n) dot > 0 AndAlso String.Equals(n, name.Substring(dot + 1), StringComparison.OrdinalIgnoreCase))
+                If i >= 0 AndAlso String.Equals(tables(i), name.Substring(0, dot), StringComparison.OrdinalIgnoreCase) Then Return i
             ElseIf Index IsNot Nothing AndAlso IsNumeric(Index) AndAlso CInt(Index) >= 0 AndAlso CInt(Index) < names.Count Then
                 Return CInt(Index)
             End If

@@ -21,7 +21,7 @@ Module Services
             Case "GetMyIPAddress"
                 Return c.CallerAddress
             Case "GetImageFilename"
-                Return c.BaseUrl & "images/" & Safe(c.Arg("eBayUserName")) & "/" & Guid.NewGuid.ToString("N") & ".jpg"
+                Return c.BaseUrl & "images/" & Safe(c.Arg("eBayUserName")) & "/" & Safe(c.Arg("eBayUserName")) & "_" & Guid.NewGuid.ToString("N") & ".jpg"
             Case "GetVideoFilename"
                 Return c.BaseUrl & "videos/" & Safe(c.Arg("eBayUserName")) & "/" & Guid.NewGuid.ToString("N") & ".flv"
             Case "UploadImage"

@@ -674,12 +674,14 @@ Namespace eBay.Service.Core.Sdk
             Run(Function(s)
                     s_state.Stores.RemoveAll(Function(x) x.UserID = seller)
                     Dim st As New StandInStore With {.UserID = seller, .Name = storeName}
+                    Dim n As Long = 0
                     For Each p As String In categoryPaths
                         Dim list As List(Of StandInStoreCategory) = st.Categories
                         For Each part As String In p.Split("/"c)
                             Dim c As StandInStoreCategory = list.Find(Function(x) x.Name = part)
                             If c Is Nothing Then
-                                c = New StandInStoreCategory With {.CategoryID = CLng(s.NewID), .Name = part, .Order = list.Count + 1}
+                                n += 1
+                                c = New StandInStoreCategory With {.CategoryID = n, .Name = part, .Order = list.Count + 1}
                                 list.Add(c)
                             End If
                             list = c.Children

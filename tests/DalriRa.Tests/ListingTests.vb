@@ -1,0 +1,124 @@
+Imports eBay.Service.Core.Sdk
+Imports eBay.Service.Core.Soap
+
+' Listing: the pictures a listing uploads to the site, and a listed item read back from the site.
+Public Class ListingTests
+
+    Private Shared Function NewDataFolder() As String
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-listing-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
+        StandIn.Reset()
+        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
+        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
+        [Global].CurrentUserID = 1
+        Return dir
+    End Function
+
+    Private Shared Function Seller() As ApiContext
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "seller1"
+        Return ctx
+    End Function
+
+    <Fact>
+    Public Sub PicturesAreHostedByTheSiteAndAMissingFileFails()
+        Dim dir As String = NewDataFolder()
+        Dim local As String = IO.Path.Combine(dir, "coin_resized.jpg")
+        IO.File.WriteAllBytes(local, New Byte() {1, 2, 3, 4})
+
+        cEPSPictures.Context = Seller()
+        Dim hosted As String = New Uri(cEPSPictures.SendFile(local)).LocalPath
+        Assert.NotEqual(local, hosted)
+        Assert.Equal(New Byte() {1, 2, 3, 4}, IO.File.ReadAllBytes(hosted))
+
+        ' cAddItem falls back to sending the file with the item when the upload throws.
+        Assert.Throws(Of ApiException)(Function() cEPSPictures.SendFile(IO.Path.Combine(dir, "missing.jpg")))
+    End Sub
+
+    <Fact>
+    Public Sub ItemDetailsComeFromTheSiteAndAreKeptInListedItems()
+        NewDataFolder()
+        Dim it As New ItemType With {.Title = "Silver penny coin", .SubTitle = "Dated 1902", .ListingType = ListingTypeCodeType.Chinese, .ListingDuration = "Days_7", .Quantity = 2, .Currency = CurrencyCodeType.GBP}
+        it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
+        it.StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.GBP}
+        Dim id As String = StandIn.AddListing("seller1", it)
+
+        Dim details As New GetItemDetails
+        details.Context = Seller()
+        details.itemid = id
+        Dim info As GetItemDetails.GetItemType = details.GetItemInfo
+        Assert.Equal("Dated 1902", info.Subtitle)
+        Assert.Equal(5, info.StartPrice)
+        Assert.Equal(7, info.Duration)
+        Assert.Equal(2, info.Quantity)
+
+        ' The first lookup asks the site and writes ListedItems; without a context only that row answers.
+        cItemInfo.Context = Seller()
+        Assert.Equal("Silver penny coin", cItemInfo.GetItemInfo(id).iTitle)
+        cItemInfo.Context = Nothing
+        cContext.Context = Nothing
+        Assert.Equal("Dated 1902", cItemInfo.GetItemInfo(id).iSubTitle)
+        Assert.Equal("Silver penny coin", GetItemDetails.GetItemTitle(id))
+        Assert.Equal("", GetItemDetails.GetItemTitle("999"))
+    End Sub
+
+    <Fact>
+    Public Sub AListingWithTwoPicturesIsVerifiedAndListedWithTheirUrls()
+        Dim dir As String = NewDataFolder()
+        ' The upgrade steps (TemplateInfo, UploadFiles' columns) as at the program's start.
+        modInitialize.InitializeAPI()
+        GetType(modInitialize).GetMethod("CheckCreateDBEntries", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("TemplateId", 7)
+        db.UpdateAdd("TemplateString", "<html><body><h1>{AUCTION_TITLE}</h1>{MP_TEXT}{IMAGE_GALLERY}</body></html>")
+        db.CreateWrite("Templates", "")
+        Dim pics As String = ""
+        For Each n As String In {"front", "back"}
+            Dim f As String = IO.Path.Combine(dir, n & "_resized.jpg")
+            Using b As New Drawing.Bitmap(64, 48)
+                b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
+            pics &= f & "," & n & ",," & "64,48,0|"
+        Next
+
+        ' As frmCreateListing's fillItem fills it, once to verify and once to list.
+        Dim fill = Function()
+                       Dim it As New cAddItem
+                       it.Context = Seller()
+                       it.Initialize()
+                       it.intUserId = 1
+                       it.currentUserName = "seller1"
+                       it.intTemplateId = 7
+                       it.txtAuctionTitle = "Silver penny coin"
+                       it.txtMainDescription = "A fine penny."
+                       it.txtPictures = pics
+                       With it.addItem.Item
+                           .Title = "Silver penny coin"
+                           .PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
+                           .ListingDuration = "Days_7"
+                           .Quantity = 1
+                           .Currency = CurrencyCodeType.GBP
+                           .StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.GBP}
+                           .ShipToLocations = New StringCollection
+                           .ShipToLocations.Add("Europe")
+                           .ShipToLocations.Add("US")
+                       End With
+                       Return it
+                   End Function
+        Assert.Equal(Nothing, fill().verifyItemAS.ErrorString)
+        Dim out As cAddItem.AddItemOut = fill().listItemAS
+        Assert.Equal(Nothing, out.ErrorString)
+
+        Dim listed As ItemType = New eBay.Service.Call.GetItemCall(Seller()).GetItem(out.ItemID)
+        Assert.Equal({"Europe", "US"}, listed.ShipToLocations.Cast(Of String))
+        ' The first picture is the site's gallery picture; both hosted pictures stand in the description.
+        Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(dir, "front_resized.jpg")), IO.File.ReadAllBytes(New Uri(listed.PictureDetails.PictureURL(0)).LocalPath))
+        Assert.Equal(2, out.Pictures.Length)
+        For Each url As String In out.Pictures
+            Assert.Contains(url, listed.Description)
+        Next
+    End Sub
+
+End Class
