@@ -1312,10 +1312,10 @@ Module [Global]
         If Dir(dirname, vbDirectory) = "" Then
             MkDir(dirname)
 
-            filename = Dir(Application.StartupPath + "\Sounds\*.wav")
+            filename = Dir(Application.StartupPath + "/Sounds/*.wav")
 
             Do While filename <> ""
-                FileCopy(Application.StartupPath + "\Sounds\" + filename, dirname + "\" + filename)
+                FileCopy(Application.StartupPath + "/Sounds/" + filename, dirname + "\" + filename)
                 filename = Dir()
             Loop
 

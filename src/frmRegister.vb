@@ -86,12 +86,12 @@ Public Class frmRegister
 
 			' Load EULA based on Location
 			If Me.radUK.Checked = True Then
-				Me.rtbEULA.LoadFile(Application.StartupPath & "\EULA\EULA-UK.rtf")
+				Me.rtbEULA.LoadFile(Application.StartupPath & "/EULA/EULA-UK.rtf")
 				' This value is sent online and stored locally, so it must name the file just
 				' loaded.
 				Me.EULAVersion = "UK"
 			Else
-				Me.rtbEULA.LoadFile(Application.StartupPath & "\EULA\EULA-US.rtf")
+				Me.rtbEULA.LoadFile(Application.StartupPath & "/EULA/EULA-US.rtf")
 				Me.EULAVersion = "US"
 			End If
 		End If
