@@ -7,6 +7,11 @@ Public Class cOpenForm
 		m_oFormToOpen = oFormToOpen
 	End Sub
 	Public Sub subOpenForm()
-		m_oFormToOpen.ShowDialog()
+		' A form its caller has already closed (a progress window whose work ended before this
+		' thread ran) has nothing left to show.
+		Try
+			m_oFormToOpen.ShowDialog()
+		Catch ex As ObjectDisposedException
+		End Try
 	End Sub
 End Class

@@ -1,0 +1,39 @@
+Imports System.Windows.Forms
+
+' The automation rules (frmProAutomation, frmProInventory) over rows saved the way the rule screen saves them.
+Public Class AutomationTests
+
+    <Fact>
+    Public Sub RuleNamesAndRulesComeFromTheCurrentUsersRows()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-automation-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
+        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
+        ' The Automation table comes from modInitialize's upgrade steps, as at the program's start.
+        modInitialize.InitializeAPI()
+        GetType(modInitialize).GetMethod("CheckCreateDBEntries", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+
+        ' Saved as frmProAutomation's SetEntity and SaveAll do: the group's fields plus UserId and the type, new rule id 0.
+        For Each r In {New With {.User = 1, .Name = "Keep five up"}, New With {.User = 2, .Name = "Other user"}, New With {.User = 1, .Name = "Weekly"}}
+            [Global].CurrentUserID = r.User
+            Dim grp As New GroupBox
+            grp.Controls.Add(New TextBox With {.Name = "tx1nvRuleName", .Text = r.Name})
+            Dim ff As New cFieldFiller
+            ff.Init("Select * from Automation where incAutomationId=0")
+            ff.AddAdditionalValue("UserId", [Global].CurrentUserID)
+            ff.AddAdditionalValue("intAutomationType", CType(cAutomation.AutomationType.FixedNumberListingsActive, Int32))
+            ff.AddFields(grp)
+            ff.SaveFields("Automation", "incAutomationId=0")
+        Next
+        [Global].CurrentUserID = 1
+
+        Assert.Equal(3, cAutomation.CheckRuleNameExists("Weekly"))
+        Assert.Equal(0, cAutomation.CheckRuleNameExists("Other user"))
+        Assert.Equal(0, cAutomation.CheckRuleNameExists("New rule"))
+        Dim rules As Collection = cAutomation.GetRules
+        Assert.Equal(2, rules.Count)
+        Assert.Equal("Keep five up", rules(1).Name)
+        Assert.Equal(3, CInt(rules(2).ItemData))
+    End Sub
+
+End Class

@@ -1,0 +1,74 @@
+Imports eBay.Service.Core.Sdk
+Imports eBay.Service.Core.Soap
+
+' Buying > Search: the site's search as frmSearch asks for it, and watching a found item.
+Public Class SearchTests
+
+    Private Shared Function Listing(ByVal title As String, ByVal category As String, ByVal price As Double, ByVal type As ListingTypeCodeType) As String
+        Dim it As New ItemType With {.Title = title, .ListingType = type, .ListingDuration = "Days_7", .Quantity = 1, .Currency = CurrencyCodeType.GBP}
+        it.PrimaryCategory = New CategoryType With {.CategoryID = category}
+        it.StartPrice = New AmountType With {.Value = price, .currencyID = CurrencyCodeType.GBP}
+        Return StandIn.AddListing("seller1", it)
+    End Function
+
+    <Fact>
+    Public Sub SearchFindsByWordsPriceAndCategoryPagesAndWatches()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-search-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
+        StandIn.Reset()
+        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
+        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
+        [Global].CurrentUserID = 1
+
+        Dim penny As String = Listing("Silver penny coin", "1001", 5, ListingTypeCodeType.Chinese)
+        Dim gold As String = Listing("Gold proof coin", "1001", 50, ListingTypeCodeType.FixedPriceItem)
+        Dim camera As String = Listing("Digital camera with lens", "2002", 30, ListingTypeCodeType.FixedPriceItem)
+        Listing("Mint coin set", "1001", 12, ListingTypeCodeType.Chinese)
+
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "buyer1"
+        Dim cgs As New cGetSearchResults
+        cgs.Context = ctx
+        cgs.m_entriesperpage = 2
+        cgs.ReturnAllResults = False
+        cgs.MaxPages = 1
+        Dim sType As cGetSearchResults.SearchType
+        sType.SearchSortOrder = SearchSortOrderCodeType.SortByCurrentBidAsc
+
+        ' Words: three coins on two pages of two, cheapest first.
+        Dim res As cGetSearchResults.ResultsType = cgs.GetSearchResults2("coin", sType, Now, False, 1)
+        Assert.Equal(3, res.TotalNumEntries)
+        Assert.Equal(2, res.NoResults)
+        Assert.Equal(penny, res.Items(0).Item.ItemID)
+        res = cgs.GetSearchResults2("coin", sType, Now, False, 2)
+        Assert.Equal(1, res.NoResults)
+        Assert.Equal(gold, res.Items(0).Item.ItemID)
+
+        ' Price range.
+        sType.PriceRange = True
+        sType.PriceFrom = 10
+        sType.PriceTo = 40
+        res = cgs.GetSearchResults2("", sType, Now, False, 1)
+        Assert.Equal(2, res.TotalNumEntries)
+        Assert.DoesNotContain(res.Items, Function(r) r.Item.ItemID = penny Or r.Item.ItemID = gold)
+
+        ' A top-level category takes in its subcategories.
+        sType.PriceRange = False
+        sType.Category = 2000
+        res = cgs.GetSearchResults2("", sType, Now, False, 1)
+        Assert.Equal(1, res.NoResults)
+        Assert.Equal(camera, res.Items(0).Item.ItemID)
+
+        ' Watching a found item, as the Watch column and the Add To Watch List button do.
+        cWatchList.AddItemToWatchList(camera)
+        Dim th As New cProThreads
+        th.context = ctx
+        th.t_ProcessWatchList(Nothing)
+        Assert.True(cWatchList.IsInWatchList(camera))
+        Dim buying As New eBay.Service.Call.GetMyeBayBuyingCall(ctx)
+        buying.GetMyeBayBuying()
+        Assert.Equal(camera, buying.WatchListReturn.ItemArray(0).ItemID)
+    End Sub
+
+End Class
