@@ -200,10 +200,10 @@ Partial Class frmCreateListing
     Private GalleryIndex As Integer
     Private mPaymentMethod As eBay.Service.Core.Soap.BuyerPaymentMethodCodeType()
     Private mShippingServiceOption As eBay.Service.Core.Soap.ShippingServiceOptionsType()
-    Private frmResizer As ControlResizer
-    Private temp1Resizer As cPanelResizer
-    Private temp2Resizer As cPanelResizer
-    Private temp3Resizer As cPanelResizer
+    Private frmResizer As New ControlResizer
+    Private temp1Resizer As New cPanelResizer
+    Private temp2Resizer As New cPanelResizer
+    Private temp3Resizer As New cPanelResizer
     Private EditingItem As Integer
     Private UpdatingCategory As Boolean
     Private TemplateImageRotated As Integer

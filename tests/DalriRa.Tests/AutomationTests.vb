@@ -5,13 +5,8 @@ Public Class AutomationTests
 
     <Fact>
     Public Sub RuleNamesAndRulesComeFromTheCurrentUsersRows()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-automation-" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
-        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
         ' The Automation table comes from modInitialize's upgrade steps, as at the program's start.
-        modInitialize.InitializeAPI()
-        GetType(modInitialize).GetMethod("CheckCreateDBEntries", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        NewDataFolder("automation")
 
         ' Saved as frmProAutomation's SetEntity and SaveAll do: the group's fields plus UserId and the type, new rule id 0.
         For Each r In {New With {.User = 1, .Name = "Keep five up"}, New With {.User = 2, .Name = "Other user"}, New With {.User = 1, .Name = "Weekly"}}

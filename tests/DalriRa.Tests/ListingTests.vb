@@ -4,17 +4,6 @@ Imports eBay.Service.Core.Soap
 ' Listing: the pictures a listing uploads to the site, and a listed item read back from the site.
 Public Class ListingTests
 
-    Private Shared Function NewDataFolder() As String
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-listing-" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
-        StandIn.Reset()
-        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
-        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
-        [Global].CurrentUserID = 1
-        Return dir
-    End Function
-
     Private Shared Function Seller() As ApiContext
         Dim ctx As New ApiContext
         ctx.ApiCredential.eBayAccount.UserName = "seller1"
@@ -23,7 +12,7 @@ Public Class ListingTests
 
     <Fact>
     Public Sub PicturesAreHostedByTheSiteAndAMissingFileFails()
-        Dim dir As String = NewDataFolder()
+        Dim dir As String = NewDataFolder("listing")
         Dim local As String = IO.Path.Combine(dir, "coin_resized.jpg")
         IO.File.WriteAllBytes(local, New Byte() {1, 2, 3, 4})
 
@@ -38,7 +27,7 @@ Public Class ListingTests
 
     <Fact>
     Public Sub ItemDetailsComeFromTheSiteAndAreKeptInListedItems()
-        NewDataFolder()
+        NewDataFolder("listing")
         Dim it As New ItemType With {.Title = "Silver penny coin", .SubTitle = "Dated 1902", .ListingType = ListingTypeCodeType.Chinese, .ListingDuration = "Days_7", .Quantity = 2, .Currency = CurrencyCodeType.GBP}
         it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
         it.StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.GBP}
@@ -65,10 +54,7 @@ Public Class ListingTests
 
     <Fact>
     Public Sub AListingWithTwoPicturesIsVerifiedAndListedWithTheirUrls()
-        Dim dir As String = NewDataFolder()
-        ' The upgrade steps (TemplateInfo, UploadFiles' columns) as at the program's start.
-        modInitialize.InitializeAPI()
-        GetType(modInitialize).GetMethod("CheckCreateDBEntries", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Dim dir As String = NewDataFolder("listing")
         Dim db As New cDatabase
         db.UpdateInit()
         db.UpdateAdd("TemplateId", 7)

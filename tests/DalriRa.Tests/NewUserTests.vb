@@ -3,10 +3,7 @@ Public Class NewUserTests
 
     <Fact>
     Public Sub LinkingAnAccountStoresItsTokenAndMakesItCurrent()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "NewUserTests" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        eBay.Service.Core.Sdk.StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
-        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(dir, "dalrira.mdb"))
+        NewDataFolder("newuser")
         Try
             Dim frm As New frmNewUser
             frm.Context = New eBay.Service.Core.Sdk.ApiContext

@@ -13,13 +13,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub SearchFindsByWordsPriceAndCategoryPagesAndWatches()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-search-" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
-        StandIn.Reset()
-        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
-        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
-        [Global].CurrentUserID = 1
+        Dim dir As String = NewDataFolder("search")
 
         Dim penny As String = Listing("Silver penny coin", "1001", 5, ListingTypeCodeType.Chinese)
         Dim gold As String = Listing("Gold proof coin", "1001", 50, ListingTypeCodeType.FixedPriceItem)

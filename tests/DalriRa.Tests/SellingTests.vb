@@ -6,14 +6,7 @@ Public Class SellingTests
 
     ' A fresh data folder: the site's state, the database made from the schema and upgraded by modInitialize's own steps.
     Private Shared Function NewSeller() As ApiContext
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-selling-" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
-        StandIn.Reset()
-        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
-        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
-        GetType(modInitialize).GetMethod("CheckCreateDBEntries", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
-        [Global].CurrentUserID = 1
+        NewDataFolder("selling")
         [Global].CurrentUserName = "seller1"
         Dim ctx As New ApiContext
         ctx.ApiCredential.eBayAccount.UserName = "seller1"

@@ -6,15 +6,7 @@ Public Class SoldTests
 
     <Fact>
     Public Sub ASaleFetchedIsMarkedPaidAndShippedOnTheSite()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-sold-" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
-        StandIn.Reset()
-        If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
-        [Global].cnn.Open([Global].ConnString & IO.Path.Combine(dir, "dalrira.mdb"))
-        modInitialize.InitializeAPI()
-        GetType(modInitialize).GetMethod("CheckCreateDBEntries", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
-        [Global].CurrentUserID = 1
+        NewDataFolder("sold")
 
         Dim ctx As New ApiContext
         ctx.ApiCredential.eBayAccount.UserName = "seller1"

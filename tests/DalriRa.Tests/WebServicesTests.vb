@@ -7,15 +7,6 @@ Imports System.Xml.Linq
 ' (stubs/WebServices, which serves back what it recorded); the licence server always refuses.
 Public Class WebServicesTests
 
-    ''' <summary>A fresh database of the program's own, as the installer put it in place.</summary>
-    Private Shared Function OpenNewDatabase() As String
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "WebServicesTests" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(dir, "dalrira.mdb"))
-        GetType(modInitialize).GetMethod("CheckCreateDBEntries", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
-        Return dir
-    End Function
-
     Private Shared Function Recorded(ByVal kind As String) As IEnumerable(Of XElement)
         Dim server As String = New Uri(Global.DalriRa.My.MySettings.Default.DalriRa_DalriRaWS_Service1).GetLeftPart(UriPartial.Authority)
         Return XElement.Load(server & "/records/" & kind & ".xml").Elements()
@@ -27,7 +18,7 @@ Public Class WebServicesTests
 
     <Fact>
     Public Sub AcceptingTheEULARegistersTheUserOnlineAndLocally()
-        OpenNewDatabase()
+        NewDataFolder("webservices")
         Try
             Dim user As String = "reg_" & Guid.NewGuid.ToString("N").Substring(0, 8)
             Dim frm As New frmRegister
@@ -54,7 +45,7 @@ Public Class WebServicesTests
 
     <Fact>
     Public Sub InitialSetupDownloadsTheTemplateCatalogueIntoTheDatabase()
-        OpenNewDatabase()
+        NewDataFolder("webservices")
         Try
             Dim frm As New frmInitialSetup
             Assert.True(Invoke(frm, "RetrieveCategories"))
@@ -94,9 +85,8 @@ Public Class WebServicesTests
 
     <Fact>
     Public Sub RequestingATrialIsRefusedAndTheFormStaysOpen()
-        Dim dir As String = OpenNewDatabase()
+        Dim dir As String = NewDataFolder("webservices")
         Try
-            eBay.Service.Core.Sdk.StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
             Dim linking As New frmNewUser
             linking.Context = New eBay.Service.Core.Sdk.ApiContext
             linking.SiteId = eBay.Service.Core.Soap.SiteCodeType.UK
