@@ -7,11 +7,6 @@ Public Class cOpenForm
 		m_oFormToOpen = oFormToOpen
 	End Sub
 	Public Sub subOpenForm()
-		' A form its caller has already closed (a progress window whose work ended before this
-		' thread ran) has nothing left to show.
-		Try
-			m_oFormToOpen.ShowDialog()
-		Catch ex As ObjectDisposedException
-		End Try
+		m_oFormToOpen.ShowDialog()
 	End Sub
 End Class

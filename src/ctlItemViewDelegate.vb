@@ -468,12 +468,12 @@ Public Class ctlItemViewDelegate
 
         If Mins \ 1440 > 0 Then
             retval &= Mins \ 1440 & "d "
-            Mins = Mins - (Mins \ 1440 * 1440)
+            Mins = Mins - ((Mins \ 1440) * 1440)
         End If
 
         If Mins \ 60 > 0 Then
             retval &= Mins \ 60 & "h "
-            Mins = Mins - (Mins \ 60 * 60)
+            Mins = Mins - ((Mins \ 60) * 60)
         End If
 
 

@@ -623,6 +623,7 @@ Public Class frmProSelling
         Dim oAdminControl As New frmAdminControl
         oAdminControl.Context = Me.Context
         oAdminControl.ShowDialog()
+        Me.InitializeUsersCombo()
 
     End Sub
 

@@ -8,6 +8,7 @@ Public Class frmProgress
     Private p_Title As String
     Private p_MainText As String
     Dim CurrentCircle As Integer = 0
+    Dim p_Closed As Boolean = False
 
     Public Sub New()
         InitializeComponent()
@@ -29,8 +30,10 @@ Public Class frmProgress
     End Property
 
     Public Sub CloseProgress()
-        ' Close this form
-        Me.Close()
+        ' Close this form. One that its thread has not shown yet is closed by its timer once shown,
+        ' as closing it now would leave that thread showing a disposed form.
+        p_Closed = True
+        If Me.IsHandleCreated Then Me.Close()
     End Sub
 
     Private Sub DrawCircle(ByVal Diameter As Integer, ByVal x As Integer, ByVal y As Integer, ByVal PenColor As System.Drawing.Color)
@@ -67,6 +70,7 @@ Public Class frmProgress
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim CircleYPos As Integer = 160
+        If p_Closed Then Timer1.Enabled = False : Me.Close() : Exit Sub
         ' Erases the previous circle by redrawing it in the form's back colour, so this colour
         ' must match BackColor.
         DrawCircle(CircleSize, (100 * CurrentCircle) + 50, CircleYPos, Color.SteelBlue)

@@ -112,13 +112,13 @@ Module mTimingFunctions
         ' 1563 gives "1d 2h 3m". A zero unit is left out, so 1440 gives "1d ".
         If Mins \ 1440 > 0 Then
             OutString &= Mins \ 1440 & "d "
-            Mins = Mins - (Mins \ 1440 * 1440)
+            Mins = Mins - ((Mins \ 1440) * 1440)
 
         End If
 
         If Mins \ 60 > 0 Then
             OutString &= Mins \ 60 & "h "
-            Mins = Mins - (Mins \ 60 * 60)
+            Mins = Mins - ((Mins \ 60) * 60)
 
         End If
 

@@ -51,6 +51,32 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub LaterStartLoadsTheStoredAccountChecksItsTokenAndMeasuresTheClock()
+        FirstStartDatabase()
+        Dim frm As New frmNewUser
+        frm.Context = New eBay.Service.Core.Sdk.ApiContext
+        frm.SiteId = eBay.Service.Core.Soap.SiteCodeType.US
+        frm.eBayUserName = "laterseller"
+        Assert.True(frm.LinkAccount())
+        Dim token As String = frm.Context.ApiCredential.eBayToken
+        frm.Dispose()
+        ' The sounds shipped beside the program, put in place as the first start's CreateAllDirectories does.
+        For Each wav As String In IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(cAlerts).Assembly.Location), "Sounds"), "*.wav")
+            IO.File.Copy(wav, [Global].SoundsDir & "\" & IO.Path.GetFileName(wav), True)
+        Next
+
+        ' A later start: a context with no user yet gets the stored account, whose live token
+        ' passes the expiry check, and the offset from the server's clock is measured.
+        [Global].OfficialTimeDiff = 99999
+        Dim ctx As New eBay.Service.Core.Sdk.ApiContext
+        Assert.True(modInitialize.InitializeDalriRa(ctx))
+        Assert.Equal(token, ctx.ApiCredential.eBayToken)
+        Assert.Equal("laterseller", ctx.ApiCredential.eBayAccount.UserName)
+        Assert.Equal(token, cDatabase.GetScalar("Select Token from Users"))
+        Assert.InRange([Global].OfficialTimeDiff, -5L, 5L)
+    End Sub
+
+    <Fact>
     Public Sub ErrorReportSendsTheDatabaseAndProgressLog()
         FirstStartDatabase()
         [Global].CurrentUserName = "reporter"

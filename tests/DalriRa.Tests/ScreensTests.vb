@@ -1,0 +1,159 @@
+Imports System.Windows.Forms
+Imports eBay.Service.Core.Sdk
+Imports eBay.Service.Core.Soap
+
+' Screens built on the grid and the chart: the Selling view's rows, a saved listing's description from the
+' editor, the Delete cell of Load Previous Item, and the stats chart.
+Public Class ScreensTests
+
+    ' A fresh data folder (TestData) with seller1 signed in.
+    Private Shared Function NewSeller() As ApiContext
+        NewDataFolder("screens")
+        [Global].CurrentUserName = "seller1"
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "seller1"
+        ctx.Site = SiteCodeType.US
+        cContext.Context = ctx
+        Return ctx
+    End Function
+
+    ' Answers the next message box the program shows, as the user would.
+    Private Shared Sub AnswerNextMessageBox(ByVal answer As DialogResult)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then
+                                       t.Stop()
+                                       f.DialogResult = answer
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ' Listed on the site and read back by cSellingStatus as the Selling view's Refresh does.
+    Private Shared Function ListAndFetch(ByVal ctx As ApiContext, ByVal title As String) As String
+        Dim it As New ItemType With {.Title = title, .ListingType = ListingTypeCodeType.Chinese, .ListingDuration = "Days_7", .Quantity = 1, .Currency = CurrencyCodeType.USD}
+        it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
+        it.StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.USD}
+        Dim id As String = StandIn.AddListing("seller1", it)
+        Dim ss As New cSellingStatus
+        ss.Context = ctx
+        ss.GetSelling(Nothing)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub TheSellingViewShowsAFetchedListingWithItsTimeLeft()
+        Dim ctx As ApiContext = NewSeller()
+        Dim id As String = ListAndFetch(ctx, "Silver penny coin")
+        Dim frm As New frmProAllSelling
+        frm.Show()
+        Application.DoEvents()
+        Try
+            Assert.Equal(1, frm.XPTable.RowCount)
+            Assert.Equal(id, frm.TableModel1(0, 2).Text)
+            Assert.Equal("-", frm.TableModel1(0, 5).Text)
+            Assert.Equal("6d 23h 59m", MinsToString(10079))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveItemKeepsTheDescriptionTypedInTheEditor()
+        Dim ctx As ApiContext = NewSeller()
+        Assert.True(New cTemplates().GetMostPopularTemplates(3))
+        [Global].LastTemplate.TemplateId = cTemplates.GetFirstTemplateId()
+        ' The listing preference the Preferences screen saves first (CurrPrefId 1).
+        Dim pref As New cDatabase
+        pref.UpdateInit()
+        pref.UpdateAdd("PreferenceName", "Default")
+        pref.UpdateAdd("UserID", [Global].CurrentUserID)
+        pref.UpdateAdd("MaxDispatch", 3)
+        pref.CreateWrite("Preferences", "")
+        Dim frm As New frmCreateListing
+        frm.Context = ctx
+        frm.Show()
+        Application.DoEvents()
+        Try
+            frm.TxtTitle.Text = "Gold sovereign 1911"
+            ' Choosing category 1001 sets the category box and loads its item conditions.
+            frm.txtCategory.Text = "1001"
+            GetType(frmCreateListing).GetMethod("loadItemConditionCombo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {1001})
+            ' One picture, as Choose Pictures leaves it.
+            Dim pic As String = IO.Path.Combine(IO.Path.GetDirectoryName(StandIn.StatePath), "coin_resized.jpg")
+            Dim img As New Drawing.Bitmap(64, 48)
+            img.Save(pic, Drawing.Imaging.ImageFormat.Jpeg)
+            [Global].SelectedPics = New cAddItem.MultiPicsType(23) {}
+            [Global].SelectedPics(0) = New cAddItem.MultiPicsType With {.Filename = pic, .LocalFilename = pic, .RemoteFilename = "", .PicImage = img}
+            Dim typed As String = "<p>A fine <b>gold</b> sovereign</p>"
+            frm.HtmlEditMP.Controls.OfType(Of SplitContainer)().First().Panel1.Controls.OfType(Of TextBox)().First().Text = typed
+            AnswerNextMessageBox(DialogResult.OK)
+            GetType(frmCreateListing).GetMethod("btnStoreItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnStoreItem, EventArgs.Empty})
+            Assert.Equal(typed, cDatabase.GetScalar("Select txtBody from tblSavedListings where txtItemTitle='Gold sovereign 1911'"))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheDeleteCellMarksTheSavedListingDeleted()
+        NewSeller()
+        ' A saved listing, as Save Item leaves it in tblSavedListings.
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("intUserID", [Global].CurrentUserID)
+        db.UpdateAdd("txtItemTitle", "Brass button")
+        db.UpdateAdd("txtSKU", "")
+        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
+        db.UpdateAdd("nvListingDuration", "Days_7")
+        db.UpdateAdd("decStartPrice", 2)
+        db.UpdateAdd("bDeleted", False)
+        db.CreateWrite("tblSavedListings", "")
+
+        Dim frm As New frmLoadPreviousItem
+        frm.Show()
+        Application.DoEvents()
+        Try
+            Assert.Equal(1, frm.XPTable.RowCount)
+            frm.XPTable.FocusedCell = New XPTable.Models.CellPos(0, 8)
+            AnswerNextMessageBox(DialogResult.Yes)
+            GetType(frmLoadPreviousItem).GetMethod("XPTable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.XPTable, EventArgs.Empty})
+            Assert.Equal(0, frm.XPTable.RowCount)
+            Assert.True(CBool(cDatabase.GetScalar("Select bDeleted from tblSavedListings where txtItemTitle='Brass button'")))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheStatsChartCountsVisitsToListingsStillSelling()
+        Dim ctx As ApiContext = NewSeller()
+        Dim id As String = ListAndFetch(ctx, "Copper farthing")
+        ' Two visits on a Monday, as cSplashTracker.DownloadStatsIntoDB stores them.
+        Dim db As New cDatabase
+        For i As Integer = 1 To 2
+            db.UpdateInit()
+            db.UpdateAdd("ID", i)
+            db.UpdateAdd("UserId", [Global].CurrentUserID)
+            db.UpdateAdd("ItemId", id)
+            db.UpdateAdd("ItemTitle", "Copper farthing")
+            db.UpdateAdd("LogTime", New Date(2024, 3, 4, 10, i, 0).ToString)
+            db.CreateWrite("SplashTrackerStats", "")
+        Next
+
+        Dim frm As New frmProStats
+        frm.Show()
+        Application.DoEvents()
+        Try
+            Dim bars As ZedGraph.CurveItem = frm.Zed1.GraphPane.CurveList(0)
+            Assert.Equal(2.0, bars.Points(DayOfWeek.Monday).Y)
+            Assert.Equal(0.0, bars.Points(DayOfWeek.Sunday).Y)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+End Class
