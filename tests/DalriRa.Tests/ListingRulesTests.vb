@@ -12,6 +12,14 @@ Public Class ListingRulesTests
     End Sub
 
     <Fact>
+    Public Sub SavedDaysBecomeTheSitesDurationAndAnythingElseUntilCancelled()
+        Assert.Equal("Days_7", [Global].getListingDurationFromDays("7"))
+        Assert.Equal("GTC", [Global].getListingDurationFromDays("0"))
+        Assert.Equal("GTC", [Global].getListingDurationFromDays("GTC"))
+        Assert.Equal("GTC", [Global].getListingDurationFromDays("week"))
+    End Sub
+
+    <Fact>
     Public Sub ListingTypeMapsOnlyAuctionAndFixedPrice()
         Assert.Equal("Auction", ListItem.ConvertListingTypeToExternal("Chinese"))
         Assert.Equal("FixedPriceItem", ListItem.ConvertListingTypeToInternal("Fixed Price"))
