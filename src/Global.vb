@@ -1512,13 +1512,13 @@ CountError:
 
     Private Function ProcessImage(ByVal imgnum As Integer, ByVal Rsize As Integer) As System.Drawing.Image
 
-        Dim slashpos As Integer = FileArray(imgnum).Filename.LastIndexOf("\")
+        Dim slashpos As Integer = FileArray(imgnum).Filename.LastIndexOf(IO.Path.DirectorySeparatorChar)
         Dim LastPart As String = FileArray(imgnum).Filename.Substring(slashpos + 1, FileArray(imgnum).Filename.Length - (slashpos + 1))
         Dim LocalPFolder As String
 
         Dim tempstring As String = FileArray(imgnum).Filename
-        tempstring = Mid(tempstring, 1, InStrRev(tempstring, "\") - 1)
-        tempstring = Mid(tempstring, InStrRev(tempstring, "\") + 1)
+        tempstring = Mid(tempstring, 1, InStrRev(tempstring, IO.Path.DirectorySeparatorChar) - 1)
+        tempstring = Mid(tempstring, InStrRev(tempstring, IO.Path.DirectorySeparatorChar) + 1)
 
         LocalPFolder = tempstring
 

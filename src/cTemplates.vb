@@ -548,9 +548,10 @@ Public Class cTemplates
         ' static cursor is what makes RecordCount hold the real row count.
         ReDim GetCategories(rs.RecordCount)
         Do While Not rs.EOF
-            GetCategories(i) = New DalriRa.DalriRaWS.CategoryType
-            GetCategories(i).CatId = rs.Fields(0).Value
-            GetCategories(i).CategoryName = rs.Fields(1).Value
+            Dim cat As New DalriRa.DalriRaWS.CategoryType
+            cat.CatId = rs.Fields(0).Value
+            cat.CategoryName = rs.Fields(1).Value
+            GetCategories.SetValue(cat, i)
             i = i + 1
             rs.MoveNext()
         Loop

@@ -123,10 +123,10 @@ Partial Public Class ctlShipping
             Dim x As New ComboListBox(frm.returnString, frm.returnCollection)
             ' Slot 1 holds the single custom location entry, so it is replaced rather than added
             ' to.
+            ' Guards the programmatic removal and reselect so this handler does not run again.
+            startingup = True
             sender.Items.RemoveAt(1)
             sender.Items.Insert(1, x)
-            ' Guards the programmatic reselect so this handler does not open the dialog again.
-            startingup = True
             sender.selectedIndex = 1
             startingup = False
         End If

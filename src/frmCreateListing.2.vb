@@ -617,7 +617,7 @@ Partial Public Class frmCreateListing
                 ' Column layout: 0 gallery checkbox, 1 picture, 2 local filename, 3 title, 4
                 ' description, 5 edit icon. XPTable_Click and the gallery code below read these
                 ' positions.
-                TableModel1.Item(i, 5).Image = Image.FromFile(Application.StartupPath & "\Images\Edit_24x24.png")
+                TableModel1.Item(i, 5).Image = Image.FromFile(Application.StartupPath & "/images/Edit_24x24.png")
 
                 If DescItems(i).GalleryImage Then
                     TableModel1.Item(i, 0).Checked = True

@@ -103,16 +103,16 @@ Public Class frmProFeedback
 
                     If Not .FeedbackReceived Is Nothing Then
                         If .FeedbackReceived.CommentType = eBay.Service.Core.Soap.CommentTypeCodeType.Positive Then
-                            ImagePath = Application.StartupPath & "\images\FeedbackPositive.png"
+                            ImagePath = Application.StartupPath & "/images/FeedbackPositive.png"
                             ' pur is the index of the row just added to TableModel2. It must only
                             ' advance for purchased rows, and only after the image is set, because
                             ' both tables are cleared at the start.
                             TableModel2(pur, 1).Image = New Bitmap(ImagePath)
                         ElseIf .FeedbackReceived.CommentType = eBay.Service.Core.Soap.CommentTypeCodeType.Negative Then
-                            ImagePath = Application.StartupPath & "\images\FeedbackNegative.png"
+                            ImagePath = Application.StartupPath & "/images/FeedbackNegative.png"
                             TableModel2(pur, 1).Image = New Bitmap(ImagePath)
                         ElseIf .FeedbackReceived.CommentType = eBay.Service.Core.Soap.CommentTypeCodeType.Neutral Then
-                            ImagePath = Application.StartupPath & "\images\FeedbackNeutral.png"
+                            ImagePath = Application.StartupPath & "/images/FeedbackNeutral.png"
                             TableModel2(pur, 1).Image = New Bitmap(ImagePath)
                         End If
                     End If
@@ -151,16 +151,16 @@ Public Class frmProFeedback
 
                     If Not .FeedbackReceived Is Nothing Then
                         If .FeedbackReceived.CommentType = eBay.Service.Core.Soap.CommentTypeCodeType.Positive Then
-                            ImagePath = Application.StartupPath & "\images\FeedbackPositive.png"
+                            ImagePath = Application.StartupPath & "/images/FeedbackPositive.png"
                             ' sol is the index of the row just added to TableModel1 and is kept
                             ' apart from pur, since the two kinds of transaction interleave in one
                             ' collection.
                             TableModel1(sol, 1).Image = New Bitmap(ImagePath)
                         ElseIf .FeedbackReceived.CommentType = eBay.Service.Core.Soap.CommentTypeCodeType.Negative Then
-                            ImagePath = Application.StartupPath & "\images\FeedbackNegative.png"
+                            ImagePath = Application.StartupPath & "/images/FeedbackNegative.png"
                             TableModel1(sol, 1).Image = New Bitmap(ImagePath)
                         ElseIf .FeedbackReceived.CommentType = eBay.Service.Core.Soap.CommentTypeCodeType.Neutral Then
-                            ImagePath = Application.StartupPath & "\images\FeedbackNeutral.png"
+                            ImagePath = Application.StartupPath & "/images/FeedbackNeutral.png"
                             TableModel1(sol, 1).Image = New Bitmap(ImagePath)
                         End If
                     End If

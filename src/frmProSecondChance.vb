@@ -100,17 +100,17 @@ Public Class frmProSecondChance
 
 
         If DisplayString(RS.Fields("CheckOutStatus").Value) = eBay.Service.Core.Soap.CheckoutStatusCodeType.CheckoutComplete.ToString Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconCheckoutBlue
+            IconPath = Application.StartupPath & "/images/" & [Global].IconCheckoutBlue
             Me.TableModel1(RowIndex, 9).Image = New Bitmap(IconPath)
             ' Tag is 1 only when the status is done. A buyer total request shows its own icon but
             ' keeps Tag 0.
             Me.TableModel1(RowIndex, 9).Tag = 1
         ElseIf DisplayString(RS.Fields("CheckoutStatus").Value) = eBay.Service.Core.Soap.CheckoutStatusCodeType.BuyerRequestsTotal.ToString Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconCheckoutReqTotal
+            IconPath = Application.StartupPath & "/images/" & [Global].IconCheckoutReqTotal
             Me.TableModel1(RowIndex, 9).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 9).Tag = 0
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconCheckoutGrey
+            IconPath = Application.StartupPath & "/images/" & [Global].IconCheckoutGrey
             Me.TableModel1(RowIndex, 9).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 9).Tag = 0
         End If
@@ -118,35 +118,35 @@ Public Class frmProSecondChance
         ' A specified paid time wins over any payment status, so an in-process payment shows the
         ' waiting icon only while unpaid.
         If RS.Fields("Winners.PaidTimeSpecified").Value Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconPaidBlue
+            IconPath = Application.StartupPath & "/images/" & [Global].IconPaidBlue
             Me.TableModel1(RowIndex, 10).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 10).Tag = 1
         ElseIf DisplayString(RS.Fields("PaymentStatus").Value) = "PayPalPaymentInProcess" Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconPaidWaiting
+            IconPath = Application.StartupPath & "/images/" & [Global].IconPaidWaiting
             Me.TableModel1(RowIndex, 10).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 10).Tag = 0
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconPaidGrey
+            IconPath = Application.StartupPath & "/images/" & [Global].IconPaidGrey
             Me.TableModel1(RowIndex, 10).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 10).Tag = 0
         End If
 
         If RS.Fields("Shipped").Value Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconShipBlue
+            IconPath = Application.StartupPath & "/images/" & [Global].IconShipBlue
             Me.TableModel1(RowIndex, 11).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 11).Tag = 1
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconShipGrey
+            IconPath = Application.StartupPath & "/images/" & [Global].IconShipGrey
             Me.TableModel1(RowIndex, 11).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 11).Tag = 0
         End If
 
         If RS.Fields("FeedbackLeft").Value Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconFdbkBlue
+            IconPath = Application.StartupPath & "/images/" & [Global].IconFdbkBlue
             Me.TableModel1(RowIndex, 12).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 12).Tag = 1
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconFdbkGrey
+            IconPath = Application.StartupPath & "/images/" & [Global].IconFdbkGrey
             Me.TableModel1(RowIndex, 12).Image = New Bitmap(IconPath)
             Me.TableModel1(RowIndex, 12).Tag = 0
 
@@ -154,31 +154,31 @@ Public Class frmProSecondChance
         'END OF SOLD TAB SECTION
 
         If RS.Fields("FeedbackReceived").Value Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconFdbkNtrBlue
+            IconPath = Application.StartupPath & "/images/" & [Global].IconFdbkNtrBlue
             TableModel1(RowIndex, 13).Image = New Bitmap(IconPath)
             TableModel1(RowIndex, 13).Tag = 1
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconFdbkNtrGrey
+            IconPath = Application.StartupPath & "/images/" & [Global].IconFdbkNtrGrey
             TableModel1(RowIndex, 13).Image = New Bitmap(IconPath)
             TableModel1(RowIndex, 13).Tag = 0
         End If
 
         If RS.Fields("Printed").Value Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconPrintedBlue
+            IconPath = Application.StartupPath & "/images/" & [Global].IconPrintedBlue
             TableModel1(RowIndex, 15).Image = New Bitmap(IconPath)
             TableModel1(RowIndex, 15).Tag = 1
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconPrintedGrey
+            IconPath = Application.StartupPath & "/images/" & [Global].IconPrintedGrey
             TableModel1(RowIndex, 15).Image = New Bitmap(IconPath)
             TableModel1(RowIndex, 15).Tag = 0
         End If
 
         If RS.Fields("Archived").Value Then
-            IconPath = Application.StartupPath & "\images\" & [Global].IconArchivedRed
+            IconPath = Application.StartupPath & "/images/" & [Global].IconArchivedRed
             TableModel1(RowIndex, 16).Image = New Bitmap(IconPath)
             TableModel1(RowIndex, 16).Tag = 1
         Else
-            IconPath = Application.StartupPath & "\images\" & [Global].IconArchived
+            IconPath = Application.StartupPath & "/images/" & [Global].IconArchived
             TableModel1(RowIndex, 16).Image = New Bitmap(IconPath)
             TableModel1(RowIndex, 16).Tag = 0
         End If

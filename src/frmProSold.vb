@@ -184,73 +184,73 @@ Public Class frmProSold
             ' together.
             Value = DisplayString(RS.Fields("CheckOutStatus").Value)
             If Value = CheckoutStatusCodeType.CheckoutComplete.ToString Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconCheckoutBlue
+                PrintedIconFile = Application.StartupPath & "/images/" & IconCheckoutBlue
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Tag = 1
             ElseIf DisplayString(RS.Fields("CheckoutStatus").Value) = CheckoutStatusCodeType.BuyerRequestsTotal.ToString Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconCheckoutReqTotal
+                PrintedIconFile = Application.StartupPath & "/images/" & IconCheckoutReqTotal
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Tag = 0
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconCheckoutGrey
+                PrintedIconFile = Application.StartupPath & "/images/" & IconCheckoutGrey
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Tag = 0
             End If
             If RS.Fields("Winners.PaidTimeSpecified").Value Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconPaidBlue
+                PrintedIconFile = Application.StartupPath & "/images/" & IconPaidBlue
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Tag = 1
             ElseIf DisplayString(RS.Fields("PaymentStatus").Value) = "PayPalPaymentInProcess" Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconPaidWaiting
+                PrintedIconFile = Application.StartupPath & "/images/" & IconPaidWaiting
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Tag = 0
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconPaidGrey
+                PrintedIconFile = Application.StartupPath & "/images/" & IconPaidGrey
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Tag = 0
             End If
             If RS.Fields("Shipped").Value Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconShipBlue
+                PrintedIconFile = Application.StartupPath & "/images/" & IconShipBlue
                 TableModel1.Item(row, ColDefs.cImgShipped).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgShipped).Tag = 1
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconShipGrey
+                PrintedIconFile = Application.StartupPath & "/images/" & IconShipGrey
                 TableModel1.Item(row, ColDefs.cImgShipped).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgShipped).Tag = 0
             End If
             If RS.Fields("FeedbackLeft").Value Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconFdbkBlue
+                PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkBlue
                 TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Tag = 1
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconFdbkGrey
+                PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkGrey
                 TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Tag = 0
             End If
             If RS.Fields("FeedbackReceived").Value Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconFdbkNtrBlue
+                PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkNtrBlue
                 TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Tag = 1
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconFdbkNtrGrey
+                PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkNtrGrey
                 TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Tag = 0
             End If
             If RS.Fields("Printed").Value Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconPrintedBlue
+                PrintedIconFile = Application.StartupPath & "/images/" & IconPrintedBlue
                 TableModel1.Item(row, ColDefs.cImgPrinted).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPrinted).Tag = 1
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconPrintedGrey
+                PrintedIconFile = Application.StartupPath & "/images/" & IconPrintedGrey
                 TableModel1.Item(row, ColDefs.cImgPrinted).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPrinted).Tag = 0
             End If
             If RS.Fields("Archived").Value Then
-                PrintedIconFile = Application.StartupPath & "\images\" & IconArchivedRed
+                PrintedIconFile = Application.StartupPath & "/images/" & IconArchivedRed
                 TableModel1.Item(row, ColDefs.cImgArchived).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgArchived).Tag = 1
             Else
-                PrintedIconFile = Application.StartupPath & "\images\" & IconArchived
+                PrintedIconFile = Application.StartupPath & "/images/" & IconArchived
                 TableModel1.Item(row, ColDefs.cImgArchived).Image = New System.Drawing.Bitmap(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgArchived).Tag = 0
             End If
@@ -311,12 +311,12 @@ Public Class frmProSold
             blnCheckoutStatus = Not CBool(TableModel1.Rows(CurrentPosition).Cells(Col).Tag)
             If blnCheckoutStatus Then
                 CheckoutStatus = CompleteStatusCodeType.Complete
-                IconFile = Application.StartupPath & "\images\" & IconCheckoutBlue
+                IconFile = Application.StartupPath & "/images/" & IconCheckoutBlue
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 1
             Else
                 CheckoutStatus = CompleteStatusCodeType.Incomplete
-                IconFile = Application.StartupPath & "\images\" & IconCheckoutGrey
+                IconFile = Application.StartupPath & "/images/" & IconCheckoutGrey
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 0
             End If
@@ -330,11 +330,11 @@ Public Class frmProSold
         If Col = ColDefs.cImgPaidStatus Then
             StatusType.Paid = Not CBool(TableModel1.Rows(CurrentPosition).Cells(Col).Tag)
             If StatusType.Paid Then
-                IconFile = Application.StartupPath & "\images\" & IconPaidBlue
+                IconFile = Application.StartupPath & "/images/" & IconPaidBlue
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 1
             Else
-                IconFile = Application.StartupPath & "\images\" & IconPaidGrey
+                IconFile = Application.StartupPath & "/images/" & IconPaidGrey
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 0
             End If
@@ -348,11 +348,11 @@ Public Class frmProSold
             StatusType.Paid = TableModel1.Rows(CurrentPosition).Cells(Col - 1).Tag
             StatusType.Shipped = Not CBool(TableModel1.Rows(CurrentPosition).Cells(Col).Tag)
             If StatusType.Shipped Then
-                IconFile = Application.StartupPath & "\images\" & IconShipBlue
+                IconFile = Application.StartupPath & "/images/" & IconShipBlue
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 1
             Else
-                IconFile = Application.StartupPath & "\images\" & IconShipGrey
+                IconFile = Application.StartupPath & "/images/" & IconShipGrey
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 0
             End If
@@ -366,11 +366,11 @@ Public Class frmProSold
         If Col = ColDefs.cImgPrinted Then
             blnChecked = Not CBool(TableModel1.Rows(CurrentPosition).Cells(Col).Tag)
             If blnChecked Then
-                IconFile = Application.StartupPath & "\images\" & IconPrintedBlue
+                IconFile = Application.StartupPath & "/images/" & IconPrintedBlue
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 1
             Else
-                IconFile = Application.StartupPath & "\images\" & IconPrintedGrey
+                IconFile = Application.StartupPath & "/images/" & IconPrintedGrey
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 0
             End If
@@ -382,11 +382,11 @@ Public Class frmProSold
         If Col = ColDefs.cImgArchived Then
             blnChecked = Not CBool(TableModel1.Rows(CurrentPosition).Cells(Col).Tag)
             If blnChecked Then
-                IconFile = Application.StartupPath & "\images\" & IconArchivedRed
+                IconFile = Application.StartupPath & "/images/" & IconArchivedRed
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 1
             Else
-                IconFile = Application.StartupPath & "\images\" & IconArchived
+                IconFile = Application.StartupPath & "/images/" & IconArchived
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 0
             End If
@@ -627,7 +627,7 @@ Public Class frmProSold
                     strSQL = "update Winners set Printed=true where UserID=" & CurrentUserID.ToString & " and " & _
                     "listingid='" & SqlText(TableModel1.Rows(t).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(t).Cells(15).Text) & "'"
                     cnn.Execute(strSQL, Null, CInt(-1))
-                    PrintedIconFile = Application.StartupPath & "\images\" & IconPrintedBlue
+                    PrintedIconFile = Application.StartupPath & "/images/" & IconPrintedBlue
                     TableModel1.Item(t, ColDefs.cImgPrinted).Image = New System.Drawing.Bitmap(PrintedIconFile)
                     TableModel1.Item(t, ColDefs.cImgPrinted).Tag = 1
                 End If

@@ -157,7 +157,7 @@ Module mTimingFunctions
 
         If Secs \ 3600 > 0 Then
             OutString &= Secs \ 3600 & "h "
-            Secs = Secs - (Secs \ 3600 * 60 * 60)
+            Secs = Secs - ((Secs \ 3600) * 60 * 60)
             ShowRemaining = True
 
         ElseIf ShowRemaining Then
@@ -168,7 +168,7 @@ Module mTimingFunctions
         'now the minutes
         If Secs \ 60 > 0 Then
             OutString &= Secs \ 60 & "m "
-            Secs = Secs - (Secs \ 60 * 60)
+            Secs = Secs - ((Secs \ 60) * 60)
             ShowRemaining = True
 
         ElseIf ShowRemaining Then

@@ -361,12 +361,12 @@ CREATE TABLE [Listings] (
     [ReturnsPolicyID] LONG,
     [PaymentInstructionsUsed] YESNO,
     [PaymentInstructionsID] LONG,
-    [BidCount] LONG,
-    [CurrentPrice] CURRENCY,
+    [BidCount] LONG DEFAULT 0,
+    [CurrentPrice] CURRENCY DEFAULT 0,
     [BestOfferEnabled] YESNO,
-    [WatchCount] LONG,
+    [WatchCount] LONG DEFAULT 0,
     [MaxWatchCount] LONG,
-    [MessageCount] LONG,
+    [MessageCount] LONG DEFAULT 0,
     [Ended] YESNO
 );
 

@@ -11,6 +11,17 @@ Module Installer
             cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path)
             cnn.Close()
         End If
+        ' The pictures the installer put in c:\DalriRa\images for the search grid, as blank placeholders.
+        If Dir("c:\DalriRa", vbDirectory) = "" Then MkDir("c:\DalriRa")
+        If Dir("c:\DalriRa\images", vbDirectory) = "" Then MkDir("c:\DalriRa\images")
+        For Each f As String In New String() {"watchnow.gif", "watchnowsel.gif", "bidnow.gif", "bin_15x54.gif", "blank_1x54.gif", "blank.jpg"}
+            If Dir("c:\DalriRa\images\" & f) = "" Then
+                Using b As New Drawing.Bitmap(16, 16)
+                    Drawing.Graphics.FromImage(b).Clear(Drawing.Color.White)
+                    b.Save("c:\DalriRa\images\" & f, If(f.EndsWith(".jpg"), Drawing.Imaging.ImageFormat.Jpeg, Drawing.Imaging.ImageFormat.Gif))
+                End Using
+            End If
+        Next
     End Sub
 
 End Module

@@ -107,4 +107,29 @@ Public Class ListingTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TemplateCategoriesListOnlyThoseHoldingTemplatesByName()
+        NewDataFolder("listing")
+        Dim db As New cDatabase
+        For Each c As String() In {New String() {"1", "Seasonal"}, New String() {"2", "Plain"}, New String() {"3", "Empty"}}
+            db.UpdateInit()
+            db.UpdateAdd("CatId", CInt(c(0)))
+            db.UpdateAdd("CategoryName", c(1))
+            db.CreateWrite("TemplateCategories", "")
+        Next
+        For Each t As Integer() In {New Integer() {11, 1}, New Integer() {21, 2}, New Integer() {22, 2}}
+            db.UpdateInit()
+            db.UpdateAdd("TemplateId", t(0))
+            db.UpdateAdd("CatId", t(1))
+            db.CreateWrite("Templates", "")
+        Next
+
+        ' As frmTemplateChooser fills its tree: one slot a category, and a last empty one.
+        Dim cats As DalriRaWS.CategoryType() = New cTemplates().GetCategories
+        Assert.Equal(3, cats.Length)
+        Assert.Equal({"Plain", "Seasonal"}, cats.Take(2).Select(Function(c) c.CategoryName))
+        Assert.Equal({2, 1}, cats.Take(2).Select(Function(c) CInt(c.CatId)))
+        Assert.Null(cats(2))
+    End Sub
+
 End Class

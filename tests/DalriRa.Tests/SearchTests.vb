@@ -65,4 +65,10 @@ Public Class SearchTests
         Assert.Equal(camera, buying.WatchListReturn.ItemArray(0).ItemID)
     End Sub
 
+    ' The tiles' countdown: each unit keeps only what is left after the larger ones.
+    <Fact>
+    Public Sub TimeLeftSplitsIntoDaysHoursMinutesAndSeconds()
+        Assert.Equal("1d 2h 3m 4s", mTimingFunctions.SecsToString(86400 + 2 * 3600 + 3 * 60 + 4))
+    End Sub
+
 End Class
