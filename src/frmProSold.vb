@@ -322,9 +322,12 @@ Public Class frmProSold
             End If
             ' The local Winners row is written before the marketplace call, so a failing call
             ' leaves the local change in place.
-            cnn.Execute("Update Winners set CheckoutStatus='" & CheckoutStatus.ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, CInt(-1))
+            cnn.Execute("Update Winners set CheckoutStatus='" & If(blnCheckoutStatus, CheckoutStatusCodeType.CheckoutComplete, CheckoutStatusCodeType.CheckoutIncomplete).ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, CInt(-1))
             rcs.Context = cContext.Context
             rcs.shipped(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, CheckoutStatus, PaymentMethod)
+            ' The sale keeps its paid and shipped marks.
+            StatusType.Paid = TableModel1.Rows(CurrentPosition).Cells(ColDefs.cImgPaidStatus).Tag
+            StatusType.Shipped = TableModel1.Rows(CurrentPosition).Cells(ColDefs.cImgShipped).Tag
         End If
 
         If Col = ColDefs.cImgPaidStatus Then
