@@ -43,8 +43,8 @@ Public Class ProcessFiles
         ' Reached only for an existing file. An empty or missing path returns "".
         Dim Trimmedfilename As String
         'get only filename from full path
-        Dim x As Integer = filename.LastIndexOf("\")
-        ' Keeps the text after the last backslash. With no backslash, LastIndexOf gives -1 and the
+        Dim x As Integer = filename.LastIndexOf(IO.Path.DirectorySeparatorChar)
+        ' Keeps the text after the last separator. With no separator, LastIndexOf gives -1 and the
         ' whole name is kept.
         Trimmedfilename = filename.Substring(x + 1, filename.Length - (x + 1))
 

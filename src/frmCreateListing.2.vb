@@ -74,9 +74,6 @@ Partial Public Class frmCreateListing
             ThreadForm.TitleText = "Sending Pictures"
             ThreadForm.TopMost = True
 
-            ' This second progress window stays up through the listing call. It is closed after
-            ' listItemAS or in the Catch below.
-            [Global].ShowThreadForm(ThreadForm)
         Catch ex As Exception
             MsgBox2.MsgBox3("frmAddTemplateItem btnAddItem.click1 : " & ex.Message, MsgBox2.MsgType.ProgramError)
             Exit Sub
@@ -100,6 +97,10 @@ Partial Public Class frmCreateListing
 
             'Now get the fee info again
             AddItem = fillItem(True, False)
+            ' This second progress window stays up through the listing call. It is shown once the
+            ' item is filled, as a progress dialog leaves the form's boxes disabled under Mono. It is
+            ' closed after listItemAS or in the Catch below.
+            [Global].ShowThreadForm(ThreadForm)
 
             AddItemOut = AddItem.listItemAS
             ThreadForm.CloseProgress()

@@ -285,6 +285,7 @@ Public Class frmTemplateEditor
         ' The hidden editor is drawn at a fixed 1024 by 2000 pixels with its toolbar off, so the
         ' toolbar is not part of the image.
         Dim b As New Bitmap(1024, Height, Imaging.PixelFormat.Format32bppArgb)
+        b.SetResolution(96, 96)
         HtmlEditor.ToolbarVisible = False
 
         HtmlEditor.Width = 1024

@@ -65,6 +65,8 @@ Namespace ADODB
                         sb.Append(word)
                         Continue While
                     End If
+                    ' Jet reads a keyword written straight after a number ("=1And"); SQLite needs a space.
+                    If Char.IsDigit(prev) AndAlso {"AND", "OR", "ORDER"}.Contains(word.ToUpperInvariant) Then sb.Append(" "c)
                     Select Case word.ToUpperInvariant
                         Case "TRUE" : sb.Append("-1")
                         Case "FALSE" : sb.Append("0")

@@ -132,4 +132,52 @@ Public Class ListingTests
         Assert.Null(cats(2))
     End Sub
 
+    <Fact>
+    Public Sub APictureChosenForTheListingIsPreparedInTheUploadFolderUnderItsOwnName()
+        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
+        Using b As New Drawing.Bitmap(64, 48)
+            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' As frmSelectPictures' OK prepares each chosen picture; the listing uploads that copy.
+        Dim prepared As String = New ProcessFiles().ProcessFileToEbay(f)
+        Assert.Equal("c:\DalriRa\UploadImages\coin_resized.jpg", prepared)
+        Assert.True(IO.File.Exists(prepared))
+    End Sub
+
+    <Fact>
+    Public Sub TemplateAdminDrawsTheNewTemplatesThumbnail()
+        NewDataFolder("listing")
+        Dim frm As New frmTemplateEditor
+        frm.Show()
+        Try
+            GetType(frmTemplateEditor).GetMethod("RenderNewImage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+            Assert.Equal(New Drawing.Size(400, 1172), frm.PictureBox1.Image.Size)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledItemsListTheUsersSavedListings()
+        NewDataFolder("listing")
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("intUserID", 1)
+        db.UpdateAdd("bDeleted", False)
+        db.UpdateAdd("txtItemTitle", "Gold sovereign")
+        db.UpdateAdd("nvListingType", "Chinese")
+        db.UpdateAdd("intQuantity", 1)
+        db.UpdateAdd("nvListingDuration", "Days_7")
+        db.UpdateAdd("decStartPrice", 0.99)
+        db.CreateWrite("tblSavedListings", "")
+        Dim frm As New frmProScheduleListings
+        frm.Show()
+        Try
+            Assert.Equal(1, frm.XPTable.RowCount)
+            Assert.Equal("Gold sovereign", frm.TableModel1(0, 3).Text)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
