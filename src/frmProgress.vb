@@ -30,10 +30,14 @@ Public Class frmProgress
     End Property
 
     Public Sub CloseProgress()
-        ' Close this form. One that its thread has not shown yet is closed by its timer once shown,
-        ' as closing it now would leave that thread showing a disposed form.
-        p_Closed = True
-        If Me.IsHandleCreated Then Me.Close()
+        ' Close this form on the thread that shows it. One that its thread has not shown yet is
+        ' closed by its timer once shown, as closing it now would leave that thread showing a
+        ' disposed form.
+        If Me.IsHandleCreated Then
+            Me.Invoke(New MethodInvoker(AddressOf Me.Close))
+        Else
+            p_Closed = True
+        End If
     End Sub
 
     Private Sub DrawCircle(ByVal Diameter As Integer, ByVal x As Integer, ByVal y As Integer, ByVal PenColor As System.Drawing.Color)

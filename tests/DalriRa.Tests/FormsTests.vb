@@ -67,4 +67,17 @@ Public Class FormsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AProgressWindowOnItsOwnThreadClosesWhenTheWorkEnds()
+        ' The work may end before the window's thread has shown it, or while it shows.
+        For Each wait As Integer In {0, 500}
+            Dim progress As New frmProgress
+            [Global].ShowThreadForm(progress)
+            Threading.Thread.Sleep(wait)
+            progress.CloseProgress()
+            Threading.Thread.Sleep(1000)
+            Assert.False(progress.Visible)
+        Next
+    End Sub
+
 End Class
