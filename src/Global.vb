@@ -1445,6 +1445,10 @@ Module [Global]
         Dim MyThread As New Thread(AddressOf NewForm.subOpenForm)
 
         MyThread.Start()
+        ' Returns once the form is up, so work that ends at once cannot close it before it shows.
+        Do While Not myform.IsHandleCreated AndAlso MyThread.IsAlive
+            Thread.Sleep(10)
+        Loop
 
     End Sub
 

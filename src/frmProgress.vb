@@ -8,7 +8,6 @@ Public Class frmProgress
     Private p_Title As String
     Private p_MainText As String
     Dim CurrentCircle As Integer = 0
-    Dim p_Closed As Boolean = False
 
     Public Sub New()
         InitializeComponent()
@@ -30,14 +29,8 @@ Public Class frmProgress
     End Property
 
     Public Sub CloseProgress()
-        ' Close this form on the thread that shows it. One that its thread has not shown yet is
-        ' closed by its timer once shown, as closing it now would leave that thread showing a
-        ' disposed form.
-        If Me.IsHandleCreated Then
-            Me.Invoke(New MethodInvoker(AddressOf Me.Close))
-        Else
-            p_Closed = True
-        End If
+        ' Close this form, on the thread that shows it.
+        If Me.IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub DrawCircle(ByVal Diameter As Integer, ByVal x As Integer, ByVal y As Integer, ByVal PenColor As System.Drawing.Color)
@@ -74,7 +67,6 @@ Public Class frmProgress
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim CircleYPos As Integer = 160
-        If p_Closed Then Timer1.Enabled = False : Me.Close() : Exit Sub
         ' Erases the previous circle by redrawing it in the form's back colour, so this colour
         ' must match BackColor.
         DrawCircle(CircleSize, (100 * CurrentCircle) + 50, CircleYPos, Color.SteelBlue)

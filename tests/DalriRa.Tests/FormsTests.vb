@@ -74,7 +74,9 @@ Public Class FormsTests
             Dim progress As New frmProgress
             [Global].ShowThreadForm(progress)
             Threading.Thread.Sleep(wait)
+            ' As frmProSold's "Mark as Dispatched" ends its work.
             progress.CloseProgress()
+            progress.Dispose()
             Threading.Thread.Sleep(1000)
             Assert.False(progress.Visible)
         Next
