@@ -43,6 +43,7 @@ Partial Class frmProSold
         Me.ColumnModel1 = New XPTable.Models.ColumnModel
         Me.TableModel1 = New XPTable.Models.TableModel
         Me.CtlProStatusSelling1 = New DalriRa.ctlProStatusSelling
+        Me.HeaderStrip1 = New System.Windows.Forms.Samples.HeaderStrip
         Me.tsl1 = New System.Windows.Forms.ToolStripLabel()
         Me.tsbRefresh = New System.Windows.Forms.ToolStripButton()
         Me.tscboPeriod = New System.Windows.Forms.ToolStripComboBox()
@@ -88,6 +89,10 @@ Partial Class frmProSold
         Me.SplitContainer2.Location = New System.Drawing.Point(0, 0)
         Me.SplitContainer2.Name = "SplitContainer2"
         Me.SplitContainer2.Orientation = System.Windows.Forms.Orientation.Horizontal
+        '
+        'SplitContainer2.Panel1
+        '
+        Me.SplitContainer2.Panel1.Controls.Add(Me.HeaderStrip1)
         '
         'SplitContainer2.Panel2
         '
@@ -254,6 +259,19 @@ Partial Class frmProSold
         Me.CtlProStatusSelling1.Size = New System.Drawing.Size(630, 155)
         Me.CtlProStatusSelling1.TabIndex = 1
         '
+        'HeaderStrip1
+        '
+        Me.HeaderStrip1.AutoSize = False
+        Me.HeaderStrip1.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.HeaderStrip1.ForeColor = System.Drawing.Color.White
+        Me.HeaderStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.HeaderStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsl1, Me.tscboPeriod, Me.tsbRefresh})
+        Me.HeaderStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.HeaderStrip1.Name = "HeaderStrip1"
+        Me.HeaderStrip1.Size = New System.Drawing.Size(630, 25)
+        Me.HeaderStrip1.TabIndex = 0
+        Me.HeaderStrip1.Text = "HeaderStrip1"
+        '
         'tsl1
         '
         Me.tsl1.Name = "tsl1"
@@ -308,6 +326,7 @@ Partial Class frmProSold
     End Sub
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents HeaderStrip1 As System.Windows.Forms.Samples.HeaderStrip
     Friend WithEvents tsl1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents XPTable As XPTable.Models.Table
