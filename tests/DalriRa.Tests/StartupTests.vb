@@ -15,11 +15,6 @@ Public Class StartupTests
         RunStartupStep("CheckCreateDBEntries")
     End Sub
 
-    ' The start-up steps are private to modInitialize.
-    Private Shared Sub RunStartupStep(ByVal name As String)
-        GetType(modInitialize).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
-    End Sub
-
     Private Shared Sub AddUser(ByVal userId As Integer, ByVal userName As String)
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = [Global].cnn
