@@ -11,7 +11,7 @@ Public Class cUploadImage
         Dim Rel As String
         ' Example: "C:\Pics\a.jpg" with user "bob" gives Rel "/bob/a.jpg", UploadFilename "a.jpg",
         ' RelPath "/bob", and eBayUserName "bob" again.
-        Rel = "/" & eBayUserName & "/" & Mid(ImageFilename, InStrRev(ImageFilename, "\") + 1)
+        Rel = "/" & eBayUserName & "/" & Mid(ImageFilename, InStrRev(ImageFilename, IO.Path.DirectorySeparatorChar) + 1)
 
         UploadFilename = Mid(Rel, InStrRev(Rel, "/") + 1)
 
@@ -74,7 +74,7 @@ Public Class cUploadImage
         cb.UpdateInit()
         cb.UpdateAdd("intUserId", [Global].CurrentUserID)
         cb.UpdateAdd("nvImageFilename", ImageFilename)
-        cb.UpdateAdd("nvImageName", Mid(ImageFilename, InStrRev(ImageFilename, "\") + 1))
+        cb.UpdateAdd("nvImageName", Mid(ImageFilename, InStrRev(ImageFilename, IO.Path.DirectorySeparatorChar) + 1))
         cb.UpdateAdd("nvRemoteFilename", UploadFilename)
 
         ' The row is keyed on user id and full local path. Single quotes are doubled so the path

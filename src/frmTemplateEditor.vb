@@ -102,16 +102,15 @@ Public Class frmTemplateEditor
         Filename = OpenFileDialog1.FileName
         If Not Filename = "" Then
             If IO.File.Exists(Filename) Then
-                ReadInFile(Filename)
-                My.Settings.InitialImagesDir = Mid(Filename, 1, InStrRev(Filename, "\") - 1)
+                My.Settings.InitialImagesDir = Mid(Filename, 1, InStrRev(Filename, IO.Path.DirectorySeparatorChar) - 1)
                 My.Settings.Save()
             End If
+            'open the image
+            'upload the image
+            cUploadImage.UploadImage(Filename, [Global].CurrentUserName)
+            ' The combo is reloaded so the new upload appears in the list.
+            loadUploadedFilesCombo()
         End If
-        'open the image
-        'upload the image
-        cUploadImage.UploadImage(Filename, [Global].CurrentUserName)
-        ' The combo is reloaded so the new upload appears in the list.
-        loadUploadedFilesCombo()
 
     End Sub
     Private Sub ExistingTemplateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsi.Click

@@ -66,21 +66,64 @@ Public Class WebServicesTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub AnUploadedPictureIsServedBackFromItsUrl()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".png")
-        Using bmp As New Bitmap(40, 30)
-            Graphics.FromImage(bmp).Clear(Color.OrangeRed)
-            bmp.Save(file, Imaging.ImageFormat.Png)
-        End Using
-        [Global].CurrentUserName = "pic_seller"
-        Dim remote As String = [Global].GetRemoteImageFilename()
-        Dim url As String = [Global].UploadImage(file, remote)
+    ' Answers the next modal window the program opens (its file dialog or message box) as the user would,
+    ' and hands back the message box's text (Mono draws it from msgbox_text; Nothing for a file dialog).
+    Private Shared Function AnswerNextDialog(ByVal answer As Action(Of Form)) As Func(Of String)
+        Dim text As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal Then
+                                       t.Stop()
+                                       Dim msg As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       If msg IsNot Nothing Then text = msg.GetValue(f)
+                                       answer(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return Function() text
+    End Function
 
-        Assert.Equal(remote, url)
-        Dim sent As New IO.MemoryStream
-        Drawing.Image.FromFile(file).Save(sent, Imaging.ImageFormat.Jpeg)
-        Assert.Equal(sent.ToArray(), New Net.WebClient().DownloadData(url))
+    <Fact>
+    Public Sub TemplateAdminUploadsAChosenPictureAndKeepsTheTemplateText()
+        NewDataFolder("webservices")
+        Try
+            [Global].CurrentUserName = "pic_seller"
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".jpg")
+            Using bmp As New Bitmap(40, 30)
+                Graphics.FromImage(bmp).Clear(Color.OrangeRed)
+                bmp.Save(file, Imaging.ImageFormat.Jpeg)
+            End Using
+            Dim frm As New frmTemplateEditor
+            frm.Show()
+            frm.html1.InnerHtml = "<p>{MP_TEXT}</p>"
+
+            ' Cancel in the file dialog: nothing is uploaded.
+            AnswerNextDialog(Sub(d) d.CancelButton.PerformClick())
+            frm.UploadImageToolStripMenuItem.PerformClick()
+            Assert.Equal(0, CInt(cDatabase.GetScalar("Select count(*) from UserImages")))
+
+            ' The picture typed into the file dialog and opened.
+            AnswerNextDialog(Sub(d)
+                                 d.ActiveControl.Text = file
+                                 d.AcceptButton.PerformClick()
+                             End Sub)
+            frm.UploadImageToolStripMenuItem.PerformClick()
+            Dim url As String = cDatabase.GetScalar("Select nvRemoteFilename from UserImages")
+            Assert.StartsWith("http://127.0.0.1:", url)
+            Assert.EndsWith("/pic_seller/" & IO.Path.GetFileName(file), url)
+            Assert.Equal(IO.Path.GetFileName(file), frm.cboUploadedFiles.Text)
+            Assert.Equal(url, frm.lblFilename.Text)
+            Assert.Equal("<p>{MP_TEXT}</p>", frm.html1.InnerHtml)
+            Using served As Image = Image.FromStream(New IO.MemoryStream(New Net.WebClient().DownloadData(url)))
+                Assert.Equal(New Size(40, 30), served.Size)
+            End Using
+            frm.Close()
+        Finally
+            [Global].cnn.Close()
+        End Try
     End Sub
 
     <Fact>
