@@ -45,10 +45,7 @@ Module Program
         For Each f As String In Directory.GetFiles(fromDir, "*", SearchOption.AllDirectories)
             Dim target As String = Path.Combine(toDir, f.Substring(fromDir.Length + 1))
             Directory.CreateDirectory(Path.GetDirectoryName(target))
-            If Not File.Exists(target) Then
-                File.Copy(f, target)
-                File.SetLastWriteTime(target, Now)
-            End If
+            If Not File.Exists(target) Then File.Copy(f, target)
         Next
     End Sub
 

@@ -44,7 +44,9 @@ Module Services
             Case "GetAllTemplates"
                 Dim since As Date
                 Dim hasDate As Boolean = Date.TryParseExact(c.Arg("LastUpdate"), "yy/MM/dd", CultureInfo.InvariantCulture, DateTimeStyles.None, since)
-                Return Templates(c, c.Arg("FullDetails") = "true").Where(Function(t) Not hasDate OrElse CDate(t.Element("CreationDate").Value) >= since).ToList()
+                ' Only templates dated after the day the program sends; none at all is no list.
+                Dim newer As List(Of XElement) = Templates(c, c.Arg("FullDetails") = "true").Where(Function(t) Not hasDate OrElse CDate(t.Element("CreationDate").Value).Date > since).ToList()
+                Return If(newer.Count = 0, Nothing, newer)
             Case "GetPopularTemplates"
                 Return Templates(c, False).OrderByDescending(Function(t) CInt(t.Element("Downloads").Value)).Take(CInt(c.Arg("NumToReturn"))).Concat({New XElement("TemplateType")})
             Case "GetTemplatesFromList"
@@ -146,14 +148,13 @@ Module Services
 
     ''' <summary>
     ''' The catalogue's templates as TemplateType rows. TemplateFilename is the HTML file's path under templates/,
-    ''' PicFilename the URL of its thumbnail (same name, .jpg) on this server, CreationDate the time the file was
-    ''' put into the data folder; TemplateString, the HTML itself, only with full details.
+    ''' PicFilename the URL of its thumbnail (same name, .jpg) on this server, CreationDate the day it was added
+    ''' to the catalogue; TemplateString, the HTML itself, only with full details.
     ''' </summary>
     Function Templates(ByVal c As SoapCall, ByVal fullDetails As Boolean) As IEnumerable(Of XElement)
         Return Catalogue.Elements("TemplateType").Select(Function(t)
             Dim html As String = DataPath("templates" & t.Element("TemplateFilename").Value)
             t.Element("TemplateFilename").AddAfterSelf(New XElement("PicFilename", c.BaseUrl & "templates" & Path.ChangeExtension(t.Element("TemplateFilename").Value, ".jpg")))
-            t.Element("Author").AddAfterSelf(New XElement("CreationDate", XmlDate(File.GetLastWriteTime(html))))
             t.Element("CatId").AddAfterSelf(New XElement("TemplateString", If(fullDetails, File.ReadAllText(html), "")))
             Return t
         End Function).ToList()

@@ -127,6 +127,25 @@ Public Class WebServicesTests
     End Sub
 
     <Fact>
+    Public Sub UpdateTemplatesDownloadsOnlyWhatIsNewSinceTheLastRun()
+        NewDataFolder("webservices")
+        Try
+            Dim frm As New frmProSelling
+            Dim said As Func(Of String) = AnswerNextDialog(Sub(d) d.AcceptButton.PerformClick())
+            frm.UpdateTemplatesToolStripMenuItem.PerformClick()
+            Assert.Equal("Download of Templates Completed", said())
+            Assert.Equal(3, CInt(cDatabase.GetScalar("Select count(*) from Templates")))
+
+            said = AnswerNextDialog(Sub(d) d.AcceptButton.PerformClick())
+            frm.UpdateTemplatesToolStripMenuItem.PerformClick()
+            Assert.Equal("No new templates to download", said())
+            frm.Dispose()
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RequestingATrialIsRefusedAndTheFormStaysOpen()
         Dim dir As String = NewDataFolder("webservices")
         Try
