@@ -88,25 +88,39 @@ Public Class GetItemDetails
     Public Function GetItemDetailsWriteDB(ByVal itemId As String) As GetItemType
         Me.itemid = itemId
         Dim info As GetItemType = GetItemInfo()
-        Dim DB As New cDatabase
-        DB.UpdateInit()
-        DB.UpdateAdd("ListingItemId", itemId)
-        DB.UpdateAdd("UserID", CurrentUserID)
-        DB.UpdateAdd("ItemTitle", info.Title)
-        DB.UpdateAdd("Subtitle", info.Subtitle)
-        DB.UpdateAdd("StartingPrice", info.StartPrice)
-        DB.UpdateAdd("ReservePrice", info.ReservePrice)
-        DB.UpdateAdd("BuyItNowPrice", info.BuyItNowPrice)
-        DB.UpdateAdd("DonateToCharity", info.Charity.DonateToCharity)
-        DB.UpdateAdd("DonateToCharityName", info.Charity.DonateToCharityName)
-        DB.UpdateAdd("DonateCharityPercentage", info.Charity.DonateCharityPercentage)
-        DB.UpdateAdd("Duration", info.Duration)
-        DB.UpdateAdd("PrivateListing", info.PrivateListing)
-        DB.UpdateAdd("Quantity", info.Quantity)
-        DB.UpdateAdd("ListingTime", info.StartTime)
-        DB.UpdateOrCreateWrite("ListedItems", "ListingItemId='" & Replace(itemId, "'", "''") & "'")
+        ' The columns' values in order; ListingItemId comes last, as the update's condition.
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = cnn
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, CurrentUserID)
+        AddParameter(cmd, ADODB.DataTypeEnum.adVarWChar, info.Title)
+        AddParameter(cmd, ADODB.DataTypeEnum.adVarWChar, info.Subtitle)
+        AddParameter(cmd, ADODB.DataTypeEnum.adDouble, info.StartPrice)
+        AddParameter(cmd, ADODB.DataTypeEnum.adDouble, info.ReservePrice)
+        AddParameter(cmd, ADODB.DataTypeEnum.adDouble, info.BuyItNowPrice)
+        AddParameter(cmd, ADODB.DataTypeEnum.adBoolean, info.Charity.DonateToCharity)
+        AddParameter(cmd, ADODB.DataTypeEnum.adVarWChar, info.Charity.DonateToCharityName)
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, info.Charity.DonateCharityPercentage)
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, info.Duration)
+        AddParameter(cmd, ADODB.DataTypeEnum.adBoolean, info.PrivateListing)
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, info.Quantity)
+        AddParameter(cmd, ADODB.DataTypeEnum.adDate, info.StartTime)
+        AddParameter(cmd, ADODB.DataTypeEnum.adVarWChar, itemId)
+        Dim RecordsAffected As Object = Nothing
+        cmd.CommandText = "Update ListedItems set [UserID]=?, [ItemTitle]=?, [Subtitle]=?, [StartingPrice]=?, [ReservePrice]=?, [BuyItNowPrice]=?, [DonateToCharity]=?, [DonateToCharityName]=?, [DonateCharityPercentage]=?, [Duration]=?, [PrivateListing]=?, [Quantity]=?, [ListingTime]=? where [ListingItemId]=?"
+        cmd.Execute(RecordsAffected)
+        If RecordsAffected = 0 Then
+            cmd.CommandText = "Insert into ListedItems ([UserID], [ItemTitle], [Subtitle], [StartingPrice], [ReservePrice], [BuyItNowPrice], [DonateToCharity], [DonateToCharityName], [DonateCharityPercentage], [Duration], [PrivateListing], [Quantity], [ListingTime], [ListingItemId]) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            cmd.Execute()
+        End If
         Return info
     End Function
+
+    ''' <summary>
+    ''' Appends the value for the next ? mark; a text's size is kept at least 1.
+    ''' </summary>
+    Private Shared Sub AddParameter(ByVal cmd As ADODB.Command, ByVal type As ADODB.DataTypeEnum, ByVal value As Object)
+        cmd.Parameters.Append(cmd.CreateParameter("", type, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(value)), value))
+    End Sub
 
     ''' <summary>
     ''' The title kept in ListedItems, or else the site's title through the shared context; "" when

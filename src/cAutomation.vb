@@ -15,15 +15,14 @@ Public Class cAutomation
     End Enum
 
     ''' <summary>
-    ''' Returns an open static recordset of the current user's rules. The caller owns it and must
-    ''' close it.
+    ''' Returns an open recordset of the current user's rules. The caller owns it and must close it.
     ''' </summary>
     Public Shared Function GetAutomation() As Recordset
-        Dim rs As New Recordset
-        rs.ActiveConnection = cnn
-        rs.CursorType = CursorTypeEnum.adOpenStatic
-        rs.Open("Select * from Automation where UserId=" & CurrentUserID.ToString & " order by incAutomationId")
-        Return rs
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = cnn
+        cmd.CommandText = "Select * from Automation where UserId=? order by incAutomationId"
+        cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, CurrentUserID))
+        Return cmd.Execute()
     End Function
 
     Public Shared Function GetAutomationTypeName(ByVal TypeId As Integer) As String
