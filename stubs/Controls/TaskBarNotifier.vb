@@ -7,9 +7,6 @@ Imports System.Windows.Forms
 Public Class TaskBarNotifier
     Inherits Form
 
-    Public Event TitleClick As EventHandler
-    Public Event ContentClick As EventHandler
-
     Private Enum Phase
         Hidden
         Appearing
@@ -180,10 +177,6 @@ Public Class TaskBarNotifier
         MyBase.OnMouseUp(e)
         If m_Over = "close" And CloseButtonClickEnabled Then
             HideNow()
-        ElseIf m_Over = "title" And TitleClickEnabled Then
-            RaiseEvent TitleClick(Me, EventArgs.Empty)
-        ElseIf m_Over = "text" And TextClickEnabled Then
-            RaiseEvent ContentClick(Me, EventArgs.Empty)
         End If
     End Sub
 

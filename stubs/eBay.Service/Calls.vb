@@ -150,7 +150,6 @@ Namespace eBay.Service.Call
         Inherits ApiCall
         Public Property UserID As String
         Public Property EndTimeFilter As TimeFilter
-        Public Property StartTimeFilter As TimeFilter
         Public Property Pagination As PaginationType
         Public Property IncludeWatchCount As Boolean
         Public Property ApiRequest As New GetSellerListRequestType
@@ -171,7 +170,6 @@ Namespace eBay.Service.Call
             Return Exec(Function(s)
                             Dim q As IEnumerable(Of StandInItem) = s.State.Items.Where(Function(x) String.Equals(x.Seller, seller, StringComparison.OrdinalIgnoreCase))
                             If EndTimeFilter IsNot Nothing Then q = q.Where(Function(x) x.Item.ListingDetails.EndTime >= EndTimeFilter.TimeFrom.ToUniversalTime AndAlso x.Item.ListingDetails.EndTime <= EndTimeFilter.TimeTo.ToUniversalTime)
-                            If StartTimeFilter IsNot Nothing Then q = q.Where(Function(x) x.Item.ListingDetails.StartTime >= StartTimeFilter.TimeFrom.ToUniversalTime AndAlso x.Item.ListingDetails.StartTime <= StartTimeFilter.TimeTo.ToUniversalTime)
                             Dim pr As PaginationResultType = Nothing
                             ItemList = New ItemTypeCollection
                             ItemList.AddRange(StandIn.Page(q.Select(Function(x) s.View(x)).ToList, Pagination, 200, pr))
@@ -956,8 +954,6 @@ Namespace eBay.Service.Call
     Public Class GetCategoriesCall
         Inherits ApiCall
         Public Property ViewAllNodes As Boolean
-        Public Property CategoryParent As StringCollection
-        Public Property LevelLimit As Integer
         Public Sub New(ByVal ApiContext As ApiContext)
             MyBase.New(ApiContext)
         End Sub
@@ -1077,7 +1073,6 @@ Namespace eBay.Service.Call
 
     Public Class GeteBayDetailsCall
         Inherits ApiCall
-        Public Property DetailName As DetailNameCodeTypeCollection
         Public Property ReturnPolicyDetails As ReturnPolicyDetailsType
         Public Property ShippingServiceDetails As ShippingServiceDetailsTypeCollection
         Public Property ShippingLocationDetails As ShippingLocationDetailsTypeCollection
