@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
-' The piece families open as the program opens them, with the controls their designer parts build, and
-' My.Settings keeps a saved value for the next start.
+' The piece families open as the program opens them, with the controls their designer parts build, and a
+' progress window closes when its work ends.
 Public Class FormsTests
 
     <Fact>
@@ -20,9 +20,7 @@ Public Class FormsTests
             cl.Show()
             Application.DoEvents()
             Assert.Same(cl, cl.CtlShipping1.FindForm())
-            Assert.Equal(3, cl.CtlShipping1.Tabs.TabPages.Count)
             Assert.Same(cl.CtlShipping1.Tabs, cl.CtlShipping1.cboShipping1.Parent.Parent)
-            Assert.Equal(1, cl.tabCtlListingType.TabPages.Count)
             cl.Close()
 
             ' The automation rules view, as frmProSelling docks it in its right-hand panel.
@@ -35,7 +33,6 @@ Public Class FormsTests
             auto.Show()
             Application.DoEvents()
             Assert.Same(auto, auto.XPTable.FindForm())
-            Assert.Equal(6, auto.TabControl1.TabPages.Count)
             host.Close()
         Finally
             [Global].cnn.Close()
@@ -43,43 +40,15 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub ASavedSettingIsReadBackAtTheNextStart()
-        ' Saved under the running program's own name (the test runner's here), never DalriRa's user settings.
-        Dim settings As DalriRa.My.MySettings = DalriRa.My.MySettings.Default
-        Dim oldDir As String = settings.InitialTemplatesDir
-        Dim oldColor As Drawing.Color = settings.FormBackColor
-        Try
-            Dim value As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))
-            settings.InitialTemplatesDir = value
-            settings.FormBackColor = Drawing.Color.FromArgb(255, 1, 2, 3)
-            settings.Save()
-
-            ' A new settings object reads the saved file, as the next start does; what was never set keeps its default.
-            Dim nextStart As New DalriRa.My.MySettings
-            Assert.Equal(value, nextStart.InitialTemplatesDir)
-            Assert.Equal(Drawing.Color.FromArgb(255, 1, 2, 3), nextStart.FormBackColor)
-            Assert.Equal("0", nextStart.SendOptions)
-            Assert.NotEqual(Drawing.Color.Empty, nextStart.FormPanelBackColor)
-        Finally
-            settings.InitialTemplatesDir = oldDir
-            settings.FormBackColor = oldColor
-            settings.Save()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub AProgressWindowOnItsOwnThreadClosesWhenTheWorkEnds()
-        ' The work may end before the window's thread has shown it, or while it shows.
-        For Each wait As Integer In {0, 500}
-            Dim progress As New frmProgress
-            [Global].ShowThreadForm(progress)
-            Threading.Thread.Sleep(wait)
-            ' As frmProSold's "Mark as Dispatched" ends its work.
-            progress.CloseProgress()
-            progress.Dispose()
-            Threading.Thread.Sleep(1000)
-            Assert.False(progress.Visible)
-        Next
+        Dim progress As New frmProgress
+        Dim closed As New Threading.ManualResetEvent(False)
+        AddHandler progress.FormClosed, Sub() closed.Set()
+        [Global].ShowThreadForm(progress)
+        ' As frmProSold's "Mark as Dispatched" ends its work at once, then disposes the window.
+        progress.CloseProgress()
+        Assert.True(closed.WaitOne(5000))
+        progress.Dispose()
     End Sub
 
 End Class

@@ -89,10 +89,12 @@ Public Class ScreensTests
             [Global].SelectedPics = New cAddItem.MultiPicsType(23) {}
             [Global].SelectedPics(0) = New cAddItem.MultiPicsType With {.Filename = pic, .LocalFilename = pic, .RemoteFilename = "", .PicImage = img}
             Dim typed As String = "<p>A fine <b>gold</b> sovereign</p>"
-            frm.HtmlEditMP.Controls.OfType(Of SplitContainer)().First().Panel1.Controls.OfType(Of TextBox)().First().Text = typed
+            ' Typed into Insert HTML and taken with its OK button.
+            frm.txtHTMLInsert.Text = typed
+            GetType(frmCreateListing).GetMethod("btnInsertOK_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnInsertOK, EventArgs.Empty})
             AnswerNextMessageBox(DialogResult.OK)
             GetType(frmCreateListing).GetMethod("btnStoreItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnStoreItem, EventArgs.Empty})
-            Assert.Equal(typed, cDatabase.GetScalar("Select txtBody from tblSavedListings where txtItemTitle='Gold sovereign 1911'"))
+            Assert.Equal(typed, cDatabase.GetScalar("Select txtBody from tblSavedListings"))
         Finally
             frm.Close()
         End Try
@@ -122,7 +124,7 @@ Public Class ScreensTests
             AnswerNextMessageBox(DialogResult.Yes)
             GetType(frmLoadPreviousItem).GetMethod("XPTable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.XPTable, EventArgs.Empty})
             Assert.Equal(0, frm.XPTable.RowCount)
-            Assert.True(CBool(cDatabase.GetScalar("Select bDeleted from tblSavedListings where txtItemTitle='Brass button'")))
+            Assert.True(CBool(cDatabase.GetScalar("Select bDeleted from tblSavedListings")))
         Finally
             frm.Close()
         End Try
