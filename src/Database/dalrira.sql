@@ -154,7 +154,7 @@ CREATE TABLE [Feedback] (
 
 CREATE TABLE [FeedbackText] (
     [FeedbackTextID] COUNTER,
-    [FeedbackType] LONG,
+    [FeedbackType] LONG DEFAULT 0,
     [FeedbackText] TEXT(80),
     [FeedbackBuySell] LONG
 );
@@ -167,7 +167,7 @@ CREATE TABLE [Items] (
     [EndTime] DATETIME,
     [BidCount] LONG,
     [AutoPay] YESNO,
-    [BuyItNowPrice] CURRENCY,
+    [BuyItNowPrice] CURRENCY DEFAULT 0,
     [Country] TEXT(255),
     [CurrencyId] LONG,
     [Duration] LONG,
@@ -175,7 +175,7 @@ CREATE TABLE [Items] (
     [PaymentMethods] TEXT(255),
     [Paypal] YESNO,
     [SearchTime] DATETIME,
-    [ShippingCost] CURRENCY,
+    [ShippingCost] CURRENCY DEFAULT 0,
     [ThumbURL] TEXT(255),
     [Selected] YESNO,
     [ListingType] TEXT(255),
