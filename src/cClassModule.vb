@@ -449,10 +449,12 @@ Public Class cLabels
         Dim Filename As String
         Dim col As New Collection
         ' Dir() called with no arguments continues the same search and returns "" when no files
-        ' are left. Replace removes ".xml" anywhere in a name, so "Shop.xml" gives "Shop".
+        ' are left. Replace removes ".xml" anywhere in a name, so "Shop.xml" gives "Shop". Where
+        ' "\" is no folder separator Dir gives the folder's name as part of the file's, so only the
+        ' text after the last "\" is kept.
         Filename = Dir(LabelsInvoicesDir & "\*.xml", vbNormal)
         Do While Filename <> ""
-            col.Add(Replace(Filename, ".xml", ""))
+            col.Add(Replace(Mid(Filename, InStrRev(Filename, "\") + 1), ".xml", ""))
             Filename = Dir()
         Loop
         Return col

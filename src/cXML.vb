@@ -61,8 +61,11 @@ Public Class cXML
                 Case XmlNodeType.Text
                     If (CurrentElement = ElementName) Then
                         ' The first text node after a start tag with this name wins. Text under
-                        ' any other element is ignored.
-                        Return tr.Value
+                        ' any other element is ignored. The file is let go before the value is
+                        ' returned, so a later save can write it.
+                        RetVal = tr.Value
+                        tr.Close()
+                        Return RetVal
                     End If
             End Select
         End While

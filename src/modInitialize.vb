@@ -348,10 +348,10 @@ Module modInitialize
     Private Sub CopyAllLabelsInvoices()
         Dim strFilename As String
         ' Dir returns an empty string when nothing matches, so an empty folder skips the loop.
-        strFilename = Dir(Application.StartupPath & "\LabelsInvoices\*.xml")
+        strFilename = Dir(Application.StartupPath & "/LabelsInvoices/*.xml")
         While strFilename <> ""
             If Not File.Exists([Global].LabelsInvoicesDir & "\" & strFilename) Then
-                File.Copy(Application.StartupPath & "\LabelsInvoices\" & strFilename, [Global].LabelsInvoicesDir & "\" & strFilename)
+                File.Copy(Application.StartupPath & "/LabelsInvoices/" & strFilename, [Global].LabelsInvoicesDir & "\" & strFilename)
             End If
             ' Dir() with no argument continues the search begun above. Calling Dir with a pattern
             ' inside this loop would restart it.

@@ -132,4 +132,12 @@ Public Class sfrmLabels
         ' Reloading the stored layout discards any unsaved edits.
         Bind()
     End Sub
+
+    Private Sub sfrmLabels_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.TextChanged
+        ' frmAdminControl sets Text to "Initialize" once the page is shown, as for sfrmStores.
+        If Me.Text = "Initialize" Then
+            Call Initialize()
+            Me.Text = ""
+        End If
+    End Sub
 End Class
