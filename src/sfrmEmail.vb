@@ -18,6 +18,8 @@ Public Class sfrmEmail
 
     Private Sub sfrmEmail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         c_FF.Init("Select * from ContactInfo")
+        ' The row is kept under ContactId 0, as User Details keeps it, so Save finds it again.
+        c_FF.AddAdditionalValue("ContactId", 0)
         c_FF.AddFields(Me)
         c_FF.EnableInput(False)
         c_FF.ReadFields()
