@@ -1,0 +1,110 @@
+Imports System.Windows.Forms
+Imports eBay.Service.Core.Sdk
+Imports eBay.Service.Core.Soap
+
+' Options pages (Labels, Email Setup) opened as frmAdminControl opens them, and Buying > Watch List.
+Public Class SettingsTests
+
+    ' The page that clicking its group, then its node, puts in the Options window.
+    Private Shared Function OpenPage(ByVal admin As frmAdminControl, ByVal page As String) As Form
+        Dim node As TreeNode = admin.tv1.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).First(Function(n) n.Text = page)
+        admin.tv1.SelectedNode = node.Parent
+        admin.tv1.SelectedNode = node
+        Application.DoEvents()
+        Return CType(admin.SplitContainer1.Panel2.Controls(0), Form)
+    End Function
+
+    <Fact>
+    Public Sub LabelLayoutsAreAddedListedUnderTheirOwnNamesChosenAndEdited()
+        ' The program runs in its data folder, where the layouts' Windows paths are file names.
+        Dim startedIn As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = NewDataFolder("labels")
+        ' The layout shipped beside the program, put in place as the first start's CopyAllLabelsInvoices does.
+        For Each xml As String In IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(cLabels).Assembly.Location), "LabelsInvoices"), "*.xml")
+            IO.File.Copy(xml, [Global].LabelsInvoicesDir & "\" & IO.Path.GetFileName(xml))
+        Next
+        Dim admin As New frmAdminControl
+        admin.Show()
+        Try
+            Dim page As sfrmLabels = OpenPage(admin, "Labels")
+            Assert.Contains("Avery L7165", page.cboLabelNames.Items.Cast(Of String))
+            page.btnAddNew.PerformClick()
+            page.cboLabelNames.Text = "Shop 3x7"
+            page.txtLabelsX.Text = "3"
+            page.txtLabelsY.Text = "7"
+            page.txtMarginTop.Text = "15"
+            page.btnSave.PerformClick()
+
+            page = OpenPage(admin, "Labels")
+            Assert.Contains("Shop 3x7", page.cboLabelNames.Items.Cast(Of String))
+            page.cboLabelNames.SelectedItem = "Shop 3x7"
+            Assert.Equal("7", page.txtLabelsY.Text)
+            ' Edit rewrites the layout that was just read.
+            page.btnEdit.PerformClick()
+            page.txtMarginTop.Text = "12"
+            page.btnSave.PerformClick()
+            Dim l As New cLabels
+            l.ReadLabelInfo("Shop 3x7")
+            Assert.Equal(12, l.p_topmargin)
+            Assert.Equal(3, l.p_numlabelsx)
+        Finally
+            admin.Close()
+            Environment.CurrentDirectory = startedIn
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EmailSetupSavedTwiceKeepsOneRowThatTheMailReads()
+        NewDataFolder("email")
+        Dim admin As New frmAdminControl
+        admin.Show()
+        Try
+            For Each server As String In {"mail.first.example", "127.0.0.1"}
+                Dim page As sfrmEmail = OpenPage(admin, "Email Setup")
+                page.btnEditSave.PerformClick()
+                page.txtSmtpServer.Text = server
+                page.txtEmail.Text = "shop@" & server
+                page.btnEditSave.PerformClick()
+            Next
+            Assert.Equal(1, CInt(cDatabase.GetScalar("Select Count(*) from ContactInfo")))
+            Assert.Equal("127.0.0.1", CType(OpenPage(admin, "Email Setup"), sfrmEmail).txtSmtpServer.Text)
+        Finally
+            admin.Close()
+        End Try
+        cSMTP.GetEmailSettings()
+        Assert.Equal("127.0.0.1", cSMTP.EmailSettings.SMTPServerName)
+        Dim st As New cSetText
+        Assert.Equal("From shop@127.0.0.1", st.ReplaceSetText("From {EMAIL}"))
+    End Sub
+
+    <Fact>
+    Public Sub TheWatchListShowsACardForAnAuctionAndABuyItNowItem()
+        NewDataFolder("watch")
+        Dim ids As New List(Of String)
+        For Each type As ListingTypeCodeType In {ListingTypeCodeType.Chinese, ListingTypeCodeType.FixedPriceItem}
+            Dim it As New ItemType With {.Title = "Coin " & type.ToString, .ListingType = type, .ListingDuration = "Days_7", .Quantity = 1, .Currency = CurrencyCodeType.GBP}
+            it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
+            it.StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.GBP}
+            ids.Add(StandIn.AddListing("seller1", it))
+            cWatchList.AddItemToWatchList(ids.Last)
+        Next
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "buyer1"
+        cContext.Context = ctx
+        Dim th As New cProThreads
+        th.context = ctx
+        th.t_ProcessWatchList(Nothing)
+        ' The buying poll stores the watched items, an auction without Buy It Now among them.
+        th.t_GetBuying(Nothing)
+
+        Dim frm As New frmWatch
+        frm.Show()
+        Try
+            Assert.Equal("2 Items in Watch List", frm.lblTotalInWatchList.Text)
+            Assert.Equal(ids.OrderBy(Function(s) s), frm.FlowPanel.Controls.Cast(Of ctlItemView).Select(Function(c) CStr(c.p_ItemId)).OrderBy(Function(s) s))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+End Class
