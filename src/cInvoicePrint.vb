@@ -397,8 +397,8 @@ Public Class cInvoicePrint
         '************************************************##########################################
         '**********************************************************************************
         row += Secondrow
-        For ShowField = 1 To 6
-            ' The messages are read at indexes 1 to 6.
+        For ShowField = 1 To InvoiceDetails.PersonalMessage.Count
+            ' The messages are read at indexes 1 to 6; an account without invoice settings has none.
             If InvoiceDetails.PersonalMessage(ShowField) <> "" Then
                 Buf = InvoiceDetails.PersonalMessage(ShowField)
                 fieldLength = e.Graphics.MeasureString(Buf, Fnt10).Width
@@ -406,7 +406,7 @@ Public Class cInvoicePrint
                 ' 777 and text 300 wide give x = 238.5.
                 e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, (MarginBounds - fieldLength) / 2, row)
             End If
-            ' The row advances even for an empty message, so all six slots always take space.
+            ' The row advances even for an empty message, so all six saved slots take space.
             row += Secondrow
         Next ShowField
 

@@ -230,6 +230,7 @@ Public Class frmProUnsold
         Dim t As New cProThreads
         t.context = cContext.Context
         t.t_GetSelling(Nothing)
+        t.t_CheckUnSoldItems(Nothing)
 
         Bind()
     End Sub

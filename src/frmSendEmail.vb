@@ -163,8 +163,9 @@ Public Class frmSendEmail
         ToolStripProgressBar1.Maximum = TotRecipients
         For Each tsst In RecipientCollection
             ItemId = tsst.ItemId
-            ' Item id and title are refreshed for each recipient before placeholders are replaced.
+            ' Item id, recipient and title are refreshed for each recipient before placeholders are replaced.
             MailContext.ItemId = ItemId
+            MailContext.Sender = tsst.EmailAddress
             ItemInfo = cItemInfo.GetItemInfo(ItemId)
             MailContext.ItemTitle = ItemInfo.iTitle
             msgFrom = ""
@@ -206,6 +207,7 @@ Public Class frmSendEmail
         ItemId = lstvar.SubItems(0).Text
         Email = lstvar.SubItems(1).Text
         MailContext.eMail = Email
+        MailContext.Sender = Email
         MailContext.ItemId = ItemId
         ItemInfo = cItemInfo.GetItemInfo(ItemId)
         MailContext.ItemTitle = ItemInfo.iTitle

@@ -154,7 +154,7 @@ CREATE TABLE [Feedback] (
 
 CREATE TABLE [FeedbackText] (
     [FeedbackTextID] COUNTER,
-    [FeedbackType] LONG,
+    [FeedbackType] LONG DEFAULT 0,
     [FeedbackText] TEXT(80),
     [FeedbackBuySell] LONG
 );

@@ -142,6 +142,10 @@ Namespace eBay.Service.Call
                          SoldListReturn.OrderTransactionArray.Add(New OrderTransactionType With {.Transaction = s.TransactionView(sale)})
                      Next
                      SoldListReturn.PaginationResult = pr
+                     ' The site leaves out a list that has no entries.
+                     If active.Count = 0 Then ActiveListReturn = Nothing
+                     If unsold.Count = 0 Then UnsoldListReturn = Nothing
+                     If sales.Count = 0 Then SoldListReturn = Nothing
                  End Sub)
         End Sub
     End Class
@@ -289,12 +293,13 @@ Namespace eBay.Service.Call
         Public Sub New(ByVal ApiContext As ApiContext)
             MyBase.New(ApiContext)
         End Sub
-        ''' <summary>Marks the sale paid and/or shipped (False leaves a mark as it was).</summary>
+        ''' <summary>Marks the sale paid or unpaid, and shipped (Shipped False leaves the mark as it was).</summary>
         Public Sub CompleteSale(ByVal ItemID As String, ByVal TransactionID As String, ByVal Paid As Boolean, ByVal Shipped As Boolean)
             Exec(Sub(s)
                      Dim sale As StandInSale = s.FindSale(ItemID, TransactionID)
                      Dim now As DateTime = DateTime.UtcNow
                      If Paid AndAlso Not sale.Paid Then sale.Paid = True : sale.PaidTime = now : sale.CheckoutComplete = True
+                     If Not Paid Then sale.Paid = False
                      If Shipped AndAlso Not sale.Shipped Then sale.Shipped = True : sale.ShippedTime = now
                      sale.Modified = now
                      s.Changed = True
