@@ -1,7 +1,7 @@
 Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
 
-' Selling: a listing sent through cAddItem, read back by cSellingStatus, sold, and completed with CompleteSale.
+' Selling: a listing sent through cAddItem, read back by cSellingStatus, then bought or ended unsold.
 Public Class SellingTests
 
     ' A fresh data folder: the site's state, the database made from the schema and upgraded by modInitialize's own steps.
@@ -53,62 +53,61 @@ Public Class SellingTests
         Dim ss As New cSellingStatus
         ss.Context = ctx
         ss.GetSelling(Nothing)
-        Assert.Equal("Silver penny 1902", cDatabase.GetScalar("Select Title from Listings where ListingId='" & out.ItemID & "'"))
+        Assert.Equal("Silver penny 1902", Scalar("Select Title from Listings where ListingId=?", out.ItemID))
     End Sub
 
-    ' A listing sold on the site: its id, with one purchase by buyer1 added to the site's state.
-    Private Shared Function SoldListing() As String
-        Dim it As New ItemType With {.Title = "Brass button", .ListingType = ListingTypeCodeType.FixedPriceItem, .ListingDuration = "Days_7", .Quantity = 2, .Currency = CurrencyCodeType.GBP}
-        it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
-        it.StartPrice = New AmountType With {.Value = 3, .currencyID = CurrencyCodeType.GBP}
-        Dim id As String = StandIn.AddListing("seller1", it)
-        StandIn.AddPurchase(id, "buyer1")
+    ' A value of the program's database, the values given as ? parameters.
+    Friend Shared Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = [Global].cnn
+        cmd.CommandText = sql
+        For Each v As Object In values
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 50, v))
+        Next
+        Dim rs As ADODB.Recordset = cmd.Execute()
+        Scalar = rs.Fields(0).Value
+        rs.Close()
+    End Function
+
+    ' The seller's single item, listed through the program and seen by a poll (the main window's timer) while live.
+    Private Shared Function ListedAndPolled(ByVal ctx As ApiContext) As String
+        Dim id As String = NewListing(ctx, "Brass button").listItemAS().ItemID
+        Call New cProThreads With {.context = ctx}.t_GetSellingStatus(Nothing)
+        Assert.Equal(1, New cSellingCalls().GetCurrentlySellingCount())
         Return id
     End Function
 
     <Fact>
-    Public Sub APurchaseComesBackAsASoldItemAwaitingPayment()
+    Public Sub ABoughtItemLeavesTheSellingViewForTheSoldView()
         Dim ctx As ApiContext = NewSeller()
-        Dim id As String = SoldListing()
-        Dim ss As New cSellingStatus
-        ss.Context = ctx
-        ss.GetSelling(Nothing)
+        Dim id As String = ListedAndPolled(ctx)
+        StandIn.AddPurchase(id, "buyer1")
 
+        ' The Selling view's Refresh: the site's active list is now empty, so the item is no longer for sale.
+        Call New cSellingStatus With {.Context = ctx}.GetSelling(Nothing)
+        Assert.Equal(0, New cSellingCalls().GetCurrentlySellingCount())
         Dim rs As ADODB.Recordset = New cSellingCalls().GetSoldAwaitingPayment()
         Assert.Equal(1, rs.RecordCount)
         Assert.Equal(id, rs.Fields("Listings.ListingID").Value)
         Assert.Equal("buyer1", rs.Fields("BuyerUserID").Value)
-        Assert.Equal(3.0, CDbl(rs.Fields("FinalPrice").Value))
+        Assert.Equal(4.5, CDbl(rs.Fields("FinalPrice").Value))
         rs.Close()
-        Assert.Equal(0, New cSellingCalls().GetSoldShippedCount())
     End Sub
 
     <Fact>
-    Public Sub CompleteSaleMarksTheSalePaidAndShipped()
+    Public Sub AnItemThatEndsUnsoldShowsAtTheUnsoldViewsRefresh()
         Dim ctx As ApiContext = NewSeller()
-        Dim id As String = SoldListing()
-        Dim ss As New cSellingStatus
-        ss.Context = ctx
-        ss.GetSelling(Nothing)
-        Dim trans As String = cDatabase.GetScalar("Select TransactionId from Winners where ListingId='" & id & "'")
+        Dim id As String = ListedAndPolled(ctx)
+        StandIn.SetEndTime(id, DateTime.UtcNow.AddMinutes(-1))
 
-        ' As frmProSold sends it: the item and transaction of the row, both flags set.
-        Dim cs As New CompleteSale
-        cs.Context = ctx
-        Dim st As CompleteSale.UpdateStatusType
-        st.Paid = True
-        st.Shipped = True
-        Assert.True(cs.CompleteSale(id, trans, st))
-        ss.GetSelling(Nothing)
-
-        Dim rs As ADODB.Recordset = New cSellingCalls().GetSoldShipped()
-        Assert.Equal(1, rs.RecordCount)
-        Assert.True(CBool(rs.Fields("Winners.PaidTimeSpecified").Value))
-        Assert.Equal("CheckoutComplete", rs.Fields("CheckoutStatus").Value)
-        rs.Close()
-        Assert.Equal(0, New cSellingCalls().GetSoldAwaitingPaymentCount())
-        ' An unknown transaction is refused and reported as False.
-        Assert.False(cs.CompleteSale(id, "999", st))
+        ' Before the next poll, the seller opens the Unsold view ("Last 30 Days") and clicks Refresh.
+        Using frm As New frmProUnsold
+            frm.Show()
+            Assert.Equal(0, frm.TableModel1.Rows.Count)
+            GetType(frmProUnsold).GetMethod("tsbRefresh_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+            Assert.Equal(1, frm.TableModel1.Rows.Count)
+            Assert.Equal("Brass button", frm.TableModel1(0, 3).Text)
+        End Using
     End Sub
 
     <Fact>

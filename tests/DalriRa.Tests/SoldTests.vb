@@ -1,13 +1,16 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Windows.Forms
 Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
 
-' The Sold view: a buyer's purchase fetched into Winners, then marked paid and shipped through CompleteSale.
+' The Sold view: a buyer's purchase fetched into Winners, marked paid and shipped through CompleteSale, its invoice,
+' the e-mail to its buyer and the feedback comments saved after it.
 Public Class SoldTests
 
-    <Fact>
-    Public Sub ASaleFetchedIsMarkedPaidAndShippedOnTheSite()
+    ' A sale on the site fetched by the Sold view's refresh: its item and transaction ids.
+    Private Shared Function SaleFetched() As String()
         NewDataFolder("sold")
-
         Dim ctx As New ApiContext
         ctx.ApiCredential.eBayAccount.UserName = "seller1"
         cContext.Context = ctx
@@ -16,27 +19,92 @@ Public Class SoldTests
         it.StartPrice = New AmountType With {.Value = 25, .currencyID = CurrencyCodeType.GBP}
         Dim id As String = StandIn.AddListing("seller1", it)
         Dim txn As String = StandIn.AddPurchase(id, "buyer1")
+        Call New cSellingStatus With {.Context = ctx}.GetSelling(Nothing)
+        Return {id, txn}
+    End Function
 
-        ' The Sold view's refresh fetches the sale into Winners, unshipped.
-        Dim selling As New cSellingStatus With {.Context = ctx}
-        selling.GetSelling(Nothing)
-        Dim sql As String = "Select Shipped from Winners where ListingId='" & id & "' and TransactionId='" & txn & "'"
-        Assert.False(CBool(cDatabase.GetScalar(sql)))
+    Private Shared Function SiteSale() As TransactionType
+        Return New eBay.Service.Call.GetSellerTransactionsCall(cContext.Context).GetSellerTransactions(Now.AddDays(-1), Now.AddDays(1))(0)
+    End Function
+
+    <Fact>
+    Public Sub ASaleIsMarkedPaidAndShippedThenUnpaidOnTheSite()
+        Dim sale As String() = SaleFetched()
+        Const Shipped As String = "Select Shipped from Winners where ListingId=? and TransactionId=?"
+        Assert.False(CBool(SellingTests.Scalar(Shipped, sale(0), sale(1))))
 
         ' As frmProSold sends it when the sale is marked dispatched: paid and shipped.
         Dim cs As New CompleteSale With {.Context = cContext.Context}
         Dim status As CompleteSale.UpdateStatusType
         status.Paid = True
         status.Shipped = True
-        Assert.True(cs.CompleteSale(id, txn, status))
-        Dim t As TransactionType = New eBay.Service.Call.GetSellerTransactionsCall(ctx).GetSellerTransactions(Now.AddDays(-1), Now.AddDays(1))(0)
-        Assert.True(t.PaidTimeSpecified)
-        Assert.True(t.ShippedTimeSpecified)
-        selling.GetSelling(Nothing)
-        Assert.True(CBool(cDatabase.GetScalar(sql)))
+        Assert.True(cs.CompleteSale(sale(0), sale(1), status))
+        Assert.True(SiteSale().PaidTimeSpecified)
+        Assert.True(SiteSale().ShippedTimeSpecified)
+        Call New cSellingStatus With {.Context = cContext.Context}.GetSelling(Nothing)
+        Assert.True(CBool(SellingTests.Scalar(Shipped, sale(0), sale(1))))
+
+        ' The Paid icon clicked again: the site marks the sale unpaid and keeps it shipped.
+        status.Paid = False
+        Assert.True(cs.CompleteSale(sale(0), sale(1), status))
+        Assert.False(SiteSale().PaidTimeSpecified)
+        Assert.Equal(PaidStatusCodeType.NotPaid, SiteSale().BuyerPaidStatus)
+        Assert.True(SiteSale().ShippedTimeSpecified)
 
         ' A sale the site does not know fails without throwing.
-        Assert.False(cs.CompleteSale(id, "999", status))
+        Assert.False(cs.CompleteSale(sale(0), "999", status))
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoicePrintsForAnAccountWithoutInvoiceSettings()
+        Dim sale As String() = SaleFetched()
+        Assert.Equal(0, CInt(cDatabase.GetScalar("Select count(*) from Invoices")))
+        ' The page as the printer hands it to the invoice's PrintPage handler.
+        Using page As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(page)
+            Dim e As New PrintPageEventArgs(g, New Rectangle(20, 0, 780, 1100), New Rectangle(0, 0, 850, 1100), Nothing)
+            ' Its constructor asks the printer for the paper size, and no printer is installed here: the invoice is
+            ' made without it and given the fields that the constructor sets.
+            Dim invoice As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(cInvoicePrint))
+            For Each f As KeyValuePair(Of String, Object) In New Dictionary(Of String, Object) From {{"c_invoices", New cInvoices}, {"PrintStrings", New Collection}, {"m_itemid", sale(0)}, {"m_transactionid", sale(1)}}
+                GetType(cInvoicePrint).GetField(f.Key, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(invoice, f.Value)
+            Next
+            GetType(cInvoicePrint).GetMethod("pdoc_PrintInvoice", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(invoice, {Nothing, e})
+            Assert.False(e.HasMorePages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmailToTheBuyerFillsInTheRecipient()
+        Dim sale As String() = SaleFetched()
+        Using frm As New frmSendEmail
+            frm.AddRecipient("buyer1@example.invalid", sale(0), False)
+            frm.rtbMessage.Text = "Dear {TO}, thank you for buying {ITEMTITLE}."
+            frm.Show()
+            Assert.Equal("Dear buyer1@example.invalid, thank you for buying Victorian crown coin.", frm.rtbPreview.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASavedSellingCommentIsOfferedForPositiveFeedback()
+        NewDataFolder("feedback")
+        Using frm As New frmProFeedback
+            frm.TabControl1.SelectedTab = frm.tabSelling
+            Dim run As Func(Of String, Object(), Object) = Function(name, args) GetType(frmProFeedback).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, args)
+            ' Leave Feedback saves the comment; its question is answered Yes (specific to selling).
+            Dim answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms
+                                            If TypeOf f Is frmDialog Then answer.Stop() : CType(f, frmDialog).btnYes.PerformClick() : Exit For
+                                        Next
+                                    End Sub
+            answer.Start()
+            run("SaveFeedbackText", {"Quick payment, thank you"})
+            run("FillFeedbackCombo", Nothing)
+            Assert.Contains("Quick payment, thank you", frm.cmbComment.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+            ' Random (Positive) reads it after opening its list.
+            run("GetNextFeedback", Nothing)
+            Assert.Equal("Quick payment, thank you", run("GetNextFeedback", Nothing))
+        End Using
     End Sub
 
 End Class
