@@ -209,7 +209,7 @@ Public Class LoadResizedImages
         Dim destHeight As Short = CShort(originalHeight * ratio)
 
         Dim bmPhoto As New Bitmap(CInt(destWidth), CInt(destHeight), PixelFormat.Format24bppRgb)
-        bmPhoto.SetResolution(imgPhoto.HorizontalResolution, imgPhoto.VerticalResolution)
+        If imgPhoto.HorizontalResolution > 0 Then bmPhoto.SetResolution(imgPhoto.HorizontalResolution, imgPhoto.VerticalResolution)
 
         Dim grPhoto As Graphics = Graphics.FromImage(bmPhoto)
         grPhoto.InterpolationMode = InterpolationMode.HighQualityBicubic

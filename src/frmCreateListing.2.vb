@@ -160,11 +160,11 @@ Partial Public Class frmCreateListing
                         End If
                     Next
                 ElseIf [Global].TemplateItem = cTemplates.TemplateListingType.MultiplePics Then
-                    For i = 0 To [Global].SelectedPics.GetUpperBound(0)
-                        If Not [Global].SelectedPics(i).RemoteFilename Is Nothing Then
-                            If [Global].SelectedPics(i).RemoteFilename <> "" Then
+                    For i = 0 To AddItemOut.Pictures.GetUpperBound(0)
+                        If Not AddItemOut.Pictures(i) Is Nothing Then
+                            If AddItemOut.Pictures(i) <> "" Then
                                 ReDim Preserve itemids(i)
-                                itemids(i) = [Global].SelectedPics(i).RemoteFilename
+                                itemids(i) = AddItemOut.Pictures(i)
                             End If
                         End If
                     Next
@@ -343,6 +343,7 @@ Partial Public Class frmCreateListing
                     CategoryID1 = CategoryID
                     Category1 = Category
                     txtCategory.Text = CategoryID.ToString
+                    loadItemConditionCombo(CategoryID)
                     AddToCategories(CategoryID, Category)
                     RedoCategories()
                 End If

@@ -30,7 +30,7 @@ Partial Public Class frmCreateListing
             Dim CatId As Long
             Dim bSpecifics As Boolean
             Dim sDuration As String
-            Dim colShipToLocations As eBay.Service.Core.Soap.StringCollection
+            Dim colShipToLocations As eBay.Service.Core.Soap.ShipToLocationsTypeCollection
             Dim shipping As eBay.Service.Core.Soap.ShippingDetailsType
 
             For PrefId = 0 To cmbPreferenceName.Items.Count - 1

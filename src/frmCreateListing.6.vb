@@ -42,6 +42,7 @@ Partial Public Class frmCreateListing
         Category1 = CategoryName
         ' txtCategory is what fillItem sends as the primary category id.
         txtCategory.Text = CategoryID1.ToString
+        loadItemConditionCombo(CatId)
         AddToCategories(CategoryID1, Category1)
         RedoCategories()
     End Sub

@@ -896,8 +896,21 @@ Namespace eBay.Service.Core.Soap
         Inherits SdkCollection(Of SearchResultItemType)
     End Class
 
+    ''' <summary>An item's ship-to locations where Load Previous Item reads a saved listing back: taken from the item's StringCollection and handed on as one.</summary>
     Public Class ShipToLocationsTypeCollection
         Inherits SdkCollection(Of String)
+        Public Shared Widening Operator CType(ByVal col As StringCollection) As ShipToLocationsTypeCollection
+            If col Is Nothing Then Return Nothing
+            Dim locations As New ShipToLocationsTypeCollection
+            locations.AddRange(col)
+            Return locations
+        End Operator
+        Public Shared Widening Operator CType(ByVal locations As ShipToLocationsTypeCollection) As StringCollection
+            If locations Is Nothing Then Return Nothing
+            Dim col As New StringCollection
+            col.AddRange(locations)
+            Return col
+        End Operator
     End Class
 
     Public Class ShippingCostPaidByDetailsTypeCollection

@@ -1,4 +1,4 @@
-' The listing rules that the listing screens and the saved items rest on.
+' The listing rules that the listing screens, their pictures and the saved items rest on.
 Public Class ListingRulesTests
 
     <Fact>
@@ -25,6 +25,23 @@ Public Class ListingRulesTests
         Assert.Equal("FixedPriceItem", ListItem.ConvertListingTypeToInternal("Fixed Price"))
         Assert.Equal("", ListItem.ConvertListingTypeToExternal("Dutch"))
         Assert.Equal("", ListItem.ConvertListingTypeToInternal("Store"))
+    End Sub
+
+    <Fact>
+    Public Sub APictureWithoutAResolutionGetsItsThumbnail()
+        ' Mono writes this JPEG with no dots-per-inch value, as many tools do, and reads its resolution as 0.
+        Dim f As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-nodpi-" & Guid.NewGuid.ToString("N") & ".jpg")
+        Using b As New Drawing.Bitmap(400, 300)
+            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' As Choose Pictures lists a folder of one picture and asks for its thumbnail.
+        [Global].FileArray = New [Global].OriginalType(1) {}
+        [Global].FileArray(0).Filename = f
+        [Global].FileCount = 1
+        [Global].Newpicarray = New Drawing.Image(1) {}
+        Dim thumb As Drawing.Image = [Global].PicArray(0)
+        Assert.Equal(1, [Global].FileCount)
+        Assert.Equal(New Drawing.Size(96, 72), thumb.Size)
     End Sub
 
     <Fact>

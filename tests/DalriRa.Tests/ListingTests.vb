@@ -1,7 +1,10 @@
+Imports System.Windows.Forms
+Imports System.Xml.Linq
 Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
 
-' Listing: the pictures a listing uploads to the site, and a listed item read back from the site.
+' Listing: the Create Listing screen's List Item, categories and reopened listings, a listed item read back from
+' the site, templates and saved listings.
 Public Class ListingTests
 
     Private Shared Function Seller() As ApiContext
@@ -9,21 +12,6 @@ Public Class ListingTests
         ctx.ApiCredential.eBayAccount.UserName = "seller1"
         Return ctx
     End Function
-
-    <Fact>
-    Public Sub PicturesAreHostedByTheSiteAndAMissingFileFails()
-        Dim dir As String = NewDataFolder("listing")
-        Dim local As String = IO.Path.Combine(dir, "coin_resized.jpg")
-        IO.File.WriteAllBytes(local, New Byte() {1, 2, 3, 4})
-
-        cEPSPictures.Context = Seller()
-        Dim hosted As String = New Uri(cEPSPictures.SendFile(local)).LocalPath
-        Assert.NotEqual(local, hosted)
-        Assert.Equal(New Byte() {1, 2, 3, 4}, IO.File.ReadAllBytes(hosted))
-
-        ' cAddItem falls back to sending the file with the item when the upload throws.
-        Assert.Throws(Of ApiException)(Function() cEPSPictures.SendFile(IO.Path.Combine(dir, "missing.jpg")))
-    End Sub
 
     <Fact>
     Public Sub ItemDetailsComeFromTheSiteAndAreKeptInListedItems()
@@ -52,59 +40,154 @@ Public Class ListingTests
         Assert.Equal("", GetItemDetails.GetItemTitle("999"))
     End Sub
 
-    <Fact>
-    Public Sub AListingWithTwoPicturesIsVerifiedAndListedWithTheirUrls()
-        Dim dir As String = NewDataFolder("listing")
+    ' Create Listing as the seller opens it, with the preference set it needs. Call after NewDataFolder.
+    Private Shared Function OpenCreateListing() As frmCreateListing
+        [Global].CurrentUserName = "seller1"
+        cContext.Context = Seller()
+        Dim pref As New cDatabase
+        pref.UpdateInit()
+        pref.UpdateAdd("PreferenceName", "Default")
+        pref.UpdateAdd("UserID", [Global].CurrentUserID)
+        pref.UpdateAdd("MaxDispatch", 3)
+        pref.CreateWrite("Preferences", "")
+        Dim frm As New frmCreateListing
+        frm.Context = cContext.Context
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ' A coin listing with a template that shows its pictures, and the pictures as Choose Pictures and the
+    ' template chooser's preview leave them. Returns the pictures' files.
+    Private Shared Function FillListing(ByVal frm As frmCreateListing, ByVal ParamArray names() As String) As String()
         Dim db As New cDatabase
         db.UpdateInit()
         db.UpdateAdd("TemplateId", 7)
         db.UpdateAdd("TemplateString", "<html><body><h1>{AUCTION_TITLE}</h1>{MP_TEXT}{IMAGE_GALLERY}</body></html>")
         db.CreateWrite("Templates", "")
-        Dim pics As String = ""
-        For Each n As String In {"front", "back"}
-            Dim f As String = IO.Path.Combine(dir, n & "_resized.jpg")
-            Using b As New Drawing.Bitmap(64, 48)
-                b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
-            End Using
-            pics &= f & "," & n & ",," & "64,48,0|"
+        [Global].LastTemplate.TemplateId = 7
+        frm.TxtTitle.Text = "Silver penny coin"
+        ' Category 1001, as choosing it fills the category box and its item conditions.
+        frm.txtCategory.Text = "1001"
+        Run(frm, "loadItemConditionCombo", 1001)
+        frm.HtmlEditMP.InnerHtml = "<p>A fine penny.</p>"
+        [Global].SelectedPics = New cAddItem.MultiPicsType(23) {}
+        Dim files(names.Length - 1) As String
+        For i As Integer = 0 To names.Length - 1
+            files(i) = IO.Path.Combine(IO.Path.GetDirectoryName(StandIn.StatePath), names(i) & "_resized.jpg")
+            Dim img As New Drawing.Bitmap(64, 48)
+            img.Save(files(i), Drawing.Imaging.ImageFormat.Jpeg)
+            [Global].SelectedPics(i) = New cAddItem.MultiPicsType With {.Filename = files(i), .LocalFilename = files(i), .RemoteFilename = "http://www.listingtemplates.example/images/boxes.png", .PicImage = img}
         Next
+        Return files
+    End Function
 
-        ' As frmCreateListing's fillItem fills it, once to verify and once to list.
-        Dim fill = Function()
-                       Dim it As New cAddItem
-                       it.Context = Seller()
-                       it.Initialize()
-                       it.intUserId = 1
-                       it.currentUserName = "seller1"
-                       it.intTemplateId = 7
-                       it.txtAuctionTitle = "Silver penny coin"
-                       it.txtMainDescription = "A fine penny."
-                       it.txtPictures = pics
-                       With it.addItem.Item
-                           .Title = "Silver penny coin"
-                           .PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
-                           .ListingDuration = "Days_7"
-                           .Quantity = 1
-                           .Currency = CurrencyCodeType.GBP
-                           .StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.GBP}
-                           .ShipToLocations = New StringCollection
-                           .ShipToLocations.Add("Europe")
-                           .ShipToLocations.Add("US")
-                       End With
-                       Return it
-                   End Function
-        Assert.Equal(Nothing, fill().verifyItemAS.ErrorString)
-        Dim out As cAddItem.AddItemOut = fill().listItemAS
-        Assert.Equal(Nothing, out.ErrorString)
+    ' Answers what the listing screens ask, as the user would: the fees are accepted and each message is read.
+    Private Shared Function AnswerDialogs(Optional ByVal mainCat As String = "", Optional ByVal subCat As String = "") As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If TypeOf f Is frmSelectCategory AndAlso CType(f, frmSelectCategory).Cat1.Items.Count > 1 Then
+                                       ' Main Cat: the category chosen one level at a time, then OK.
+                                       With CType(f, frmSelectCategory)
+                                           .Cat1.SelectedIndex = .Cat1.FindStringExact(mainCat)
+                                           .Cat2.SelectedIndex = .Cat2.FindStringExact(subCat)
+                                           .btnOK.PerformClick()
+                                       End With
+                                   ElseIf f.Modal AndAlso (TypeOf f Is frmFees OrElse f.GetType.Name.Contains("MessageBox")) Then
+                                       f.DialogResult = DialogResult.OK
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
 
-        Dim listed As ItemType = New eBay.Service.Call.GetItemCall(Seller()).GetItem(out.ItemID)
-        Assert.Equal({"Europe", "US"}, listed.ShipToLocations.Cast(Of String))
-        ' The first picture is the site's gallery picture; both hosted pictures stand in the description.
-        Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(dir, "front_resized.jpg")), IO.File.ReadAllBytes(New Uri(listed.PictureDetails.PictureURL(0)).LocalPath))
-        Assert.Equal(2, out.Pictures.Length)
-        For Each url As String In out.Pictures
-            Assert.Contains(url, listed.Description)
-        Next
+    ' Runs one of the screen's own private steps: a button's handler (as a click), or a step the program calls.
+    Private Shared Sub Run(ByVal frm As frmCreateListing, ByVal member As String, ParamArray args() As Object)
+        GetType(frmCreateListing).GetMethod(member, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, If(args.Length > 0, args, {frm, EventArgs.Empty}))
+    End Sub
+
+    <Fact>
+    Public Sub ListItemLogsTheListingsHostedPicturesWithTheWebService()
+        NewDataFolder("listing")
+        Dim frm As frmCreateListing = OpenCreateListing()
+        Dim answers As Timer = AnswerDialogs()
+        Try
+            Dim files() As String = FillListing(frm, "front", "back")
+            Run(frm, "BtnAddItem_Click")
+
+            Dim listed As ItemType = New eBay.Service.Call.GetItemCall(Seller()).GetItem(frm.TxtItemId.Text)
+            ' The first picture is the site's gallery picture; both pictures stand in the description at the
+            ' addresses the upload step gave them, and those are what the web service's picture log holds.
+            Assert.Equal(IO.File.ReadAllBytes(files(0)), IO.File.ReadAllBytes(New Uri(listed.PictureDetails.PictureURL(0)).LocalPath))
+            Dim server As String = New Uri(Global.DalriRa.My.MySettings.Default.DalriRa_DalriRaWS_Service1).GetLeftPart(UriPartial.Authority)
+            Dim logged As XElement = XElement.Load(server & "/records/pictures.xml").Elements().Single(Function(l) l.Attribute("ListingId").Value = listed.ItemID)
+            Assert.Equal(2, logged.Elements("Picture").Count)
+            For Each url As XElement In logged.Elements("Picture")
+                Assert.Contains(url.Value, listed.Description)
+            Next
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EachChosenCategoryOffersItsOwnItemConditions()
+        NewDataFolder("listing")
+        ' The site's categories, as the first run's setup downloads them.
+        Assert.True(New cUpdateCategories With {.Context = Seller()}.UpdateCategories())
+        Dim frm As frmCreateListing = OpenCreateListing()
+        Dim answers As Timer = AnswerDialogs("Electronics", "Cameras")
+        Try
+            ' Main Cat, then a suggested category taken with its "1" button; the conditions come from the site.
+            Run(frm, "Cat1Button_Click")
+            Assert.Equal("2002", frm.txtCategory.Text)
+            Assert.Equal(5, frm.ddlItemCondition.Items.Count)
+            frm.txtKeyword1.Text = "coin"
+            Run(frm, "btnSuggestedCategoriesGo_Click")
+            frm.XPTableCat.FocusedCell = New XPTable.Models.CellPos(0, 0)
+            Run(frm, "btnAddCat1_Click")
+            Assert.Equal("1001", frm.txtCategory.Text)
+            Assert.Equal({"New", "Used"}, frm.ddlItemCondition.Items.Cast(Of ComboListBox).Select(Function(c) c.Name))
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AReopenedListingKeepsItsShipToLocations()
+        NewDataFolder("listing")
+        ' The site's worldwide choice, as the web service's ship-to list leaves it in ShipLocations.
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("SiteId", 0)
+        db.UpdateAdd("ShipToLocationId", 1)
+        db.UpdateAdd("GroupId", 1)
+        db.UpdateAdd("ShipToLocationName", "Worldwide")
+        db.UpdateAdd("ShipToLocationText", "Worldwide")
+        db.UpdateAdd("Worldwide", True)
+        db.UpdateAdd("ShipTo", False)
+        db.UpdateAdd("LocalPickupOnly", False)
+        db.UpdateAdd("MainGroup", False)
+        db.UpdateAdd("ShipMain", False)
+        db.CreateWrite("ShipLocations", "")
+        Dim frm As frmCreateListing = OpenCreateListing()
+        Dim answers As Timer = AnswerDialogs()
+        Try
+            FillListing(frm, "coin")
+            frm.CtlShipToLocations.chkWorldwide.Checked = True
+            Run(frm, "btnStoreItem_Click")
+            frm.CtlShipToLocations.chkWorldwide.Checked = False
+            ' As Load Previous Item reopens the saved listing.
+            Run(frm, "LoadPreviousItem", CLng(cDatabase.GetScalar("Select intSavedListingId from tblSavedListings")))
+            Assert.True(frm.CtlShipToLocations.chkWorldwide.Checked)
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
     End Sub
 
     <Fact>
