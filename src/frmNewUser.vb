@@ -117,7 +117,8 @@ Public Class frmNewUser
     End Function
 
     ''' <summary>
-    ''' Stores the token on the account's row, adding the row for a new account. Returns its UserID.
+    ''' Stores the token on the account's row, adding the row for a new account, with its first
+    ''' preference set, the one Create Listing and Admin > Preferences start from. Returns its UserID.
     ''' </summary>
     Private Function SaveUser(ByVal token As String) As Integer
         Dim userId As Integer = FindUser()
@@ -136,6 +137,9 @@ Public Class frmNewUser
             AddParameter(cmd, SiteId)
             cmd.Execute()
             userId = FindUser()
+            Dim prefs As New frmPreferences
+            prefs.CreateDefaultPreferences(userId)
+            prefs.Dispose()
         End If
         Return userId
     End Function

@@ -401,9 +401,9 @@ Public Class frmPreferences
     ''' <summary>
     ''' Runs when the user has no preferences. It inserts a row named "Default" with every link id
     ''' set to -1, returns not accepted and a maximum dispatch of 5 days. Selecting it raises
-    ''' SelectedIndexChanged.
+    ''' SelectedIndexChanged. frmNewUser runs it for a new account's first set.
     ''' </summary>
-    Private Sub CreateDefaultPreferences()
+    Friend Sub CreateDefaultPreferences(ByVal UserId As Integer)
 
         Dim PayID As Integer = -1
         Dim returnspolicyid As Integer = -1
@@ -427,7 +427,7 @@ Public Class frmPreferences
         sql2 = ") VALUES ("
 
         sql1 = sql1 & "[userid],"
-        sql2 = sql2 & "" & CurrentUSerID.ToString & ","
+        sql2 = sql2 & "" & UserId.ToString & ","
 
         sql1 = sql1 & "[postageid],"
         sql2 = sql2 & "" & PostingServiceid.ToString & ","
@@ -646,7 +646,7 @@ Public Class frmPreferences
                 rs.MoveNext()
             Loop
         Else
-            CreateDefaultPreferences()
+            CreateDefaultPreferences(CurrentUSerID)
         End If
 
         rs.Close()

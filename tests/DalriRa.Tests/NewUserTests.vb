@@ -1,4 +1,5 @@
-' Linking an eBay account: frmNewUser signs in for a session, fetches the token and stores the account.
+' Linking an eBay account: frmNewUser signs in for a session, fetches the token and stores the account with
+' its first preference set; Change User to an added account.
 Public Class NewUserTests
 
     <Fact>
@@ -30,6 +31,51 @@ Public Class NewUserTests
             Assert.NotEqual(oldToken, frm.Context.ApiCredential.eBayToken)
             Assert.Equal(frm.Context.ApiCredential.eBayToken, cDatabase.GetScalar("Select Token from Users"))
             frm.Dispose()
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    ' The account's preference set, as Create Listing's List Item reads it (fillItem) and as Admin >
+    ' Preferences opens on it; both fail for an account that has none.
+    Private Shared Sub AssertCanList(ByVal ctx As eBay.Service.Core.Sdk.ApiContext)
+        Assert.Equal(5, New cReturnsPolicy().getMaxShippingTime())
+        Dim prefs As New frmPreferences
+        prefs.Context = ctx
+        prefs.Show()
+        Assert.Equal("Default", prefs.cmbPreferenceName.Text)
+        Assert.Equal("5", prefs.cboDispatchTimeMax.Text)
+        prefs.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EveryNewAccountCanListAtOnce()
+        NewDataFolder("newuser")
+        Try
+            ' The first-run wizard's account, loaded as the start then does (InitializeDalriRa).
+            Dim frm As New frmNewUser
+            frm.Context = New eBay.Service.Core.Sdk.ApiContext
+            frm.SiteId = eBay.Service.Core.Soap.SiteCodeType.UK
+            frm.eBayUserName = "first_seller"
+            Assert.True(frm.LinkAccount())
+            RunStartupStep("CheckForNewUser")
+            modInitialize.GetUserInfo()
+            AssertCanList(frm.Context)
+
+            ' Admin > Options > Users > Add New User keeps the current account; Change User then
+            ' switches to the new one.
+            cContext.Context = frm.Context
+            Dim added As New frmNewUser
+            added.KeepCurrentUser = True
+            added.SiteId = eBay.Service.Core.Soap.SiteCodeType.UK
+            added.eBayUserName = "second_seller"
+            Assert.True(added.LinkAccount())
+            Assert.Equal("first_seller", [Global].CurrentUserName)
+            cAccounts.SetCurrentUserId(CInt(cDatabase.GetScalar("Select max(UserID) from Users")))
+            RunStartupStep("CheckForNewUser")
+            modInitialize.GetUserInfo()
+            Assert.Equal("second_seller", [Global].CurrentUserName)
+            AssertCanList(frm.Context)
         Finally
             [Global].cnn.Close()
         End Try
