@@ -70,16 +70,15 @@ Public Class frmNewUser
             Dim sessionCall As New GetSessionIDCall(accountContext)
             Dim sessionId As String = sessionCall.GetSessionID(runame)
             ' The user signs in on eBay's page (SIGNINURL with the RuName and the session) and grants
-            ' access, which ends on AcceptURL, or declines, which ends on RejectURL. The SDK's
-            ' sign-in stand-in takes the page's place for the user name given.
-            SignInStandIn.SignIn(sessionId, eBayUserName)
+            ' access, which ends on AcceptURL, or declines, which ends on RejectURL; the token is then
+            ' fetched for the session, for the account named in the context.
+            accountContext.ApiCredential.eBayAccount.UserName = eBayUserName
             Dim tokenCall As New FetchTokenCall(accountContext)
             accountContext.ApiCredential.eBayToken = tokenCall.FetchToken(sessionId)
         Catch ex As ApiException
             MsgBox2.MsgBox3(ex.Message, "frmNewUser - Link Account", MsgBox2.MsgType.ProgramError)
             Return False
         End Try
-        accountContext.ApiCredential.eBayAccount.UserName = eBayUserName
 
         Dim userId As Integer = SaveUser(accountContext.ApiCredential.eBayToken)
         If KeepCurrentUser Then Return True

@@ -1264,13 +1264,15 @@ Namespace eBay.Service.Call
         Public Sub New(ByVal ApiContext As ApiContext)
             MyBase.New(ApiContext)
         End Sub
-        ''' <summary>A new token for the user who signed in on the session (SignInStandIn.SignIn); it expires after TokenDays.</summary>
+        ''' <summary>A new token for the session, handed to the account named in the context (the stand-in takes the
+        ''' part of that user signing in on the site's page); refused when none is named. It expires after TokenDays.</summary>
         Public Function FetchToken(ByVal SessionID As String) As String
             Me.SessionID = SessionID
+            Dim userName As String = ApiContext.ApiCredential.eBayAccount.UserName
             eBayToken = Exec(Function(s)
                                  Dim ss As StandInSession = s.State.Sessions.Find(Function(x) x.SessionID = SessionID)
-                                 If ss Is Nothing OrElse String.IsNullOrEmpty(ss.UserID) Then Throw New ApiException("The user has not signed in for this session.")
-                                 Dim u As StandInUser = s.User(ss.UserID)
+                                 If ss Is Nothing OrElse String.IsNullOrEmpty(userName) Then Throw New ApiException("The user has not signed in for this session.")
+                                 Dim u As StandInUser = s.User(userName)
                                  u.Token = "StandInToken-" & Guid.NewGuid.ToString("N")
                                  u.TokenExpires = DateTime.UtcNow.AddDays(TokenDays)
                                  HardExpirationTime = u.TokenExpires

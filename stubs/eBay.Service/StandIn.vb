@@ -120,7 +120,6 @@ Namespace eBay.Service.Core.Sdk
 
     Public Class StandInSession
         Public SessionID As String
-        Public UserID As String
     End Class
 
     ''' <summary>Everything eBayStandIn.xml holds.</summary>
@@ -691,19 +690,6 @@ Namespace eBay.Service.Core.Sdk
                     s.Changed = True
                     Return True
                 End Function)
-        End Sub
-    End Class
-
-    ''' <summary>Stands in for the user signing in on the site's sign-in page for a session.</summary>
-    Public Class SignInStandIn
-        Public Shared Sub SignIn(ByVal sessionId As String, ByVal userName As String)
-            StandIn.Run(Function(s)
-                            Dim ss As StandInSession = s.State.Sessions.Find(Function(x) x.SessionID = sessionId)
-                            If ss Is Nothing Then Throw New ApiException("Session " & sessionId & " does not exist.")
-                            ss.UserID = s.User(userName).UserID
-                            s.Changed = True
-                            Return True
-                        End Function)
         End Sub
     End Class
 
