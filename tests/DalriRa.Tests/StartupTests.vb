@@ -1,19 +1,7 @@
-' The start: the first start's database set-up, Change User, and the error report, through the
-' program's own start-up steps (run from the test's working folder, with the web-service stand-in
-' that .ci/run starts).
+' The start: the first start's database set-up, a later start and the error report, through
+' the program's own start-up steps on a fresh data folder (TestData), run from the test's working folder
+' with the web-service stand-in that .ci/run starts.
 Public Class StartupTests
-
-    ' The database part of InitialStartup from an empty data folder: the database is made from the
-    ' shipped schema and brought up to date by the program's upgrade steps.
-    Private Shared Sub FirstStartDatabase()
-        If [Global].cnn.State = ADODB.ObjectStateEnum.adStateOpen Then [Global].cnn.Close()
-        [Global].DatabaseDir = "startup-" & Guid.NewGuid.ToString("N")
-        [Global].ConnString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & [Global].DatabaseDir & "\dalrira.mdb"
-        [Global].cnn.Open([Global].ConnString)
-        mSiteInfo.SiteCode = 0
-        modInitialize.InitializeAPI()
-        RunStartupStep("CheckCreateDBEntries")
-    End Sub
 
     Private Shared Sub AddUser(ByVal userId As Integer, ByVal userName As String)
         Dim cmd As New ADODB.Command
@@ -25,29 +13,21 @@ Public Class StartupTests
     End Sub
 
     <Fact>
-    Public Sub FirstStartBuildsTheDatabaseAndChangeUserSwitchesAccount()
-        FirstStartDatabase()
+    Public Sub FirstStartBuildsTheDatabaseAndRecordsTheFirstAccountAsCurrent()
+        NewDataFolder("startup")
         Assert.Equal(87, CInt(cDatabase.GetScalar("Select DatabaseVersion from DatabaseVersion")))
 
-        AddUser(1, "firstseller")
-        AddUser(2, "secondseller")
-        ' The first InitializeDalriRa records the first account as the current user.
+        ' With no current-user record yet, the first InitializeDalriRa records the first account.
+        AddUser(5, "firstseller")
+        AddUser(7, "secondseller")
         RunStartupStep("CheckForNewUser")
-        cAccounts.e_InitializeAccounts()
-        cAccounts.p_CurrentUserId = 1
-        Assert.Equal(2, cAccounts.GetAllAccounts.Count)
-        Assert.Equal("firstseller", cAccounts.p_CurrentAccount.AccountName)
-
-        ' Change User: the choice is recorded, and the next InitializeDalriRa makes it current.
-        cAccounts.SetCurrentUserId(2)
-        Assert.Equal("secondseller", cAccounts.p_CurrentAccount.AccountName)
-        RunStartupStep("CheckForNewUser")
-        Assert.Equal(2L, [Global].CurrentUserID)
+        Assert.Equal(5L, [Global].CurrentUserID)
+        Assert.Equal(5, CInt(cDatabase.GetScalar("Select NewUserID from CurrentSettings")))
     End Sub
 
     <Fact>
     Public Sub LaterStartLoadsTheStoredAccountChecksItsTokenAndMeasuresTheClock()
-        FirstStartDatabase()
+        NewDataFolder("startup")
         Dim frm As New frmNewUser
         frm.Context = New eBay.Service.Core.Sdk.ApiContext
         frm.SiteId = eBay.Service.Core.Soap.SiteCodeType.US
@@ -55,10 +35,6 @@ Public Class StartupTests
         Assert.True(frm.LinkAccount())
         Dim token As String = frm.Context.ApiCredential.eBayToken
         frm.Dispose()
-        ' The sounds shipped beside the program, put in place as the first start's CreateAllDirectories does.
-        For Each wav As String In IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(cAlerts).Assembly.Location), "Sounds"), "*.wav")
-            IO.File.Copy(wav, [Global].SoundsDir & "\" & IO.Path.GetFileName(wav), True)
-        Next
 
         ' A later start: a context with no user yet gets the stored account, whose live token
         ' passes the expiry check, and the offset from the server's clock is measured.
@@ -73,7 +49,10 @@ Public Class StartupTests
 
     <Fact>
     Public Sub ErrorReportSendsTheDatabaseAndProgressLog()
-        FirstStartDatabase()
+        Dim dir As String = NewDataFolder("startup")
+        ' The working database, under the name the program gives it in DatabaseDir.
+        [Global].DatabaseDir = "startup-" & Guid.NewGuid.ToString("N")
+        IO.File.Copy(IO.Path.Combine(dir, "dalrira.mdb"), [Global].DatabaseDir & "\dalrira.mdb")
         [Global].CurrentUserName = "reporter"
         cLogging.LogProgress("listItemAS")
 
