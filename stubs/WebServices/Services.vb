@@ -43,7 +43,8 @@ Module Services
                 Return Catalogue.Elements("CategoryType")
             Case "GetAllTemplates"
                 Dim since As Date
-                Dim hasDate As Boolean = Date.TryParseExact(c.Arg("LastUpdate"), "yy/MM/dd", CultureInfo.InvariantCulture, DateTimeStyles.None, since)
+                ' The program sends a two-digit year, read as one of this century (not 1930 for "30").
+                Dim hasDate As Boolean = Date.TryParseExact("20" & c.Arg("LastUpdate"), "yyyy/MM/dd", CultureInfo.InvariantCulture, DateTimeStyles.None, since)
                 ' Only templates dated after the day the program sends; none at all is no list.
                 Dim newer As List(Of XElement) = Templates(c, c.Arg("FullDetails") = "true").Where(Function(t) Not hasDate OrElse CDate(t.Element("CreationDate").Value).Date > since).ToList()
                 Return If(newer.Count = 0, Nothing, newer)

@@ -130,6 +130,13 @@ Public Class WebServicesTests
     Public Sub UpdateTemplatesDownloadsOnlyWhatIsNewSinceTheLastRun()
         NewDataFolder("webservices")
         Try
+            ' The last download, recorded as the program records one, is dated before the catalogue's
+            ' templates were added (2026-12-15), so the first run finds them new on any later date.
+            Dim db As New cDatabase
+            db.UpdateInit()
+            db.UpdateAdd("TemplateId", 0)
+            db.UpdateAdd("DownloadDate", #12/1/2026#)
+            db.UpdateOrCreateWrite("TemplateDownloads")
             Dim frm As New frmProSelling
             Dim said As Func(Of String) = AnswerNextDialog(Sub(d) d.AcceptButton.PerformClick())
             frm.UpdateTemplatesToolStripMenuItem.PerformClick()
