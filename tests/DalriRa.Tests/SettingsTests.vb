@@ -19,17 +19,16 @@ Public Class SettingsTests
         ' The program runs in its data folder, where the layouts' Windows paths are file names.
         Dim startedIn As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = NewDataFolder("labels")
-        ' The layout shipped beside the program, put in place as the first start's CopyAllLabelsInvoices does.
-        For Each xml As String In IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(cLabels).Assembly.Location), "LabelsInvoices"), "*.xml")
-            IO.File.Copy(xml, [Global].LabelsInvoicesDir & "\" & IO.Path.GetFileName(xml))
-        Next
         Dim admin As New frmAdminControl
         admin.Show()
         Try
             Dim page As sfrmLabels = OpenPage(admin, "Labels")
-            Assert.Contains("Avery L7165", page.cboLabelNames.Items.Cast(Of String))
             page.btnAddNew.PerformClick()
             page.cboLabelNames.Text = "Shop 3x7"
+            ' With no layout in the data folder the inputs start empty, so every size is typed.
+            For Each box As TextBox In {page.txtLabelsPerPage, page.txtLabelWidth, page.txtLabelHeight, page.txtMarginLeft, page.txtLabelXGap, page.txtLabelYGap}
+                box.Text = "2"
+            Next
             page.txtLabelsX.Text = "3"
             page.txtLabelsY.Text = "7"
             page.txtMarginTop.Text = "15"

@@ -88,10 +88,12 @@ Public Class WebServicesTests
 
     <Fact>
     Public Sub TemplateAdminUploadsAChosenPictureAndKeepsTheTemplateText()
-        NewDataFolder("webservices")
+        Dim dir As String = NewDataFolder("webservices")
         Try
             [Global].CurrentUserName = "pic_seller"
-            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".jpg")
+            ' The picture lies in the folder the file dialog opens on (not one as full as the temp folder).
+            Global.DalriRa.My.MySettings.Default.InitialImagesDir = dir
+            Dim file As String = IO.Path.Combine(dir, Guid.NewGuid.ToString("N") & ".jpg")
             Using bmp As New Bitmap(40, 30)
                 Graphics.FromImage(bmp).Clear(Color.OrangeRed)
                 bmp.Save(file, Imaging.ImageFormat.Jpeg)
