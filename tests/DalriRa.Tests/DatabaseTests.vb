@@ -4,7 +4,8 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub ASecondStartFindsTheSameDataAndRunsNoStepTwice()
-        Dim file As String = IO.Path.Combine(NewDataFolder("database"), "dalrira.mdb")
+        NewDataFolder("database")
+        Dim file As String = [Global].DatabaseDir & "\dalrira.mdb"
         Assert.Equal(87, CInt(cDatabase.GetScalar("Select DatabaseVersion from DatabaseVersion")))
         Dim templates As Integer = CInt(cDatabase.GetScalar("Select Count(*) from eMailTemplates"))
         Dim packages As Integer = CInt(cDatabase.GetScalar("Select Count(*) from ShipPackages"))

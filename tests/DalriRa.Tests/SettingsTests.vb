@@ -16,19 +16,16 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub LabelLayoutsAreAddedListedUnderTheirOwnNamesChosenAndEdited()
-        ' The program runs in its data folder, where the layouts' Windows paths are file names.
-        Dim startedIn As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = NewDataFolder("labels")
+        NewDataFolder("labels")
+        ' The layout shipped beside the program, put in the data folder as the start does.
+        RunStartupStep("CopyAllLabelsInvoices")
         Dim admin As New frmAdminControl
         admin.Show()
         Try
             Dim page As sfrmLabels = OpenPage(admin, "Labels")
+            Assert.Contains("Avery L7165", page.cboLabelNames.Items.Cast(Of String))
             page.btnAddNew.PerformClick()
             page.cboLabelNames.Text = "Shop 3x7"
-            ' With no layout in the data folder the inputs start empty, so every size is typed.
-            For Each box As TextBox In {page.txtLabelsPerPage, page.txtLabelWidth, page.txtLabelHeight, page.txtMarginLeft, page.txtLabelXGap, page.txtLabelYGap}
-                box.Text = "2"
-            Next
             page.txtLabelsX.Text = "3"
             page.txtLabelsY.Text = "7"
             page.txtMarginTop.Text = "15"
@@ -48,7 +45,6 @@ Public Class SettingsTests
             Assert.Equal(3, l.p_numlabelsx)
         Finally
             admin.Close()
-            Environment.CurrentDirectory = startedIn
         End Try
     End Sub
 

@@ -49,10 +49,7 @@ Public Class StartupTests
 
     <Fact>
     Public Sub ErrorReportSendsTheDatabaseAndProgressLog()
-        Dim dir As String = NewDataFolder("startup")
-        ' The working database, under the name the program gives it in DatabaseDir.
-        [Global].DatabaseDir = "startup-" & Guid.NewGuid.ToString("N")
-        IO.File.Copy(IO.Path.Combine(dir, "dalrira.mdb"), [Global].DatabaseDir & "\dalrira.mdb")
+        NewDataFolder("startup")
         [Global].CurrentUserName = "reporter"
         cLogging.LogProgress("listItemAS")
 

@@ -1,14 +1,22 @@
-' The data folder each test starts from, as the program's start leaves it: a new folder holding the site's
-' state and a database made from the schema and brought up to date by the program's own upgrade steps.
+' The data folder each test starts from, as the program's first start leaves it: the program runs in a new folder of
+' its own (its Windows paths such as c:\DalriRa\Temp are names in it) holding the site's state, the installer's
+' database, the first start's folders (CreateAllDirectories) and its working database, made from the schema and
+' brought up to date by the program's own upgrade steps.
 Friend Module TestData
 
     Function NewDataFolder(ByVal name As String) As String
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalrira-" & name & "-" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(dir)
+        Environment.CurrentDirectory = dir
         eBay.Service.Core.Sdk.StandIn.StatePath = IO.Path.Combine(dir, "eBayStandIn.xml")
         eBay.Service.Core.Sdk.StandIn.Reset()
         If [Global].cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then [Global].cnn.Close()
-        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(dir, "dalrira.mdb"))
+        [Global].DatabaseDir = "c:\DalriRaData"
+        MkDir([Global].DatabaseDir)
+        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & [Global].DatabaseDir & "\dalrira.mdb")
+        [Global].cnn.Close()
+        [Global].CreateAllDirectories()
+        [Global].cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & [Global].DatabaseDir & "\dalrira.mdb")
         modInitialize.InitializeAPI()
         RunStartupStep("CheckCreateDBEntries")
         [Global].CurrentUserID = 1
