@@ -104,7 +104,7 @@ Public Class SellingTests
         Using frm As New frmProUnsold
             frm.Show()
             Assert.Equal(0, frm.TableModel1.Rows.Count)
-            GetType(frmProUnsold).GetMethod("tsbRefresh_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+            frm.tsbRefresh.PerformClick()
             Assert.Equal(1, frm.TableModel1.Rows.Count)
             Assert.Equal("Brass button", frm.TableModel1(0, 3).Text)
         End Using
