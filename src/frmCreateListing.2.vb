@@ -308,7 +308,7 @@ Partial Public Class frmCreateListing
             ' LastTimeUsed, so there is one row per user and category.
             If rs.EOF Then
                 sql = "INSERT into PreviousCategories ([CategoryID],[CategoryName],[LastTimeUsed],[UserID]) VALUES (" & Categoryid.ToString & ",?,'" & Now.ToString & "'," & CurrentUserID.ToString & ")"
-                Dim categoryName As String = removebadchars(CategoryStr) & ""
+                Dim categoryName As String = CategoryStr & ""
                 Dim cmd As New ADODB.Command
                 cmd.ActiveConnection = cnn
                 cmd.CommandText = sql

@@ -141,15 +141,17 @@ Public Class ListingTests
         Dim frm As frmCreateListing = OpenCreateListing()
         Dim answers As Timer = AnswerDialogs("Electronics", "Cameras")
         Try
-            ' Main Cat, then a suggested category taken with its "1" button; the conditions come from the site.
+            ' Main Cat, then a suggested category taken with its "1" button; the conditions come from the site,
+            ' and the category, named as the site names it, is the one the previous-categories list shows.
             Run(frm, "Cat1Button_Click")
             Assert.Equal("2002", frm.txtCategory.Text)
             Assert.Equal(5, frm.ddlItemCondition.Items.Count)
-            frm.txtKeyword1.Text = "coin"
+            frm.txtKeyword1.Text = "shirt"
             Run(frm, "btnSuggestedCategoriesGo_Click")
             frm.XPTableCat.FocusedCell = New XPTable.Models.CellPos(0, 0)
             Run(frm, "btnAddCat1_Click")
-            Assert.Equal("1001", frm.txtCategory.Text)
+            Assert.Equal("4001", frm.txtCategory.Text)
+            Assert.Equal("Clothing>Men's Clothing", frm.cboCategory1.Text)
             Assert.Equal({"New", "Used"}, frm.ddlItemCondition.Items.Cast(Of ComboListBox).Select(Function(c) c.Name))
         Finally
             answers.Stop()
