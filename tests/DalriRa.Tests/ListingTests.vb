@@ -40,16 +40,11 @@ Public Class ListingTests
         Assert.Equal("", GetItemDetails.GetItemTitle("999"))
     End Sub
 
-    ' Create Listing as the seller opens it, with the preference set it needs. Call after NewDataFolder.
+    ' Create Listing as the seller opens it, on the account frmNewUser links with its first preference set.
+    ' Call after NewDataFolder.
     Private Shared Function OpenCreateListing() As frmCreateListing
-        [Global].CurrentUserName = "seller1"
         cContext.Context = Seller()
-        Dim pref As New cDatabase
-        pref.UpdateInit()
-        pref.UpdateAdd("PreferenceName", "Default")
-        pref.UpdateAdd("UserID", [Global].CurrentUserID)
-        pref.UpdateAdd("MaxDispatch", 3)
-        pref.CreateWrite("Preferences", "")
+        Assert.True(New frmNewUser With {.Context = cContext.Context, .SiteId = SiteCodeType.US, .eBayUserName = "seller1"}.LinkAccount())
         Dim frm As New frmCreateListing
         frm.Context = cContext.Context
         frm.Show()
@@ -162,20 +157,7 @@ Public Class ListingTests
     <Fact>
     Public Sub AReopenedListingKeepsItsShipToLocations()
         NewDataFolder("listing")
-        ' The site's worldwide choice, as the web service's ship-to list leaves it in ShipLocations.
-        Dim db As New cDatabase
-        db.UpdateInit()
-        db.UpdateAdd("SiteId", 0)
-        db.UpdateAdd("ShipToLocationId", 1)
-        db.UpdateAdd("GroupId", 1)
-        db.UpdateAdd("ShipToLocationName", "Worldwide")
-        db.UpdateAdd("ShipToLocationText", "Worldwide")
-        db.UpdateAdd("Worldwide", True)
-        db.UpdateAdd("ShipTo", False)
-        db.UpdateAdd("LocalPickupOnly", False)
-        db.UpdateAdd("MainGroup", False)
-        db.UpdateAdd("ShipMain", False)
-        db.CreateWrite("ShipLocations", "")
+        ' The ship-to choices come from the web service's list when the screen opens.
         Dim frm As frmCreateListing = OpenCreateListing()
         Dim answers As Timer = AnswerDialogs()
         Try

@@ -66,13 +66,8 @@ Public Class ScreensTests
         Dim ctx As ApiContext = NewSeller()
         Assert.True(New cTemplates().GetMostPopularTemplates(3))
         [Global].LastTemplate.TemplateId = cTemplates.GetFirstTemplateId()
-        ' The listing preference the Preferences screen saves first (CurrPrefId 1).
-        Dim pref As New cDatabase
-        pref.UpdateInit()
-        pref.UpdateAdd("PreferenceName", "Default")
-        pref.UpdateAdd("UserID", [Global].CurrentUserID)
-        pref.UpdateAdd("MaxDispatch", 3)
-        pref.CreateWrite("Preferences", "")
+        ' seller1's account as frmNewUser links it, with its first preference set.
+        Assert.True(New frmNewUser With {.Context = ctx, .SiteId = SiteCodeType.US, .eBayUserName = "seller1"}.LinkAccount())
         Dim frm As New frmCreateListing
         frm.Context = ctx
         frm.Show()
