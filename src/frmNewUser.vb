@@ -19,7 +19,8 @@ Public Class frmNewUser
     ''' </summary>
     Public Context As ApiContext
     ''' <summary>
-    ''' True only adds the account; otherwise it becomes the current user, now and at the next start.
+    ''' True only adds the account; otherwise it becomes the current user, with its first preference set,
+    ''' now and at the next start.
     ''' </summary>
     Public KeepCurrentUser As Boolean = False
 
@@ -85,6 +86,7 @@ Public Class frmNewUser
 
         SetCurrentUser(userId)
         CurrentUserID = userId
+        CurrPrefId = FirstPreferenceId()
         CurrentUserName = eBayUserName
         ' Filled in place, so every holder of the program's context gets the new token.
         If Context Is Nothing Then

@@ -534,20 +534,27 @@ Module modInitialize
         End If
         RS.Close()
 
-        ' The account's first preference set, made with the account (frmNewUser), as Create Listing
-        ' selects it first; Admin > Preferences opens on CurrPrefId, which must be a set of this account.
-        Dim cmd As New Command
-        cmd.ActiveConnection = cnn
-        cmd.CommandText = "Select PreferenceID from Preferences where UserID=? order by PreferenceID"
-        cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, CurrentUserID))
-        RS = cmd.Execute()
-        CurrPrefId = RS.Fields("PreferenceID").Value
-        RS.Close()
+        ' Admin > Preferences opens on CurrPrefId, which must be a set of this account.
+        CurrPrefId = FirstPreferenceId()
 
         GetSoldLastTime = GetLastCall("GetSold")
 
 
     End Sub
+
+    ''' <summary>
+    ''' The current account's first preference set, made with the account (frmNewUser), as Create
+    ''' Listing selects it first.
+    ''' </summary>
+    Function FirstPreferenceId() As Integer
+        Dim cmd As New Command
+        cmd.ActiveConnection = cnn
+        cmd.CommandText = "Select PreferenceID from Preferences where UserID=? order by PreferenceID"
+        cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, CurrentUserID))
+        Dim RS As Recordset = cmd.Execute()
+        FirstPreferenceId = RS.Fields("PreferenceID").Value
+        RS.Close()
+    End Function
 
     ''' <summary>
     ''' Returns True when Users has at least one row.

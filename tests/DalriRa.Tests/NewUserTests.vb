@@ -76,6 +76,14 @@ Public Class NewUserTests
             modInitialize.GetUserInfo()
             Assert.Equal("second_seller", [Global].CurrentUserName)
             AssertCanList(frm.Context)
+
+            ' Reset Token signed in under another account's name switches to that account at once.
+            Dim renewed As New frmNewUser
+            renewed.Context = frm.Context
+            renewed.SiteId = eBay.Service.Core.Soap.SiteCodeType.UK
+            renewed.eBayUserName = "first_seller"
+            Assert.True(renewed.LinkAccount())
+            AssertCanList(frm.Context)
         Finally
             [Global].cnn.Close()
         End Try
