@@ -6,17 +6,6 @@ Imports eBay.Service.Core.Soap
 ' editor, the Delete cell of Load Previous Item, and the stats chart.
 Public Class ScreensTests
 
-    ' A fresh data folder (TestData) with seller1 signed in.
-    Private Shared Function NewSeller() As ApiContext
-        NewDataFolder("screens")
-        [Global].CurrentUserName = "seller1"
-        Dim ctx As New ApiContext
-        ctx.ApiCredential.eBayAccount.UserName = "seller1"
-        ctx.Site = SiteCodeType.US
-        cContext.Context = ctx
-        Return ctx
-    End Function
-
     ' Answers the next message box the program shows, as the user would.
     Private Shared Sub AnswerNextMessageBox(ByVal answer As DialogResult)
         Dim t As New Timer With {.Interval = 100}
@@ -46,7 +35,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub TheSellingViewShowsAFetchedListingWithItsTimeLeft()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("screens", SiteCodeType.US)
         Dim id As String = ListAndFetch(ctx, "Silver penny coin")
         Dim frm As New frmProAllSelling
         frm.Show()
@@ -63,7 +52,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub SaveItemKeepsTheDescriptionTypedInTheEditor()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("screens", SiteCodeType.US)
         Assert.True(New cTemplates().GetMostPopularTemplates(3))
         [Global].LastTemplate.TemplateId = cTemplates.GetFirstTemplateId()
         ' seller1's account as frmNewUser links it, with its first preference set.
@@ -97,7 +86,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub TheDeleteCellMarksTheSavedListingDeleted()
-        NewSeller()
+        NewSeller("screens", SiteCodeType.US)
         ' A saved listing, as Save Item leaves it in tblSavedListings.
         Dim db As New cDatabase
         db.UpdateInit()
@@ -127,7 +116,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub TheStatsChartCountsVisitsToListingsStillSelling()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("screens", SiteCodeType.US)
         Dim id As String = ListAndFetch(ctx, "Copper farthing")
         ' Two visits on a Monday, as cSplashTracker.DownloadStatsIntoDB stores them.
         Dim db As New cDatabase

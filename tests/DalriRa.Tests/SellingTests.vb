@@ -4,17 +4,6 @@ Imports eBay.Service.Core.Soap
 ' Selling: a listing sent through cAddItem, read back by cSellingStatus, then bought or ended unsold.
 Public Class SellingTests
 
-    ' A fresh data folder: the site's state, the database made from the schema and upgraded by modInitialize's own steps.
-    Private Shared Function NewSeller() As ApiContext
-        NewDataFolder("selling")
-        [Global].CurrentUserName = "seller1"
-        Dim ctx As New ApiContext
-        ctx.ApiCredential.eBayAccount.UserName = "seller1"
-        ctx.Site = SiteCodeType.UK
-        cContext.Context = ctx
-        Return ctx
-    End Function
-
     ' Filled as frmCreateListing.fillItem fills it: one picture, the item's title, category, price and duration.
     Private Shared Function NewListing(ByVal ctx As ApiContext, ByVal title As String) As cAddItem
         Dim pic As String = IO.Path.Combine(IO.Path.GetDirectoryName(StandIn.StatePath), "coin_resized.jpg")
@@ -45,7 +34,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub AListedItemComesBackIntoListings()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("selling", SiteCodeType.UK)
         Dim out As cAddItem.AddItemOut = NewListing(ctx, "Silver penny 1902").listItemAS()
         Assert.Null(out.ErrorString)
         Assert.NotEqual("", out.ItemID)
@@ -79,7 +68,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub ABoughtItemLeavesTheSellingViewForTheSoldView()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("selling", SiteCodeType.UK)
         Dim id As String = ListedAndPolled(ctx)
         StandIn.AddPurchase(id, "buyer1")
 
@@ -96,7 +85,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub AnItemThatEndsUnsoldShowsAtTheUnsoldViewsRefresh()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("selling", SiteCodeType.UK)
         Dim id As String = ListedAndPolled(ctx)
         StandIn.SetEndTime(id, DateTime.UtcNow.AddMinutes(-1))
 
@@ -112,7 +101,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub AListingWithNoTitleIsRefused()
-        Dim ctx As ApiContext = NewSeller()
+        Dim ctx As ApiContext = NewSeller("selling", SiteCodeType.UK)
         Dim add As cAddItem = NewListing(ctx, "")
         Assert.Equal("A title is required.", add.verifyItemAS().ErrorString)
         Dim out As cAddItem.AddItemOut = add.listItemAS()

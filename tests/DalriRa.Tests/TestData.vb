@@ -23,6 +23,17 @@ Friend Module TestData
         Return dir
     End Function
 
+    ' A fresh data folder with seller1 signed in on the site given, in the program's shared context.
+    Function NewSeller(ByVal name As String, ByVal site As eBay.Service.Core.Soap.SiteCodeType) As eBay.Service.Core.Sdk.ApiContext
+        NewDataFolder(name)
+        [Global].CurrentUserName = "seller1"
+        Dim ctx As New eBay.Service.Core.Sdk.ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "seller1"
+        ctx.Site = site
+        cContext.Context = ctx
+        Return ctx
+    End Function
+
     ' A Private step of modInitialize, run as the program's start runs it.
     Sub RunStartupStep(ByVal name As String)
         GetType(modInitialize).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
