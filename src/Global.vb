@@ -1396,7 +1396,11 @@ Module [Global]
             request.Timeout = 2000
             Dim response As Net.HttpWebResponse
             response = request.GetResponse()
-            blah = System.Drawing.Bitmap.FromStream(response.GetResponseStream())
+            ' The picture is read into memory and the response let go, so its connection is free again.
+            Dim picture As New IO.MemoryStream
+            response.GetResponseStream().CopyTo(picture)
+            response.Close()
+            blah = System.Drawing.Bitmap.FromStream(picture)
             Return (blah)
         Catch ex As Exception
 

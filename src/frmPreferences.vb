@@ -580,6 +580,7 @@ Public Class frmPreferences
             chkOther.Checked = CBool(rs.Fields("OtherSeeDescription").Value)
             chkCreditCards.Checked = CBool(rs.Fields("CreditCards").Value)
             chkEscrow.Checked = CBool(rs.Fields("Escrow").Value)
+            chkMoneyXferAtCheckout.Checked = CBool(rs.Fields("MoneyXferAtCheckout").Value)
         End If
 
         rs.Close()

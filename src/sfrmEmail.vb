@@ -16,6 +16,13 @@ Public Class sfrmEmail
         End If
     End Sub
 
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        c_FF.EnableInput(False)
+        Me.btnEditSave.Text = "Edit"
+        Me.btnCancel.Visible = False
+        c_FF.ReadFields()
+    End Sub
+
     Private Sub sfrmEmail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         c_FF.Init("Select * from ContactInfo")
         ' The row is kept under ContactId 0, as User Details keeps it, so Save finds it again.

@@ -427,7 +427,7 @@ CREATE TABLE [PostageTypes] (
 CREATE TABLE [Preferences] (
     [PreferenceID] COUNTER,
     [PostageID] LONG,
-    [PostToLocationsID] LONG,
+    [PostToLocationsID] LONG DEFAULT 0,
     [PaymentInstructionsID] LONG,
     [ReturnsPolicyID] LONG,
     [PreferenceName] TEXT(50),

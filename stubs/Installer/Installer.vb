@@ -11,6 +11,8 @@ Module Installer
             cnn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path)
             cnn.Close()
         End If
+        ' The system drive, where the program opens pictures by default (frmSelectPictures24).
+        If Dir("c:\", vbDirectory) = "" Then MkDir("c:\")
         ' The pictures the installer put in c:\DalriRa\images for the search grid, as blank placeholders.
         If Dir("c:\DalriRa", vbDirectory) = "" Then MkDir("c:\DalriRa")
         If Dir("c:\DalriRa\images", vbDirectory) = "" Then MkDir("c:\DalriRa\images")

@@ -268,7 +268,17 @@ Namespace eBay.Service.Core.Soap
         Public Property [BuyItNowPrice] As AmountType
         Public Property [CategoryMappingAllowed] As Boolean
         Public Property [Charity] As CharityType
+        Private _ConditionID As Integer
+        ' As in the SDK, setting ConditionID marks it specified.
         Public Property [ConditionID] As Integer
+            Get
+                Return _ConditionID
+            End Get
+            Set(ByVal value As Integer)
+                _ConditionID = value
+                ConditionIDSpecified = True
+            End Set
+        End Property
         Public Property [ConditionIDSpecified] As Boolean
         Public Property [Country] As CountryCodeType
         Public Property [CountrySpecified] As Boolean

@@ -426,7 +426,7 @@ Namespace eBay.Service.Core.Sdk
         End Function
 
         Friend Shared Function Address(ByVal s As StandInSale) As AddressType
-            Return New AddressType With {.Name = If(s.ShipToName, s.Buyer), .Street = s.ShipToStreet, .Street1 = s.ShipToStreet, .Street2 = "",
+            Return New AddressType With {.Name = If(s.ShipToName, s.Buyer), .Street = "", .Street1 = s.ShipToStreet, .Street2 = "",
                 .CityName = s.ShipToCity, .StateOrProvince = s.ShipToState, .PostalCode = s.ShipToPostalCode,
                 .Country = s.ShipToCountry, .CountrySpecified = True, .CountryName = s.ShipToCountry.ToString, .Phone = "",
                 .AddressOwner = AddressOwnerCodeType.eBay, .AddressOwnerSpecified = True}

@@ -155,7 +155,7 @@ Public Class ListingTests
     End Sub
 
     <Fact>
-    Public Sub AReopenedListingKeepsItsShipToLocations()
+    Public Sub AReopenedListingKeepsItsShipToLocationsAndCondition()
         NewDataFolder("listing")
         ' The ship-to choices come from the web service's list when the screen opens.
         Dim frm As frmCreateListing = OpenCreateListing()
@@ -163,11 +163,16 @@ Public Class ListingTests
         Try
             FillListing(frm, "coin")
             frm.CtlShipToLocations.chkWorldwide.Checked = True
+            frm.ddlItemCondition.SelectedIndex = frm.ddlItemCondition.Items.Count - 1
+            Dim condition As String = frm.ddlItemCondition.Text
             Run(frm, "btnStoreItem_Click")
             frm.CtlShipToLocations.chkWorldwide.Checked = False
+            frm.ddlItemCondition.SelectedIndex = 0
             ' As Load Previous Item reopens the saved listing.
             Run(frm, "LoadPreviousItem", CLng(cDatabase.GetScalar("Select intSavedListingId from tblSavedListings")))
             Assert.True(frm.CtlShipToLocations.chkWorldwide.Checked)
+            Assert.NotEqual(frm.ddlItemCondition.Items(0).ToString, condition)
+            Assert.Equal(condition, frm.ddlItemCondition.Text)
         Finally
             answers.Stop()
             frm.Close()

@@ -62,7 +62,15 @@ Public Class SettingsTests
                 page.btnEditSave.PerformClick()
             Next
             Assert.Equal(1, CInt(cDatabase.GetScalar("Select Count(*) from ContactInfo")))
-            Assert.Equal("127.0.0.1", CType(OpenPage(admin, "Email Setup"), sfrmEmail).txtSmtpServer.Text)
+            ' Cancel leaves edit mode and shows the stored values again, so the typed text is not saved.
+            Dim cancelled As sfrmEmail = OpenPage(admin, "Email Setup")
+            Assert.Equal("127.0.0.1", cancelled.txtSmtpServer.Text)
+            cancelled.btnEditSave.PerformClick()
+            cancelled.txtSmtpServer.Text = "typed.example"
+            cancelled.btnCancel.PerformClick()
+            Assert.Equal("Edit", cancelled.btnEditSave.Text)
+            Assert.False(cancelled.txtSmtpServer.Enabled)
+            Assert.Equal("127.0.0.1", cancelled.txtSmtpServer.Text)
         Finally
             admin.Close()
         End Try
@@ -70,6 +78,33 @@ Public Class SettingsTests
         Assert.Equal("127.0.0.1", cSMTP.EmailSettings.SMTPServerName)
         Dim st As New cSetText
         Assert.Equal("From shop@127.0.0.1", st.ReplaceSetText("From {EMAIL}"))
+    End Sub
+
+    <Fact>
+    Public Sub APreferenceSetMadeWithAddNewIsSavedTwiceWithItsBankTransfer()
+        NewDataFolder("preferences")
+        cContext.Context = New ApiContext
+        Assert.True(New frmNewUser With {.Context = cContext.Context, .SiteId = SiteCodeType.UK, .eBayUserName = "seller1"}.LinkAccount())
+        ' Admin > Preferences: Add New "Courier EU" with Bank Xfer ticked and Save and Exit, then the set is
+        ' chosen, saved again, and chosen once more.
+        For opened As Integer = 1 To 3
+            Dim prefs As New frmPreferences With {.Context = cContext.Context}
+            prefs.Show()
+            Try
+                If opened = 1 Then
+                    prefs.btnAddNew.PerformClick()
+                    prefs.txtAddNew.Text = "Courier EU"
+                    prefs.btnAddPref.PerformClick()
+                    prefs.chkMoneyXferAtCheckout.Checked = True
+                Else
+                    prefs.cmbPreferenceName.SelectedIndex = prefs.cmbPreferenceName.FindStringExact("Courier EU")
+                    Assert.True(prefs.chkMoneyXferAtCheckout.Checked)
+                End If
+                If opened < 3 Then prefs.btnOK.PerformClick()
+            Finally
+                prefs.Close()
+            End Try
+        Next
     End Sub
 
     <Fact>

@@ -43,14 +43,20 @@ Public Class WebServicesTests
         End Try
     End Sub
 
+    ' The first run's setup after its steps that download the template categories and the most popular templates.
+    Private Shared Function SetupWithTemplateCatalogue() As frmInitialSetup
+        Dim frm As New frmInitialSetup
+        Assert.True(Invoke(frm, "RetrieveCategories"))
+        Assert.True(Invoke(frm, "GetListMostPopularTemplates"))
+        Assert.True(Invoke(frm, "RetrieveMostPopularTemplates"))
+        Return frm
+    End Function
+
     <Fact>
     Public Sub InitialSetupDownloadsTheTemplateCatalogueIntoTheDatabase()
         NewDataFolder("webservices")
         Try
-            Dim frm As New frmInitialSetup
-            Assert.True(Invoke(frm, "RetrieveCategories"))
-            Assert.True(Invoke(frm, "GetListMostPopularTemplates"))
-            Assert.True(Invoke(frm, "RetrieveMostPopularTemplates"))
+            Dim frm As frmInitialSetup = SetupWithTemplateCatalogue()
             Assert.Equal("Seasonal", cTemplates.GetCategoryNameForId(2))
             Assert.Equal(3, CInt(cDatabase.GetScalar("Select count(*) from Templates")))
 
@@ -61,6 +67,31 @@ Public Class WebServicesTests
             Assert.True(cDatabase.GetScalar("Select TemplateFilename from Templates where TemplateId=3").ToString.EndsWith("/templates/Seasonal/Winter.jpg"))
             Assert.Equal(1, CInt(cDatabase.GetScalar("Select count(*) from TemplateDownloads where TemplateId=0")))
             frm.Dispose()
+        Finally
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TemplateThumbnailsLeaveTheServerFreeForTheListingsNextCall()
+        NewDataFolder("webservices")
+        Try
+            SetupWithTemplateCatalogue().Dispose()
+            ' Choose Template downloads the thumbnail of each template clicked from the web-service server.
+            Dim frm As New frmTemplateChooser
+            frm.Show()
+            Try
+                Dim templates As List(Of TreeNode) = frm.tvCategories.Nodes.Cast(Of TreeNode).SelectMany(Function(c) c.Nodes.Cast(Of TreeNode)).ToList
+                Assert.Equal(3, templates.Count)
+                For Each node As TreeNode In templates
+                    frm.tvCategories.SelectedNode = node
+                    Assert.NotNull(frm.picSelectedTemplate.Image)
+                Next
+            Finally
+                frm.Close()
+            End Try
+            ' Then List Item asks the same server for its picture's name.
+            Assert.NotEqual("", [Global].GetRemoteImageFilename())
         Finally
             [Global].cnn.Close()
         End Try
