@@ -464,8 +464,8 @@ Public Class cTemplates
             tTemplate.TemplateId = rs.Fields("TemplateId").Value
             tTemplate.CatId = rs.Fields("CatId").Value
             tTemplate.Keywords = rs.Fields("Keywords").Value
-            GetAllTemplates(ctr) = New DalriRa.DalriRaWS.TemplateType
-            GetAllTemplates(ctr) = tTemplate
+            GetAllTemplates.SetValue(New DalriRa.DalriRaWS.TemplateType, ctr)
+            GetAllTemplates.SetValue(tTemplate, ctr)
             ctr = ctr + 1
             rs.MoveNext()
         Loop
