@@ -40,6 +40,9 @@ Public Class ctlPicView
 
     Public WriteOnly Property p_Image() As Image
         Set(ByVal value As Image)
+            ' Mono's libgdiplus paints no 24bpp image in a picture box its own size (AutoSize), so
+            ' a 32bpp copy is shown.
+            If Not value Is Nothing Then value = New Bitmap(value)
             picimage.Image = value
             ' AutoSize makes the picture box take the image's width, so the image is centred. With
             ' a control width of 120 and an image 100 wide, Left is 10.
