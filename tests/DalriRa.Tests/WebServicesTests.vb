@@ -87,17 +87,13 @@ Public Class WebServicesTests
                     frm.tvCategories.SelectedNode = node
                     Assert.NotNull(frm.picSelectedTemplate.Image)
                 Next
-                ' Load all template thumbnails, answered Yes and then read, downloads each one again.
-                Dim answers As New Timer With {.Interval = 100}
-                AddHandler answers.Tick, Sub()
-                                             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                                 If f.Modal Then f.DialogResult = DialogResult.Yes
-                                             Next
-                                         End Sub
-                answers.Start()
+                ' Load all template thumbnails, answered Yes and then "Update Completed" read, downloads each one again.
+                AnswerNextDialog(Sub(question)
+                                     question.DialogResult = DialogResult.Yes
+                                     AnswerNextDialog(Sub(completed) completed.DialogResult = DialogResult.OK)
+                                 End Sub)
                 frm.picSelectedTemplate.Image = Nothing
                 frm.btnLoadAllTemplateThumbs.PerformClick()
-                answers.Stop()
                 Assert.NotNull(frm.picSelectedTemplate.Image)
             Finally
                 frm.Close()
