@@ -1400,6 +1400,7 @@ Module [Global]
             Dim picture As New IO.MemoryStream
             response.GetResponseStream().CopyTo(picture)
             response.Close()
+            picture.Position = 0
             blah = System.Drawing.Bitmap.FromStream(picture)
             Return (blah)
         Catch ex As Exception

@@ -349,6 +349,9 @@ Public Class ctlItemView
             Return picBox.Image
         End Get
         Set(ByVal value As Image)
+            ' Mono's libgdiplus paints a 24bpp image in this picture box as white (as in ctlPicView), so
+            ' a 32bpp copy is shown.
+            If Not value Is Nothing Then value = New Bitmap(value)
             picBox.Image = value
         End Set
     End Property

@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Windows.Forms
 Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
@@ -108,13 +109,14 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub TheWatchListShowsACardForAnAuctionAndABuyItNowItem()
+    Public Sub TheWatchListShowsACardWithItsPictureForAnAuctionAndABuyItNowItem()
         NewDataFolder("watch")
         Dim ids As New List(Of String)
         For Each type As ListingTypeCodeType In {ListingTypeCodeType.Chinese, ListingTypeCodeType.FixedPriceItem}
             Dim it As New ItemType With {.Title = "Coin " & type.ToString, .ListingType = type, .ListingDuration = "Days_7", .Quantity = 1, .Currency = CurrencyCodeType.GBP}
             it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
             it.StartPrice = New AmountType With {.Value = 5, .currencyID = CurrencyCodeType.GBP}
+            it.PictureDetails = New PictureDetailsType With {.GalleryURL = "http://127.0.0.1:8750/images/" & type.ToString & ".jpg"}
             ids.Add(StandIn.AddListing("seller1", it))
             cWatchList.AddItemToWatchList(ids.Last)
         Next
@@ -126,12 +128,24 @@ Public Class SettingsTests
         th.t_ProcessWatchList(Nothing)
         ' The buying poll stores the watched items, an auction without Buy It Now among them.
         th.t_GetBuying(Nothing)
+        ' The auction's gallery picture, a red JPEG larger than the card's picture box, is in the cache.
+        Using red As New Bitmap(300, 200, Imaging.PixelFormat.Format24bppRgb)
+            Graphics.FromImage(red).Clear(Color.Red)
+            red.Save([Global].ImagePath & "\Thumbs\Chinese.jpg", Imaging.ImageFormat.Jpeg)
+        End Using
 
-        Dim frm As New frmWatch
+        Dim frm As New frmWatch With {.StartPosition = FormStartPosition.Manual, .Location = Point.Empty}
         frm.Show()
         Try
             Assert.Equal("2 Items in Watch List", frm.lblTotalInWatchList.Text)
             Assert.Equal(ids.OrderBy(Function(s) s), frm.FlowPanel.Controls.Cast(Of ctlItemView).Select(Function(c) CStr(c.p_ItemId)).OrderBy(Function(s) s))
+            ' The card shows the picture: its centre on the screen is red.
+            Dim pic As PictureBox = frm.FlowPanel.Controls.Cast(Of ctlItemView).First(Function(c) CStr(c.p_ItemId) = ids(0)).picBox
+            Application.DoEvents()
+            Using shot As New Bitmap(1, 1)
+                Graphics.FromImage(shot).CopyFromScreen(pic.PointToScreen(New Point(pic.Width \ 2, pic.Height \ 2)), Point.Empty, shot.Size)
+                Assert.True(shot.GetPixel(0, 0).R > 200 AndAlso shot.GetPixel(0, 0).G < 60, shot.GetPixel(0, 0).ToString)
+            End Using
         Finally
             frm.Close()
         End Try
