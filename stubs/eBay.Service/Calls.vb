@@ -903,7 +903,10 @@ Namespace eBay.Service.Call
                             Dim pr As PaginationResultType = Nothing
                             SearchResultItemArray = New SearchResultItemTypeCollection
                             For Each x As StandInItem In StandIn.Page(found, Pagination, 100, pr)
-                                SearchResultItemArray.Add(New SearchResultItemType With {.Item = s.View(x)})
+                                Dim it As ItemType = s.View(x)
+                                ' As eBay's search does, the first shipping option's cost is the default of a listing that names none.
+                                If it.ShippingDetails IsNot Nothing AndAlso it.ShippingDetails.DefaultShippingCost Is Nothing AndAlso it.ShippingDetails.ShippingServiceOptions IsNot Nothing AndAlso it.ShippingDetails.ShippingServiceOptions.Count > 0 Then it.ShippingDetails.DefaultShippingCost = it.ShippingDetails.ShippingServiceOptions(0).ShippingServiceCost
+                                SearchResultItemArray.Add(New SearchResultItemType With {.Item = it})
                             Next
                             PaginationResult = pr
                             HasMoreItems = Pagination IsNot Nothing AndAlso Pagination.PageNumber < pr.TotalNumberOfPages

@@ -145,6 +145,9 @@ Namespace eBay.Service.Core.Sdk
         Private Shared s_state As StandInState
         Private Shared s_site As XElement
         Private Shared ReadOnly Serializer As New XmlSerializer(GetType(StandInState))
+        Private Shared s_pictures As Net.HttpListener
+        ''' <summary>The port on 127.0.0.1 of the picture server.</summary>
+        Public Const PicturePort As Integer = 8751
         Friend Changed As Boolean
 
         Public ReadOnly Property State As StandInState
@@ -180,6 +183,7 @@ Namespace eBay.Service.Core.Sdk
         ''' <summary>Runs a request under the lock: loads the state at first use, settles ended auctions, saves after a change.</summary>
         Friend Shared Function Run(Of T)(ByVal body As Func(Of StandIn, T)) As T
             SyncLock Gate
+                ServePictures()
                 Dim s As New StandIn
                 s.Load()
                 s.Settle()
@@ -368,6 +372,8 @@ Namespace eBay.Service.Core.Sdk
                 .SecondChanceEligible = ended AndAlso si.Bids.Count > 1, .SecondChanceEligibleSpecified = True}
             it.ListingDetails.StartTimeSpecified = True
             it.ListingDetails.EndTimeSpecified = True
+            ' As eBay's server does, the first picture is the gallery picture of a listing that names none.
+            If it.PictureDetails IsNot Nothing AndAlso String.IsNullOrEmpty(it.PictureDetails.GalleryURL) AndAlso it.PictureDetails.PictureURL IsNot Nothing AndAlso it.PictureDetails.PictureURL.Count > 0 Then it.PictureDetails.GalleryURL = it.PictureDetails.PictureURL(0)
             it.ListingDetails.HasUnansweredQuestions = s_state.Messages.Exists(Function(m) m.ItemID = it.ItemID AndAlso m.MessageType = MessageTypeCodeType.AskSellerQuestion AndAlso Not m.Answered)
             Dim left As TimeSpan = si.Item.ListingDetails.EndTime - DateTime.UtcNow
             If left < TimeSpan.Zero OrElse ended Then left = TimeSpan.Zero
@@ -570,15 +576,46 @@ Namespace eBay.Service.Core.Sdk
             Return result
         End Function
 
-        ''' <summary>Keeps a copy of a local picture under the working folder and answers its file: URL.</summary>
+        ''' <summary>Keeps a copy of a local picture in eBayStandInPictures beside the state file and answers its URL on the picture server.</summary>
         Friend Shared Function StorePicture(ByVal localFile As String) As String
             If Not File.Exists(localFile) Then Throw New ApiException("Picture file " & localFile & " does not exist.")
-            Dim dir As String = Path.Combine(Path.GetDirectoryName(Path.GetFullPath(StatePath)), "eBayStandInPictures")
-            Directory.CreateDirectory(dir)
-            Dim target As String = Path.Combine(dir, Guid.NewGuid.ToString("N") & Path.GetExtension(localFile))
-            File.Copy(localFile, target)
-            Return New Uri(target).AbsoluteUri
+            Directory.CreateDirectory(PictureFolder)
+            Dim name As String = Guid.NewGuid.ToString("N") & Path.GetExtension(localFile)
+            File.Copy(localFile, Path.Combine(PictureFolder, name))
+            Return "http://127.0.0.1:" & PicturePort & "/" & name
         End Function
+
+        Private Shared ReadOnly Property PictureFolder As String
+            Get
+                Return Path.Combine(Path.GetDirectoryName(Path.GetFullPath(StatePath)), "eBayStandInPictures")
+            End Get
+        End Property
+
+        ''' <summary>Serves the kept pictures over http on 127.0.0.1, as eBay's picture service hosts them; started at the first call.</summary>
+        Private Shared Sub ServePictures()
+            If s_pictures IsNot Nothing Then Return
+            s_pictures = New Net.HttpListener
+            s_pictures.Prefixes.Add("http://127.0.0.1:" & PicturePort & "/")
+            s_pictures.Start()
+            Dim serve As New Threading.Thread(Sub()
+                                                  Do
+                                                      Dim ctx As Net.HttpListenerContext = s_pictures.GetContext
+                                                      Dim f As String = Path.Combine(PictureFolder, Path.GetFileName(ctx.Request.Url.AbsolutePath))
+                                                      Try
+                                                          If File.Exists(f) Then
+                                                              Dim data() As Byte = File.ReadAllBytes(f)
+                                                              ctx.Response.OutputStream.Write(data, 0, data.Length)
+                                                          Else
+                                                              ctx.Response.StatusCode = 404
+                                                          End If
+                                                          ctx.Response.Close()
+                                                      Catch ex As Exception
+                                                          ' The caller went away before the answer was written.
+                                                      End Try
+                                                  Loop
+                                              End Sub) With {.IsBackground = True}
+            serve.Start()
+        End Sub
 
         Friend Shared Function Page(Of T)(ByVal all As IList(Of T), ByVal p As PaginationType, ByVal defaultPerPage As Integer, ByRef result As PaginationResultType) As List(Of T)
             Dim per As Integer = defaultPerPage

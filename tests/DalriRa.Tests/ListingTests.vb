@@ -115,13 +115,36 @@ Public Class ListingTests
             Dim listed As ItemType = New eBay.Service.Call.GetItemCall(Seller()).GetItem(frm.TxtItemId.Text)
             ' The first picture is the site's gallery picture; both pictures stand in the description at the
             ' addresses the upload step gave them, and those are what the web service's picture log holds.
-            Assert.Equal(IO.File.ReadAllBytes(files(0)), IO.File.ReadAllBytes(New Uri(listed.PictureDetails.PictureURL(0)).LocalPath))
+            Assert.Equal(IO.File.ReadAllBytes(files(0)), New Net.WebClient().DownloadData(listed.PictureDetails.PictureURL(0)))
             Dim server As String = New Uri(Global.DalriRa.My.MySettings.Default.DalriRa_DalriRaWS_Service1).GetLeftPart(UriPartial.Authority)
             Dim logged As XElement = XElement.Load(server & "/records/pictures.xml").Elements().Single(Function(l) l.Attribute("ListingId").Value = listed.ItemID)
             Assert.Equal(2, logged.Elements("Picture").Count)
             For Each url As XElement In logged.Elements("Picture")
                 Assert.Contains(url.Value, listed.Description)
             Next
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AListedItemIsFoundWithItsFirstPictureAsGalleryPictureAndItsShippingCost()
+        NewDataFolder("listing")
+        Dim frm As frmCreateListing = OpenCreateListing()
+        Dim answers As Timer = AnswerDialogs()
+        Try
+            Dim files() As String = FillListing(frm, "front", "back")
+            Dim back As New Drawing.Bitmap(32, 24)
+            back.Save(files(1), Drawing.Imaging.ImageFormat.Jpeg)
+            frm.CtlShipping1.cboShipping1.SelectedIndex = 1
+            frm.CtlShipping1.txtShippingCost1.Text = "5.35"
+            Run(frm, "BtnAddItem_Click")
+
+            ' As Buying > Search asks; its tiles fetch the gallery picture and show the default shipping cost.
+            Dim found As ItemType = New cGetSearchResults With {.Context = Seller()}.GetSearchResults("penny", False, False, False, 0, 0, "", SearchSortOrderCodeType.SortByEndDate, Now, False, 1).Items(0).Item
+            Assert.Equal(New Drawing.Size(64, 48), [Global].ImageDownload(found.PictureDetails.GalleryURL).Size)
+            Assert.Equal(5.35, found.ShippingDetails.DefaultShippingCost.Value, 2)
         Finally
             answers.Stop()
             frm.Close()
