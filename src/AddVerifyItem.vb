@@ -96,9 +96,9 @@ Public Class AddVerifyItem
 
             ''-----
             If Itemdetails.PictureList Is Nothing Then
-                ' Needs Item.PictureDetails to exist, which on a fresh instance FillItem creates
-                ' only when a gallery flag is set. Otherwise this throws and GetItem returns
-                ' Nothing; an empty SelectedPics does the same.
+                ' Item.PictureDetails is created here when FillItem left none. An empty
+                ' SelectedPics throws and GetItem returns Nothing.
+                If Item.PictureDetails Is Nothing Then Item.PictureDetails = New PictureDetailsType
                 If TemplateItem = cTemplates.TemplateListingType.MultipleItems Then
                     Dim i As Integer = GetCheckedGalleryItem(DescItems)
                     Item.PictureDetails.GalleryURL = DescItems(i).UploadedFilename
@@ -117,6 +117,7 @@ Public Class AddVerifyItem
                 Dim imageNew As Image = CType(imageOld.Clone, Image)
 
                 If GalleryImageRotated Then
+                    imageOld.Dispose()
                     imageOld = RotatImage.DoRotate(imageNew, 90)
                 End If
                 imageNew = CType(imageOld.Clone, Image)
@@ -255,6 +256,8 @@ Public Class AddVerifyItem
             Item.Charity.CharityListing = True
             Item.Charity.CharityID = ItemDetails.CharityId
             Item.Charity.DonationPercent = ItemDetails.CharityPercentage
+        Else
+            Item.Charity = Nothing
         End If
 
         Item.Description = ItemDetails.Description
@@ -372,8 +375,9 @@ Public Class AddVerifyItem
 
         'paypal stuff
         Item.PayPalEmailAddress = ItemDetails.PaypalEmailAddress
+        Item.AutoPay = False
         If ItemDetails.BuyNowImmediate Then
-            ' AutoPay is only ever set to True here and never back to False.
+            ' AutoPay is cleared above and set to True only here.
             If ImmediatePaymentPossible() Then Item.AutoPay = True
         End If
 
@@ -443,6 +447,7 @@ Public Class AddVerifyItem
                     VerifyCall.Timeout = 30000
                     VerifyCall.PictureFileList.Add(PictureFile)
                     PictureList.Add("http://i2.ebayimg.com/abc/M28/dummy" & PictureNumber.ToString & ".jpg")
+                    PictureNumber += 1
                 Next
                 'set item picturedetailsType
                 Item.PictureDetails.PictureURL = New StringCollection
@@ -463,6 +468,7 @@ Public Class AddVerifyItem
                 temp.FeeCollection = FeeCollection2
             Else
                 temp.FeeCollection = Nothing
+                temp.ErrorString = "Network is not available."
             End If
             Return temp
         Catch ex As Exception
@@ -504,6 +510,7 @@ Public Class AddVerifyItem
                     Dim imageOld As Bitmap = Bitmap.FromFile(photoPath)
                     Dim RotatImage As New RotateImage
                     Dim imageNew As Image = CType(imageOld.Clone, Image)
+                    imageOld.Dispose()
                     imageOld = RotatImage.DoRotate(imageNew, photoRotate)
 
                     imageNew = CType(imageOld.Clone, Image)
@@ -538,6 +545,7 @@ Public Class AddVerifyItem
                 Dim imageNew As Image = CType(imageOld.Clone, Image)
 
                 If GalleryImageRotated Then
+                    imageOld.Dispose()
                     imageOld = RotatImage.DoRotate(imageNew, 90)
                 End If
                 imageNew = CType(imageOld.Clone, Image)
