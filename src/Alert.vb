@@ -115,8 +115,11 @@ Public Class Alert
                                                       3, _
                                                       1}
 
+    Private Shared LastIdTicks As Long = 0
+    Private Shared ReadOnly IdLock As New Object
+
     ''' <summary>
-    ''' The row ID is the current time in ticks, as text; RemoveAlert finds the row by it. Each row
+    ''' The row ID is the current time in ticks, as text, moved past the last ID when needed; RemoveAlert finds the row by it. Each row
     ''' counts as one item, and rows start with Notified = False. Selling alerts keep the default
     ''' TransactionId "0".
     ''' </summary>
@@ -126,7 +129,12 @@ Public Class Alert
 
         db.UpdateInit()
 
-        db.UpdateAdd("ID", Now.Ticks.ToString)
+        Dim IdTicks As Long = Now.Ticks
+        SyncLock IdLock
+            If IdTicks <= LastIdTicks Then IdTicks = LastIdTicks + 1
+            LastIdTicks = IdTicks
+        End SyncLock
+        db.UpdateAdd("ID", IdTicks.ToString)
         db.UpdateAdd("AlertType", AlertType.ToString)
         db.UpdateAdd("UserId", CurrentUserID)
         db.UpdateAdd("NumItems", 1)
@@ -318,9 +326,13 @@ Public Class Alert
         ' are doubled to keep the SQL literals intact.
         Dim rst As Recordset = cDatabase.GetRecordSet("Select * from AlertLog where ItemId='" & Replace(ItemId, "'", "''") & "' And TransactionId='" & Replace(TransactionId, "'", "''") & "'")
         Do While Not rst.EOF
-            If rst.Fields("AlertType").Value = AlertType.ToString Then Return True
+            If rst.Fields("AlertType").Value = AlertType.ToString Then
+                Res = True
+                Exit Do
+            End If
             rst.MoveNext()
         Loop
+        rst.Close()
 
         Return Res
 
