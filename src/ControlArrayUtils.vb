@@ -41,7 +41,7 @@ Public Class ControlArrayUtils
             intLoc = ctl.Name.ToLower().IndexOf(controlName.ToLower() & separator)
             ' A position of 0 means the name starts with the prefix. The comparison ignores case.
             If intLoc = 0 Then
-                Dim strIndex As String = ctl.Name.Substring(controlName.Length)
+                Dim strIndex As String = ctl.Name.Substring(controlName.Length + Len(separator))
                 ' Only an all-digit suffix counts, so lbl1a is ignored.
                 If IsInteger(strIndex) Then
                     If Val(strIndex) > controlIndex Then
@@ -92,7 +92,7 @@ Public Class ControlArrayUtils
         For Each ctl In frm.Controls
             LocInt = ctl.Name.ToLower().IndexOf(controlName.ToLower() & separator)
             If LocInt = 0 Then
-                BaseName = ctl.Name.Substring(controlName.Length)
+                BaseName = ctl.Name.Substring(controlName.Length + Len(separator))
                 If IsInteger(BaseName) Then
                     If Val(BaseName) > iControlIndex Then
                         iControlIndex = Val(BaseName)
