@@ -49,8 +49,8 @@ Public Class ControlResizer
 
     Public Sub FormResized(ByVal frm As Form)
 
-        ' Errors 438 and 11 resume at the next statement, so one failing control does not stop the
-        ' rest. Errors 5 and 80000 end quietly, and any other error shows a message.
+        ' Errors 438, 11 and 5 resume at the next statement, so one failing control does not stop the
+        ' rest. Error 80000 ends quietly, and any other error shows a message.
         On Error GoTo ErrHandler
 
 
@@ -175,12 +175,12 @@ Public Class ControlResizer
                     ControlObject.Font = New Font(ControlObject.Font.Name, ControlObject.Height / 2, _
                         ControlObject.Font.Style, GraphicsUnit.Pixel)
                 Case 2 'Add
-                    ControlObject.Height = ControlObject.Height + dY
+                    ControlObject.Font = New Font(ControlObject.Font.Name, ControlObject.Font.Size + dY, _
+                        ControlObject.Font.Style, ControlObject.Font.Unit)
                 Case 3 'Add, not below 0
-                    If ControlObject.Height + dY < 0 Then
-                        ControlObject.Height = 0
-                    Else
-                        ControlObject.Height = ControlObject.Height + dY
+                    If ControlObject.Font.Size + dY > 0 Then
+                        ControlObject.Font = New Font(ControlObject.Font.Name, ControlObject.Font.Size + dY, _
+                            ControlObject.Font.Style, ControlObject.Font.Unit)
                     End If
             End Select
 
@@ -199,7 +199,7 @@ ErrHandler:
             Exit Sub
         End If
         If Err.Number = &H5 Then
-            Exit Sub
+            Err.Clear() : Resume Next
         End If
         MsgBox2.MsgBox3("Error " & Err.Number & vbCrLf & Err.Description, "cControlResizer.FormResized", MsgBox2.MsgType.ProgramError)
         Exit Sub
