@@ -424,9 +424,9 @@ Partial Public Class FrmAddTemplateItem
 
                 ' Slot 0 of ModArray holds the gallery picture file name.
                 ModArray(0) = rsAddItem.Fields("GalleryPictureFilename").Value
-                rsAddItem.Close()
             End If
         End If
+        rsAddItem.Close()
     End Sub
 
 #End Region
