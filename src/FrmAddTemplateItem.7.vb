@@ -87,6 +87,7 @@ Partial Public Class FrmAddTemplateItem
             End If
         Next i
         FillTemplateInfo()
+        If TxtTitle.Text = "" Then Exit Sub
 
         Dim f As New frmTemplateChooser
         Dim oldtemplate As TemplateType
@@ -203,7 +204,7 @@ Partial Public Class FrmAddTemplateItem
         If UseAutoScroll Then Return
         ' The tab control takes its top from Panel8 and its left from the Go button. Its height
         ' grows by exactly the distance its top moves up, so the bottom edge stays put.
-        tabCtlListingType.Width = tabCtlListingType.Width + (tabCtlListingType.Width - btnSuggestedCategoriesGo.Left)
+        tabCtlListingType.Width = tabCtlListingType.Width + (tabCtlListingType.Left - btnSuggestedCategoriesGo.Left)
         tabCtlListingType.Height = tabCtlListingType.Height + (tabCtlListingType.Top - Panel8.Top)
         tabCtlListingType.Left = btnSuggestedCategoriesGo.Left
         tabCtlListingType.Top = Panel8.Top
@@ -565,6 +566,7 @@ Partial Public Class FrmAddTemplateItem
         End If
 
         FillTemplateInfo()
+        If TxtTitle.Text = "" Then Exit Sub
         Dim f As New frmTemplateChooser
         Dim oldtemplate As TemplateType
         oldtemplate = mGlobals.LastTemplate
