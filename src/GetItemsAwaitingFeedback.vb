@@ -88,7 +88,7 @@ Public Class GetItemsAwaitingFeedback
                     str2 = str2 & "" & intfeedback.FeedbackComments(i).FollowupReplaced & ","
                     str1 = str1 & "[ItemID], "
                     str2 = str2 & "'" & Replace(intfeedback.FeedbackComments(i).ItemID, "'", "''") & "',"
-                    If intfeedback.FeedbackComments(i).ItemPrice Is Nothing = False Then str1 = str1 & "[ItemPrice], " : str2 = str2 & "" & intfeedback.FeedbackComments(i).ItemPrice.Value.ToString & ","
+                    If intfeedback.FeedbackComments(i).ItemPrice Is Nothing = False Then str1 = str1 & "[ItemPrice], " : str2 = str2 & "" & intfeedback.FeedbackComments(i).ItemPrice.Value.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                     str1 = str1 & "[ItemTitle], "
                     str2 = str2 & "'" & Replace(intfeedback.FeedbackComments(i).ItemTitle, "'", "''") & "',"
                     str1 = str1 & "[ResponseReplaced], "
@@ -104,13 +104,15 @@ Public Class GetItemsAwaitingFeedback
                     cnn.Execute(str)
                 Else
                     ReachedExistingFB = True
+                    rs.Close()
                     Exit For
                 End If
                 rs.Close()
             Next
             Return ReachedExistingFB
         Catch ex As Exception
-            rs.Close()
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+            Throw
         End Try
     End Function
     Private Function GetFeedbackInt(ByVal UserID As String, ByVal WriteToDB As Boolean, ByVal pagenum As Integer) As FeedbackType
