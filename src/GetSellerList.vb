@@ -86,7 +86,9 @@ Public Class GetSellerList
         SQLStr = ""
         SQLValues = ""
 
+        Try
         For i = 0 To UBound(SellerList) - 1
+            If String.IsNullOrEmpty(SellerList(i).itemid) Then Continue For
             ' A listing counts as known only for the current user, so the same ListingID under
             ' another user is inserted again.
             SQLStr = "Select * from Listings where ListingID='" & Replace(SellerList(i).itemid, "'", "''") & "' and UserID=" & CurrentUserID.ToString
@@ -118,9 +120,9 @@ Public Class GetSellerList
                 SQLStr = SQLStr & "[ListingID],"
                 SQLValues = SQLValues & "?,"
                 SQLStr = SQLStr & "[StartPrice],"
-                SQLValues = SQLValues & "" & iteminfo.StartPrice & ","
+                SQLValues = SQLValues & "" & iteminfo.StartPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 SQLStr = SQLStr & "[CurrentPrice],"
-                SQLValues = SQLValues & "" & iteminfo.CurrentPrice & ","
+                SQLValues = SQLValues & "" & iteminfo.CurrentPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 SQLStr = SQLStr & "[CurrencyId],"
                 SQLValues = SQLValues & "" & iteminfo.CurrentPriceCurrency & ","
                 SQLStr = SQLStr & "[BidCount],"
@@ -130,9 +132,9 @@ Public Class GetSellerList
                 SQLStr = SQLStr & "[WatchCount],"
                 SQLValues = SQLValues & "" & SellerList(i).WatchCount & ","
                 SQLStr = SQLStr & "[ReservePrice],"
-                SQLValues = SQLValues & "" & iteminfo.ReservePrice & ","
+                SQLValues = SQLValues & "" & iteminfo.ReservePrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 SQLStr = SQLStr & "[BuyItNowPrice],"
-                SQLValues = SQLValues & "" & iteminfo.BuyItNowPrice & ","
+                SQLValues = SQLValues & "" & iteminfo.BuyItNowPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 SQLStr = SQLStr & "[DonateToCharity],"
                 SQLValues = SQLValues & "" & iteminfo.Charity.DonateToCharity & ","
                 SQLStr = SQLStr & "[DonateToCharityName],"
@@ -180,7 +182,7 @@ Public Class GetSellerList
                     Al.RemoveFromAlertQ(cAlerts.AlertType.aSellQuestion, SellerList(i).itemid, 0)
                 End If
                 SQLStr = "Update Listings set "
-                SQLStr = SQLStr & "CurrentPrice=" & SellerList(i).CurrentPrice.ToString & ","
+                SQLStr = SQLStr & "CurrentPrice=" & SellerList(i).CurrentPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 SQLStr = SQLStr & "BidCount=" & SellerList(i).BidCount.ToString & ","
                 SQLStr = SQLStr & "WatchCount=" & SellerList(i).WatchCount.ToString & ","
                 SQLStr = SQLStr & "QuantitySold=" & SellerList(i).QuantitySold.ToString & ","
@@ -211,6 +213,9 @@ Public Class GetSellerList
                 cgab.GetBidders(SellerList(i).itemid)
             End If
         Next
+        Finally
+            If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' The state parameter matches the WaitCallback/TimerCallback signature and is not read.
@@ -516,7 +521,7 @@ Public Class GetSellerList
                     SellerListOut(i).EndTime = currItem.ListingDetails.EndTime.ToUniversalTime
                     ' For running listings with unanswered questions, the watch count is replaced
                     ' by the one from the item details call.
-                    If currItem.ListingDetails.EndTime > DateTime.UtcNow Then
+                    If currItem.ListingDetails.EndTime.ToUniversalTime > DateTime.UtcNow Then
                         If currItem.ListingDetails.HasUnansweredQuestions Then
                             cgm.Itemid = currItem.ItemID
                             Dim msgs() As GetMessages.GetMessageType
@@ -543,10 +548,11 @@ Public Class GetSellerList
             Return SellerListOut
 
         Catch Ex As Exception
-            ' The error text is left in slot 0 of SellerListOut. The function's return value is
-            ' not assigned on this path.
+            ' The error text is left in slot 0 of SellerListOut, and that array is returned on
+            ' this path.
             ReDim SellerListOut(1)
             SellerListOut(0).ErrorStr = Ex.Message
+            Return SellerListOut
 
         End Try
 
