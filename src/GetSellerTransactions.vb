@@ -4,8 +4,8 @@ Imports eBay.Service.Core.Soap
 Public Class GetSellerTransactions
     Public Context As eBay.Service.Core.Sdk.ApiContext
     Dim DaysOld As Integer = 14
-    Dim TimeConstraintStr As String = " and EndTime > #" & Format(DateAdd(DateInterval.Month, -1, Now), "MM/dd/yyyy HH:mm:ss") & "#"
-    Dim TimeConstraintStr2 As String = " and EndTime > #" & Format(Now(), "MM/dd/yyyy HH:mm:ss") & "#"
+    Dim TimeConstraintStr As String = " and EndTime > #" & Format(DateAdd(DateInterval.Month, -1, Now), "MM\/dd\/yyyy HH\:mm\:ss") & "#"
+    Dim TimeConstraintStr2 As String = " and EndTime > #" & Format(Now(), "MM\/dd\/yyyy HH\:mm\:ss") & "#"
 
     Private Shared Function SqlText(ByVal Value As String) As String
         Return Replace(Value, "'", "''")
@@ -59,6 +59,7 @@ Public Class GetSellerTransactions
 
         SQL = "Select * from listings where UserID=" & CurrentUserID.ToString & " And (QuantitySold < Quantity) "
 
+        TimeConstraintStr2 = " and EndTime > #" & Format(Now(), "MM\/dd\/yyyy HH\:mm\:ss") & "#"
         SQL = SQL & TimeConstraintStr2
         RS.Open(SQL)
 
@@ -304,6 +305,7 @@ Public Class GetSellerTransactions
 
                 SQL = "Select * from Listings where ListingID='" & SqlText(SellerTrans(i).ItemID) & "' and UserID=" & CurrentUserID.ToString
                 RS.Open(SQL)
+                Try
                 If RS.EOF Then
                     'if the listing is not in the database.  Retrieve the details and add it.
                     Dim ListingItem As New GetItemDetails
@@ -320,13 +322,13 @@ Public Class GetSellerTransactions
                     SQLColumns = SQLColumns & "[ListingID],"
                     SQLValues = SQLValues & "'" & SqlText(SellerTrans(i).ItemID) & "',"
                     SQLColumns = SQLColumns & "[StartPrice],"
-                    SQLValues = SQLValues & "" & info.StartPrice & ","
+                    SQLValues = SQLValues & "" & info.StartPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                     SQLColumns = SQLColumns & "[CurrencyId],"
                     SQLValues = SQLValues & "" & info.CurrentPriceCurrency & ","
                     SQLColumns = SQLColumns & "[ReservePrice],"
-                    SQLValues = SQLValues & "" & info.ReservePrice & ","
+                    SQLValues = SQLValues & "" & info.ReservePrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                     SQLColumns = SQLColumns & "[BuyItNowPrice],"
-                    SQLValues = SQLValues & "" & info.BuyItNowPrice & ","
+                    SQLValues = SQLValues & "" & info.BuyItNowPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                     SQLColumns = SQLColumns & "[DonateToCharity],"
                     SQLValues = SQLValues & "" & info.Charity.DonateToCharity & ","
                     SQLColumns = SQLColumns & "[DonateToCharityName],"
@@ -350,7 +352,9 @@ Public Class GetSellerTransactions
                     SQL = SQLColumns & SQLValues
                     cnn.Execute(SQL, RecordsAffected)
                 End If
-                RS.Close()
+                Finally
+                    RS.Close()
+                End Try
             Else
                 MsgBox2.MsgBox3("Blank Entry", "Get Seller Transactions", MsgBox2.MsgType.ProgramError)
             End If
@@ -375,6 +379,9 @@ Public Class GetSellerTransactions
             Dim i As Integer = 0
             For Each Trans As TransactionType In SellerTransCollection
                 SellerTrans(i).ItemID = Trans.Item.ItemID
+                If Trans.CreatedDateSpecified Then
+                    SellerTrans(i).CreatedDate = Trans.CreatedDate
+                End If
                 SellerTrans(i).TransactionID = Trans.TransactionID
                 SellerTrans(i).TransactionPrice = Trans.TransactionPrice.Value
                 SellerTrans(i).TransactionCurrency = Trans.TransactionPrice.currencyID
