@@ -23,8 +23,8 @@ Public Class GetUnsoldItems
         rs.Close()
     End Sub
     ''' <summary>
-    ''' Fetches the unsold listings of the last 14 days and passes each id to AddToDB. Every
-    ''' exception is swallowed, so a failed call records nothing.
+    ''' Fetches the unsold listings of the last 14 days and passes each id to AddToDB. An
+    ''' exception is passed on to the caller once the remaining items have been processed.
     ''' </summary>
     Public Sub l()
         Try
@@ -39,17 +39,24 @@ Public Class GetUnsoldItems
 
             Dim listing As New eBay.Service.Core.Soap.ItemListCustomizationType()
             Dim li As Integer
-            If lAPI.UnsoldListReturn.ItemArray.Count > 0 Then
+            If lAPI.UnsoldListReturn IsNot Nothing AndAlso lAPI.UnsoldListReturn.ItemArray IsNot Nothing AndAlso lAPI.UnsoldListReturn.ItemArray.Count > 0 Then
+                Dim firstError As Exception = Nothing
                 'count the ended items
                 For li = 0 To lAPI.UnsoldListReturn.ItemArray.Count - 1
-                    ' If an ItemID is not numeric, CLng throws and the remaining items are
-                    ' skipped.
-                    AddToDB(CLng(lAPI.UnsoldListReturn.ItemArray(li).ItemID))
+                    ' If an ItemID is not numeric, CLng throws; the remaining items are
+                    ' still processed and the first error is raised afterwards.
+                    Try
+                        AddToDB(CLng(lAPI.UnsoldListReturn.ItemArray(li).ItemID))
+                    Catch itemEx As Exception
+                        If firstError Is Nothing Then firstError = itemEx
+                    End Try
                 Next
+                If firstError IsNot Nothing Then Throw firstError
             End If
 
         Catch ex As Exception
             ' this method throws exceptions
+            Throw
         End Try
     End Sub
 End Class
