@@ -106,7 +106,7 @@ Public Class ImageColorTransforms
     '''    (0 1 0 0 0)
     '''    (0 0 1 0 0)
     '''    (0 0 0 1 0)
-    '''    (b b b 1 1)
+    '''    (b b b 0 1)
     ''' </pre>
     ''' </remarks>
     Public Function SetBrightness(ByVal img As Image, ByVal Brightness As Single) As Boolean
@@ -119,7 +119,7 @@ Public Class ImageColorTransforms
                        New Single() {0, 1, 0, 0, 0}, _
                        New Single() {0, 0, 1, 0, 0}, _
                        New Single() {0, 0, 0, 1, 0}, _
-                       New Single() {Brightness, Brightness, Brightness, 1, 1}})
+                       New Single() {Brightness, Brightness, Brightness, 0, 1}})
         Return draw_adjusted_image(img, mx)
     End Function
 
@@ -134,7 +134,7 @@ Public Class ImageColorTransforms
     ''' <param name="blue">factor for blue</param>
     ''' <param name="alpha">factor for alpha transparency</param>
     ''' <returns>True if no error</returns>
-    Public Function ColorLevelAdjust(ByVal img As Image, ByVal red As Single, ByVal green As Single, ByVal blue As Single, Optional ByVal alpha As Single = 0) As Boolean
+    Public Function ColorLevelAdjust(ByVal img As Image, ByVal red As Single, ByVal green As Single, ByVal blue As Single, Optional ByVal alpha As Single = 1) As Boolean
         Dim r As Single = red
         Dim g As Single = green
         Dim b As Single = blue
@@ -191,7 +191,7 @@ Public Class ImageColorTransforms
     '''			(0 -1  0  0 0)
     '''			(0  0 -1  0 0)
     '''			(0  0  0  1 0)
-    '''			(0  0  0  0 1)
+    '''			(1  1  1  0 1)
     ''' </remarks>
     Public Function negative(ByVal img As Image) As Boolean
         Dim mx As ColorMatrix = New ColorMatrix(New Single()() _
@@ -199,7 +199,7 @@ Public Class ImageColorTransforms
                    New Single() {0, -1, 0, 0, 0}, _
                    New Single() {0, 0, -1, 0, 0}, _
                    New Single() {0, 0, 0, 1, 0}, _
-                   New Single() {0, 0, 0, 0, 1}})
+                   New Single() {1, 1, 1, 0, 1}})
         Return draw_adjusted_image(img, mx)
     End Function
 
@@ -235,8 +235,7 @@ Public Class ImageColorTransforms
         Try
             ' The pixels are copied first, so DrawImage reads from a separate bitmap while it
             ' writes onto img.
-            Dim bm As New Bitmap(img)
-            Dim ia As New ImageAttributes
+            Using bm As New Bitmap(img), ia As New ImageAttributes
             ia.SetColorMatrix(cm)
 
             Dim size As New Rectangle(0, 0, img.Width, img.Height)
@@ -244,6 +243,7 @@ Public Class ImageColorTransforms
             Dim g As Graphics = Graphics.FromImage(img)
             g.DrawImage(bm, size, 0, 0, img.Width, img.Height, GraphicsUnit.Pixel, ia)
             g.Dispose()
+            End Using
 
             Return True
         Catch
