@@ -33,9 +33,9 @@ Public Class LabelSelect
 
     Public Sub drawlabels()
 
-        ' The grid goes straight to the screen. Panel1_Paint draws nothing, so any repaint of the
-        ' panel clears it.
-        Dim pDraw As Graphics = Panel1.CreateGraphics
+        ' The grid goes straight to the screen. Panel1_Paint draws it again whenever the panel is
+        ' repainted.
+        Using pDraw As Graphics = Panel1.CreateGraphics, blackPen As New Pen(Drawing.Color.Black)
 
         ' A quarter of the panel is kept for m_labelX + 1 equal gaps and the rest is split between
         ' the labels. With a width of 204 and 2 columns, the gap is 51 / 3 = 17 and the label
@@ -47,14 +47,16 @@ Public Class LabelSelect
 
         For x As Integer = 0 To m_labelX - 1
             For y As Integer = 0 To m_labelY - 1
-                pDraw.DrawRectangle(New Pen(Drawing.Color.Black), New Rectangle(xgap + (itemwidth + xgap) * x, heightgap + (itemheight + heightgap) * y, itemwidth, itemheight))
+                pDraw.DrawRectangle(blackPen, New Rectangle(xgap + (itemwidth + xgap) * x, heightgap + (itemheight + heightgap) * y, itemwidth, itemheight))
             Next
         Next
+        End Using
     End Sub
     Private Sub LabelSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+        If m_labelX > 0 AndAlso m_labelY > 0 Then InitialiseLabels(m_LabelNumber)
     End Sub
 
     Private Sub Panel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel1.Click
@@ -70,7 +72,7 @@ Public Class LabelSelect
 
         Dim seldisplayx As Integer = -1
         Dim seldisplayy As Integer = -1
-        Dim pDraw As Graphics = Panel1.CreateGraphics
+        Using pDraw As Graphics = Panel1.CreateGraphics, blackPen As New Pen(Drawing.Color.Black), redPen As New Pen(Drawing.Color.Red)
 
         Dim itemwidth As Integer = (Panel1.Width - Panel1.Width / 4) / m_labelX
         Dim xgap As Integer = Panel1.Width / 4 / (m_labelX + 1)
@@ -92,29 +94,30 @@ Public Class LabelSelect
         ' Redraws every cell in black first so the red outline from the last pick is removed.
         For x = 0 To m_labelX - 1
             For y = 0 To m_labelY - 1
-                pDraw.DrawRectangle(New Pen(Drawing.Color.Black), New Rectangle(xgap + (itemwidth + xgap) * x, heightgap + (itemheight + heightgap) * y, itemwidth, itemheight))
+                pDraw.DrawRectangle(blackPen, New Rectangle(xgap + (itemwidth + xgap) * x, heightgap + (itemheight + heightgap) * y, itemwidth, itemheight))
             Next
         Next
         m_LabelNumber = -1
         If seldisplayx > -1 Then
-            pDraw.DrawRectangle(New Pen(Drawing.Color.Red), New Rectangle(xgap + (itemwidth + xgap) * seldisplayx, heightgap + (itemheight + heightgap) * seldisplayy, itemwidth, itemheight))
+            pDraw.DrawRectangle(redPen, New Rectangle(xgap + (itemwidth + xgap) * seldisplayx, heightgap + (itemheight + heightgap) * seldisplayy, itemwidth, itemheight))
             ' Row-major numbering: with 2 columns, row 2 column 1 gives 2 * 2 + 1 = 5.
             m_LabelNumber = m_labelX * seldisplayy + seldisplayx
         End If
+        End Using
 
     End Sub
 
     Public Sub InitialiseLabels(ByVal LabelNum)
         Dim seldisplayx As Integer = -1
         Dim seldisplayy As Integer = -1
-        ' Reverses the numbering: 5 Mod 2 = 1 and 5 \ 2 = 2. With -1, Mod gives -1, so no cell is
-        ' marked and -1 is kept.
+        ' Reverses the numbering: 5 Mod 2 = 1 and 5 \ 2 = 2. With -1, Mod gives -1 or, with one
+        ' column, \ gives -1, so no cell is marked and -1 is kept.
         seldisplayx = LabelNum Mod m_labelX
         seldisplayy = LabelNum \ m_labelX
 
         Dim x, y As Integer
 
-        Dim pDraw As Graphics = Panel1.CreateGraphics
+        Using pDraw As Graphics = Panel1.CreateGraphics, blackPen As New Pen(Drawing.Color.Black), redPen As New Pen(Drawing.Color.Red)
 
         Dim itemwidth As Integer = (Panel1.Width - Panel1.Width / 4) / m_labelX
         Dim xgap As Integer = Panel1.Width / 4 / (m_labelX + 1)
@@ -123,14 +126,15 @@ Public Class LabelSelect
 
         For x = 0 To m_labelX - 1
             For y = 0 To m_labelY - 1
-                pDraw.DrawRectangle(New Pen(Drawing.Color.Black), New Rectangle(xgap + (itemwidth + xgap) * x, heightgap + (itemheight + heightgap) * y, itemwidth, itemheight))
+                pDraw.DrawRectangle(blackPen, New Rectangle(xgap + (itemwidth + xgap) * x, heightgap + (itemheight + heightgap) * y, itemwidth, itemheight))
             Next
         Next
         m_LabelNumber = -1
-        If seldisplayx > -1 Then
-            pDraw.DrawRectangle(New Pen(Drawing.Color.Red), New Rectangle(xgap + (itemwidth + xgap) * seldisplayx, heightgap + (itemheight + heightgap) * seldisplayy, itemwidth, itemheight))
+        If seldisplayx > -1 AndAlso seldisplayy > -1 Then
+            pDraw.DrawRectangle(redPen, New Rectangle(xgap + (itemwidth + xgap) * seldisplayx, heightgap + (itemheight + heightgap) * seldisplayy, itemwidth, itemheight))
             m_LabelNumber = m_labelX * seldisplayy + seldisplayx
         End If
+        End Using
 
     End Sub
     Public Event Finished(ByVal labelnumber As Integer)
