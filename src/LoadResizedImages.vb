@@ -28,8 +28,11 @@ Public Class LoadResizedImages
       Dim ImageBitmap As New Bitmap(ImageFilename)
       Dim Image As Image
 
-      Image = ConstrainProportions(ImageBitmap, pWidth, Dimensions.Width)
-      ImageBitmap.Dispose()
+      Try
+         Image = ConstrainProportions(ImageBitmap, pWidth, Dimensions.Width)
+      Finally
+         ImageBitmap.Dispose()
+      End Try
       Return Image
    End Function
    ''' <summary>
