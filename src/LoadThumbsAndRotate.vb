@@ -106,6 +106,9 @@ Public Class LoadThumbsAndRotate
       ElseIf Orientation = ExifReader.Orientations.RightTop Then
          ' flip along the y = x axis
          BiggerImage = RI.DoRotate(InImage, 90)
+      Else
+         ' other orientations are left as they are
+         BiggerImage = InImage
       End If
       Return BiggerImage
 
