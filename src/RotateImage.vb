@@ -7,8 +7,7 @@ Public Class RotateImage
     ''' rotated and then disposed.
     ''' </summary>
     Public Function DoRotate(ByVal InImage As System.Drawing.Image, ByVal RotateFactor As Integer) As System.Drawing.Image
-        Dim abitmap As New Bitmap(InImage.Height, InImage.Width)
-        abitmap = InImage
+        Dim abitmap As Image = InImage
         Select Case RotateFactor
             Case 180
                 abitmap.RotateFlip(RotateFlipType.Rotate180FlipNone)
