@@ -214,7 +214,7 @@ Public Class cTurboLister
 
     ''' <summary>
     ''' Writes the current field values as one ListedItems row plus one ShippingCalculator row. A
-    ''' field that is Nothing is left out of the write. Nothing here means no row read so far had a
+    ''' field that is Nothing is left out of the write. Nothing here means the current row had no
     ''' value in that column.
     ''' </summary>
     Private Sub Update()
@@ -293,6 +293,7 @@ Public Class cTurboLister
     ''' </summary>
     Public Sub ReadTurboListerDatabase(ByVal CSVFilename As String)
         Dim lReturnString As New System.IO.StreamReader(CSVFilename)
+        Try
         Dim lColumns() As String
         Dim lLine As String
         Dim lCurrent As String
@@ -303,8 +304,8 @@ Public Class cTurboLister
         ' contain a quoted comma.
         lColumns = Split(lLine, ",")
 
-        ' The same instance is reused for every row and no field is reset. A blank cell therefore
-        ' keeps the previous row's value, which Update then saves again.
+        ' The same instance is reused for every row. A blank cell sets its field back to Nothing so
+        ' the previous row's value is not saved again.
         While lReturnString.EndOfStream = False
             lLine = lReturnString.ReadLine
             lLine2 = ParseLine(lLine)
@@ -313,13 +314,15 @@ Public Class cTurboLister
             ' Cells are matched to headers by position, so a row with more cells than header
             ' columns goes past the end of lColumns and throws.
             For Each lCurrent In lLine2
-                If lCurrent <> "" Then SetProperty(lColumns(lCount), lCurrent)
+                If lCurrent <> "" Then SetProperty(lColumns(lCount), lCurrent) Else SetProperty(lColumns(lCount), Nothing)
                 lCount = lCount + 1
             Next
             ' Runs once per data line, so N rows give N ListedItems rows.
             Update()
         End While
-        lReturnString.Close()
+        Finally
+            lReturnString.Close()
+        End Try
     End Sub
 
     Private Shared Function ParseLine(ByVal oneLine As String) As String()
@@ -576,6 +579,7 @@ Public Class cTurboListerTLFormat
     ''' </summary>
     Public Sub ReadTurboListerDatabaseTLF(ByVal CSVFilename As String, Optional ByVal LineNum As Integer = 0)
         Dim lReturnString As New System.IO.StreamReader(CSVFilename)
+        Try
         Dim lColumns() As String
         Dim lLine As String
         Dim lCurrent As String
@@ -611,7 +615,9 @@ Public Class cTurboListerTLFormat
                 Next
             End While
         End If
-        lReturnString.Close()
+        Finally
+            lReturnString.Close()
+        End Try
     End Sub
 
     Private Shared Function ParseLine(ByVal oneLine As String) As String()
