@@ -32,9 +32,10 @@ Public Class WebRetrieve
             Dim myHttpWebResponse As HttpWebResponse = CType(myHttpWebRequest.GetResponse, HttpWebResponse)
             myStream = myHttpWebResponse.GetResponseStream()
 
-            ' An upper bound of 100000 gives 100001 elements, so at most that many bytes are read
-            ' and written to disk.
+            ' An upper bound of 100000 gives 100001 elements; the body is read through this buffer
+            ' in chunks and gathered in msData before being written to disk.
             Dim bBuffer(100000) As Byte
+            Dim msData As New MemoryStream()
             Dim iBytesToRead As Integer
             Dim iTotalBytesRead As Integer
             Dim iBytesRead As Integer
@@ -46,23 +47,23 @@ Public Class WebRetrieve
 
             While iBytesToRead > 0
 
-                ' Read may return fewer bytes than asked. Each call fills on from where the last
-                ' one stopped, until the stream ends or the buffer is full.
-                iBytesRead = myStream.Read(bBuffer, iTotalBytesRead, iBytesToRead)
+                ' Read may return fewer bytes than asked. Each chunk is appended to msData,
+                ' until the stream ends.
+                iBytesRead = myStream.Read(bBuffer, 0, iBytesToRead)
                 If iBytesRead = 0 Then
                     Exit While
                 End If
+                msData.Write(bBuffer, 0, iBytesRead)
                 iTotalBytesRead += iBytesRead
-                iBytesToRead -= iBytesRead
             End While
 
             ' FileMode.Create overwrites any earlier file with the same name.
             loadStream = New FileStream(BuildOutFilename(fileURL), FileMode.Create, IO.FileAccess.Write)
-            loadStream.Write(bBuffer, 0, iTotalBytesRead)
+            loadStream.Write(msData.GetBuffer(), 0, iTotalBytesRead)
 
-            ' On success this returns before endDownload is raised. The Finally block still closes
-            ' both streams.
-            Return BuildOutFilename(fileURL)
+            ' On success the result is set here and endDownload is raised after the Finally block
+            ' closes both streams.
+            DownFile = BuildOutFilename(fileURL)
 
         Catch
 
@@ -79,7 +80,7 @@ Public Class WebRetrieve
 
         End Try
 
-        ' This line is reached only after an exception, and the function then returns Nothing.
+        ' This line is reached on success and after an exception; after an exception the function returns Nothing.
         RaiseEvent endDownload(fileURL)
 
     End Function
@@ -109,14 +110,16 @@ Public Class WebRetrieve
         Try
 
             Dim request As HttpWebRequest = CType(WebRequest.Create(infile), HttpWebRequest)
-            Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
-            Dim s As Stream = response.GetResponseStream()
+            Using response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+                Dim s As Stream = response.GetResponseStream()
 
-            ' The body is decoded as text with the reader's default encoding. On an error a
-            ' message is shown and Nothing is returned.
-            Dim sr As New StreamReader(s)
+                ' The body is decoded as text with the reader's default encoding. On an error a
+                ' message is shown and Nothing is returned.
+                Using sr As New StreamReader(s)
 
-            RetrievePicture = sr.ReadToEnd()
+                    RetrievePicture = sr.ReadToEnd()
+                End Using
+            End Using
 
         Catch ex As Exception
             MsgBox2.MsgBox3(ex.Message, "cWebRetrieve.RetrievePicture", MsgBox2.MsgType.ProgramError)
