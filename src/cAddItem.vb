@@ -119,6 +119,7 @@ Public Class cAddItem
             handlePictures(DalriRa, preview)
         Catch ex As Exception
             cLogging.LogProgress("handle pictures " & ex.Message)
+            Return ""
         End Try
 
         Dim ok As Boolean = True
@@ -206,7 +207,7 @@ Public Class cAddItem
                     cTemplates.ReplaceBracketed(gallerySection, "{MAIN_IMAGE_FILENAME}", picCollection(1).RotatedFilename)
                 End If
 
-                If picCount2 < 9 Then
+                If picCount2 > 1 AndAlso picCount2 < 9 Then
                     cTemplates.ReplaceBracketed(gallerySection, "{MAIN_IMAGE_WIDTH}", 400)
                 Else
                     If picCount2 = 1 Then
@@ -273,7 +274,7 @@ Public Class cAddItem
 
                 fullTemplateString = Replace(fullTemplateString, imagesContainerTag, gallerySection)
             Else
-                cTemplates.ReplaceBracketed(fullTemplateString, "{MAIN_IMAGE_FILENAME}", picCollection(1).RotatedFilename)
+                cTemplates.ReplaceBracketed(fullTemplateString, "{MAIN_IMAGE_FILENAME}", "")
             End If
 
         End If
@@ -724,8 +725,11 @@ Public Class cAddItem
                     End Try
                 End If
                 Try
-                    imgResized.Save(filename, System.Drawing.Imaging.ImageFormat.Bmp)
+                    imgResized.Save(filename, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Catch ex As Exception
+                    cLogging.LogProgress("save rotated image " & ex.Message)
+                    imgResized.Dispose()
+                    Return False
                 End Try
                 imgResized.Dispose()
 
@@ -1395,7 +1399,9 @@ Public Class cAddItem
                 item.HitCounter = HitCounterCodeType.BasicStyle
             End If
 
+            ok = True
         End If
+        rsTmp.Close()
 
         item = Nothing
 
@@ -1560,7 +1566,7 @@ Public Class cAddItem
         cLogging.LogProgress("txtintShippingOptions - " & intTxtOpStr)
         database.UpdateAdd("txtintShippingOptions", intTxtOpStr)
         Dim txtCalcShip As String = ""
-        If item.ShippingDetails.CalculatedShippingRate IsNot Nothing Then
+        If item.ShippingDetails IsNot Nothing AndAlso item.ShippingDetails.CalculatedShippingRate IsNot Nothing Then
             txtCalcShip &= item.ShippingDetails.CalculatedShippingRate.PackageDepth.Value.ToString & ","
             txtCalcShip &= item.ShippingDetails.CalculatedShippingRate.PackageLength.Value.ToString & ","
             txtCalcShip &= item.ShippingDetails.CalculatedShippingRate.PackageWidth.Value.ToString & ","
@@ -1593,14 +1599,16 @@ Public Class cAddItem
             database.UpdateAdd("nvListingEnhancements", "")
         End If
 
-        database.UpdateAdd("nvInsuranceOption", item.ShippingDetails.InsuranceOption.ToString)
-        If item.ShippingDetails.InsuranceFee IsNot Nothing Then
-            database.UpdateAdd("decInsuranceFee", item.ShippingDetails.InsuranceFee.Value)
-        End If
-        If item.ShippingDetails.InternationalInsuranceDetails IsNot Nothing Then
-            database.UpdateAdd("nvIntInsuranceOption", item.ShippingDetails.InternationalInsuranceDetails.InsuranceOption.ToString)
-            If item.ShippingDetails.InternationalInsuranceDetails.InsuranceFee IsNot Nothing Then
-                database.UpdateAdd("decIntInsuranceFee", item.ShippingDetails.InternationalInsuranceDetails.InsuranceFee.Value)
+        If item.ShippingDetails IsNot Nothing Then
+            database.UpdateAdd("nvInsuranceOption", item.ShippingDetails.InsuranceOption.ToString)
+            If item.ShippingDetails.InsuranceFee IsNot Nothing Then
+                database.UpdateAdd("decInsuranceFee", item.ShippingDetails.InsuranceFee.Value)
+            End If
+            If item.ShippingDetails.InternationalInsuranceDetails IsNot Nothing Then
+                database.UpdateAdd("nvIntInsuranceOption", item.ShippingDetails.InternationalInsuranceDetails.InsuranceOption.ToString)
+                If item.ShippingDetails.InternationalInsuranceDetails.InsuranceFee IsNot Nothing Then
+                    database.UpdateAdd("decIntInsuranceFee", item.ShippingDetails.InternationalInsuranceDetails.InsuranceFee.Value)
+                End If
             End If
         End If
 
@@ -1717,7 +1725,9 @@ Public Class cAddItem
         outText = outText & item.SubTitle
 
         outText = outText & item.Quantity.ToString
-        outText = outText & item.StartPrice.Value.ToString
+        If item.StartPrice IsNot Nothing Then
+            outText = outText & item.StartPrice.Value.ToString
+        End If
 
         outText = outText & item.ListingDuration
         outText = outText & item.ListingType.ToString
