@@ -57,7 +57,7 @@ Public Class cAdverts
             AdvertLog(i).AdvertId = Adverts(i).AdvertId
 
         Next
-        CampaignId = Adverts(0).CampaignId 'all adverts have the same campaign Id (depending on what campaign US region required) so just use first one
+        If Adverts.Length > 0 Then CampaignId = Adverts(0).CampaignId 'all adverts have the same campaign Id (depending on what campaign US region required) so just use first one
         AdvertCounter = 1
 
     End Sub
