@@ -1,5 +1,6 @@
 #Region "Imports"
 Imports VB = Microsoft.VisualBasic
+Imports System.Globalization
 #End Region
 ''' <summary>
 ''' Builds the alert lists for the current user from the local WatchList, BidList and Items tables.
@@ -27,10 +28,10 @@ Public Class cBuyingAlerts
                 sMain = "Select * from WatchList,Items where items.itemid=watchlist.itemid and WatchList.userid=" & CurrentUserID.ToString
                 ' The #...# literal is written month first, so it must stay MM/dd/yyyy whatever
                 ' the machine's culture is.
-                sMain = sMain & " AND (Endtime > #" & VB.Format(VB.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+                sMain = sMain & " AND (Endtime > #" & VB.Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
                 ' For example, an AlertTime of 15 at 12:00 UTC matches items ending after 12:00
                 ' and before 12:15.
-                sMain = sMain & " AND (Endtime < #" & VB.Format(VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(I).AlertTime, VB.Now.ToUniversalTime), "MM/dd/yyyy HH:mm:ss") & "#) "
+                sMain = sMain & " AND (Endtime < #" & VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(I).AlertTime, VB.Now.ToUniversalTime).ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
                 sMain = sMain & " Order by Endtime"
                 rs.Open(sMain)
                 Do While Not rs.EOF
@@ -62,8 +63,8 @@ Public Class cBuyingAlerts
             i = 0
             For i = 0 To 2
                 sMain = "Select * from BidList,Items where items.itemid=bidlist.itemid and BidList.userid=" & CurrentUserID.ToString
-                sMain = sMain & " AND (Endtime > #" & VB.Format(VB.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
-                sMain = sMain & " AND (Endtime < #" & VB.Format(VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(i).AlertTime, VB.Now.ToUniversalTime), "MM/dd/yyyy HH:mm:ss") & "#) "
+                sMain = sMain & " AND (Endtime > #" & VB.Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
+                sMain = sMain & " AND (Endtime < #" & VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(i).AlertTime, VB.Now.ToUniversalTime).ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
                 sMain = sMain & " Order by Endtime"
                 rs.Open(sMain)
                 alerts(i) = New VB.Collection
@@ -94,7 +95,7 @@ Public Class cBuyingAlerts
             rs.ActiveConnection = cnn
             rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
             sMain = "Select * from BidList,Items where items.itemid=bidlist.itemid and BidList.userid=" & CurrentUserID.ToString
-            sMain = sMain & " AND (Endtime > #" & VB.Format(VB.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+            sMain = sMain & " AND (Endtime > #" & VB.Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
             ' Doubling single quotes keeps a name containing an apostrophe inside the SQL string
             ' literal.
             sMain = sMain & " AND (HighBidderUserId <> '" & VB.Replace(CurrentUserName, "'", "''") & "') "
@@ -141,7 +142,7 @@ Public Class cBuyingAlerts
         rs.ActiveConnection = cnn
         rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         sMain = "Select * from BidList,Items where items.itemid=bidlist.itemid and BidList.userid=" & CurrentUserID.ToString
-        sMain = sMain & " AND (Endtime > #" & VB.Format(VB.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sMain = sMain & " AND (Endtime > #" & VB.Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
         sMain = sMain & " AND (HighBidderUserId <> '" & VB.Replace(CurrentUserName, "'", "''") & "') "
         sMain = sMain & " Order by Endtime"
         rs.Open(sMain)
@@ -174,8 +175,8 @@ Public Class cBuyingAlerts
         ' first found in.
         For i = 0 To 2
             sMain = "Select * from BidList,Items where items.itemid=bidlist.itemid and BidList.userid=" & CurrentUserID.ToString
-            sMain = sMain & " AND (Endtime > #" & VB.Format(VB.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
-            sMain = sMain & " AND (Endtime < #" & VB.Format(VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(i).AlertTime, VB.Now.ToUniversalTime), "MM/dd/yyyy HH:mm:ss") & "#) "
+            sMain = sMain & " AND (Endtime > #" & VB.Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
+            sMain = sMain & " AND (Endtime < #" & VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(i).AlertTime, VB.Now.ToUniversalTime).ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
             sMain = sMain & " Order by Endtime"
             rs.Open(sMain)
             Do While Not rs.EOF
@@ -205,8 +206,8 @@ Public Class cBuyingAlerts
         Next
         For i = 0 To 2
             sMain = "Select * from WatchList,Items where items.itemid=watchlist.itemid and WatchList.userid=" & CurrentUserID.ToString
-            sMain = sMain & " AND (Endtime > #" & VB.Format(VB.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
-            sMain = sMain & " AND (Endtime < #" & VB.Format(VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(i).AlertTime, VB.Now.ToUniversalTime), "MM/dd/yyyy HH:mm:ss") & "#) "
+            sMain = sMain & " AND (Endtime > #" & VB.Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
+            sMain = sMain & " AND (Endtime < #" & VB.DateAdd(VB.DateInterval.Minute, DalriRa.BuyingAlerts(i).AlertTime, VB.Now.ToUniversalTime).ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture) & "#) "
             sMain = sMain & " Order by Endtime"
             rs.Open(sMain)
             Do While Not rs.EOF
