@@ -32,6 +32,8 @@ Public Class cCategories
                 End If
                 r.Close()
             End While
+        Else
+            r.Close()
         End If
         Return CString
     End Function
