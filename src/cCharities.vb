@@ -52,6 +52,7 @@ Public Class cCharities
             MyCharities.Add(Report)
             rsLocal.MoveNext()
         Loop
+        rsLocal.Close()
 
         Return MyCharities
     End Function
@@ -109,6 +110,7 @@ Public Class cCharities
         Dim aCharityList As eBay.Service.Core.Soap.CharityInfoTypeCollection = GetCharities()
         If aCharityList Is Nothing Then
             bCheck = False
+            aCharityList = New eBay.Service.Core.Soap.CharityInfoTypeCollection
         End If
         Dim aCharity As eBay.Service.Core.Soap.CharityInfoType
         For Each aCharity In aCharityList
@@ -162,7 +164,7 @@ Public Class cCharities
             Dim cdm As Integer
             For Each cdm In aCharity.CharityDomain
                 db.UpdateInit()
-                db.UpdateAdd("CharityId", aCharity.id)
+                db.UpdateAdd("CharityId", ID)
                 db.UpdateAdd("CharityDomainId", cdm)
                 oReturn = db.CreateWrite("CharityDomainMapping", "")
                 iRecordsAffected = oReturn.RecordsAffected
