@@ -76,6 +76,7 @@ Public Class cDatabaseCreator
 
         Try
             rs.Open(strSQL)
+            rs.Close()
         Catch ex As Exception
             result = False
         End Try
