@@ -191,6 +191,7 @@ Public Class cEmailsInvoices
         TOTALVATAMOUNT = GetValueFromDB(RS, "")
         BUYER_NOTE = GetValueFromDB(RS, "")
         OTHER_FEES = GetValueFromDB(RS, "")
+        RS.Close()
         'Print out the CHANGE section
 
         intext = Replace(intext, "{BUYERUSERNAME}", BUYERUSERNAME)
