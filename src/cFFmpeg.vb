@@ -87,6 +87,7 @@ Public Class cFFmpeg
         Dim Duration As String
         Dim DurationSecs As Single
         Dim ProgValue As Single
+        Dim CompletedRaised As Boolean = False
 
         Dim NoExtensionFilename As String
 
@@ -132,15 +133,16 @@ Public Class cFFmpeg
         StandardError = cmdProcess.StandardError
         stderr = ""
         stdout = ""
+        OutputString = ""
         DurationSecs = 0
 
         ' Only stderr is read, because ffmpeg writes its info and progress there. Reaching the end
         ' of the stream also means the process has finished.
         While StandardError.EndOfStream = False
             stderr = StandardError.ReadLine
-            ' OutputString is a field and keeps text from earlier conversions on the same
-            ' instance. Lines are joined with no separator.
-            OutputString &= stderr
+            ' OutputString is a field and is cleared at the start of each conversion.
+            ' Lines are separated by line breaks.
+            OutputString &= stderr & vbCrLf
             If InStr(stderr, "Duration") > 0 Then
                 'get the duration for progress bar
                 Duration = Mid(stderr, InStr(stderr, "Duration") + "Duration".Length + 2)
@@ -150,9 +152,9 @@ Public Class cFFmpeg
             If InStr(stderr, "time=") > 0 Then
 
                 ProgValue = GetCurrentPosition(stderr)
-                ' Can fire more than once. Until a Duration line has been seen, DurationSecs is 0,
-                ' so every time= line fires it.
-                If ProgValue >= DurationSecs Then
+                ' Fires once, and only after a Duration line has been seen.
+                If DurationSecs > 0 AndAlso ProgValue >= DurationSecs AndAlso Not CompletedRaised Then
+                    CompletedRaised = True
                     RaiseEvent Completed(OutputString)
                 End If
 
