@@ -151,7 +151,7 @@ Public Class cFeedback
     ''' <summary>
     ''' Inserts the page's entries in order until it meets an ID already stored for CurrentUserID.
     ''' It returns True once such an ID is found and False when every entry was new. An exception
-    ''' also gives False.
+    ''' is passed on to the caller.
     ''' </summary>
     Private Function WriteToDatabase(ByVal intfeedback As FeedbackType) As Boolean
         Dim isNew As Boolean
@@ -280,6 +280,7 @@ Public Class cFeedback
                     ' Stops at the first stored ID. Later entries on this page and later pages are
                     ' not checked.
                     isNew = True
+                    rs.Close()
                     Exit For
                 End If
                 rs.Close()
@@ -287,7 +288,8 @@ Public Class cFeedback
             Return isNew
 
         Catch ex As Exception
-            rs.Close()
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+            Throw
         End Try
 
     End Function
@@ -365,6 +367,7 @@ Public Class cFeedback
 
             Catch ex As Exception
                 returnfeedback.ErrorMessage = ex.Message
+                Return returnfeedback
             End Try
             Exit Do
 Back:
