@@ -95,6 +95,7 @@ Public Class cFieldFiller
                     End Try
                 ElseIf ctl.GetType Is GetType(CheckBox) Then
                     Dim FieldName As String = Mid(ctl.Name, 4)
+                    CType(ctl, CheckBox).Checked = False
                     Try
                         CType(ctl, CheckBox).Checked = rs(FieldName).Value
                     Catch ex As Exception
@@ -118,6 +119,7 @@ Public Class cFieldFiller
                     End Try
                 ElseIf ctl.GetType Is GetType(RadioButton) Then
                     Dim FieldName As String = Mid(ctl.Name, 4)
+                    CType(ctl, RadioButton).Checked = False
                     Try
                         CType(ctl, RadioButton).Checked = rs(FieldName).Value
                     Catch ex As Exception
