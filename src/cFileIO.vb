@@ -9,7 +9,7 @@ Public Class cFileIO
     ''' Overwrites any existing file. Returns outFilename on success and "" on any failure.
     ''' </summary>
     Public Function WriteBinary(ByVal outBytes() As Byte, ByVal outFilename As String) As String
-        Dim outFile As FileStream
+        Dim outFile As FileStream = Nothing
         Dim outPut As BinaryWriter
         Try
             outFile = New IO.FileStream(outFilename, FileMode.Create)
@@ -18,6 +18,7 @@ Public Class cFileIO
             outPut.Close()
             outFile.Close()
         Catch ex As Exception
+            If outFile IsNot Nothing Then outFile.Close()
             Return ""
         End Try
        
