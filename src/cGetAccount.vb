@@ -45,6 +45,7 @@ Public Class GetAllBidders
     Sub GetBidders(ByVal itemid As String)
 
         Dim bidders() As GetAllBiddersType = v1_2_GetAllBidders(itemid, eBay.Service.Core.Soap.GetAllBiddersModeCodeType.ViewAll)
+        If bidders Is Nothing Then Exit Sub
         Dim i As Integer
         Dim RSSearch As New ADODB.Recordset
         Dim msg As Object
@@ -55,7 +56,7 @@ Public Class GetAllBidders
         For i = 0 To UBound(bidders) - 1
             Dim strsql As String, sqlinsert As String, sqlselect As String
             ' Doubling single quotes keeps quoted values inside their string literals.
-            strsql = "Select * from Bids where UserID=" & [Global].CurrentUserID.ToString & " AND OfferUserID='" & Replace(bidders(i).OfferUserID, "'", "''") & "' and MaxBid=" & bidders(i).MaxBid & " and offer=" & bidders(i).Offer & " and ItemId='" & Replace(itemid, "'", "''") & "'"
+            strsql = "Select * from Bids where UserID=" & [Global].CurrentUserID.ToString & " AND OfferUserID='" & Replace(bidders(i).OfferUserID, "'", "''") & "' and MaxBid=" & bidders(i).MaxBid.ToString(System.Globalization.CultureInfo.InvariantCulture) & " and offer=" & bidders(i).Offer.ToString(System.Globalization.CultureInfo.InvariantCulture) & " and ItemId='" & Replace(itemid, "'", "''") & "'"
             RSSearch.Open(strsql, , -1, -1)
             If RSSearch.EOF = True Then
                 ' The column list and value list are built in step. Each optional field appends to
@@ -71,9 +72,9 @@ Public Class GetAllBidders
                     sqlselect = sqlselect & "'" & Replace(bidders(i).itemid.ToString, "'", "''") & "',"
                 End If
                 sqlinsert = sqlinsert & "[MaxBid],"
-                sqlselect = sqlselect & "" & bidders(i).MaxBid.ToString & ","
+                sqlselect = sqlselect & "" & bidders(i).MaxBid.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlinsert = sqlinsert & "[offer],"
-                sqlselect = sqlselect & "" & bidders(i).Offer.ToString & ","
+                sqlselect = sqlselect & "" & bidders(i).Offer.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlinsert = sqlinsert & "[Quantity],"
                 sqlselect = sqlselect & "" & bidders(i).Quantity.ToString & ","
                 sqlinsert = sqlinsert & "[TimeBid],"
@@ -145,6 +146,7 @@ Public Class GetAllBidders
             ' Nothing.
             v1_2_GetAllBidders = GABResults
         Catch ex As Exception
+            ReDim GABResults(0)
             GABResults(0).ErrorStr = ex.Message
         End Try
     End Function
