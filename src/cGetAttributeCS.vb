@@ -256,6 +256,10 @@ Public Class cGetAttributeCS
             If InStr(sTest, "<PresentationInstruction>") = 1 Then
                 ProcessPresentation(sTest)
                 sTest = Mid(sTest, InStr(sTest, "</PresentationInstruction>") + "</PresentationInstruction>".Length)
+            Else
+                ReDim Me.AttOrder(0)
+                ReDim AttTypes(0)
+                ReDim OrderInRow(0)
             End If
 
             ' Jump to the attribute list
@@ -306,6 +310,8 @@ Public Class cGetAttributeCS
                         TrimString(sTest, "MessageTop")
                     ElseIf InStr(sTest, "</Initial>") = 1 Then
                         TrimString(sTest, "Initial")
+                    ElseIf InStr(sTest, "<Initial>") = 1 Then
+                        TrimString(sTest, "Initial")
                     ElseIf InStr(sTest, "</HelpText>") = 1 Then
                         TrimString(sTest, "HelpText")
                     ElseIf InStr(sTest, "<HelpText>") = 1 Then
@@ -334,7 +340,7 @@ Public Class cGetAttributeCS
                         If InStr(sTest, "<ValidationRules></ValidationRules>") = 0 Then
                             sTest = Mid(sTest, InStr(sTest, "<Rule>"))
 
-                            sRuleName = RuleGetName(sTest)
+                            sRuleName = RuleGetName(Mid(sTest, 1, InStr(sTest, "</ValidationRules>")))
 
                             ' RuleGetName returns "" once no <Name> remains, which ends this loop.
                             Do While sRuleName <> ""
@@ -348,7 +354,7 @@ Public Class cGetAttributeCS
                                 End If
                                 If sRuleName = "DoubleRangeValidationRule" Then
                                 End If
-                                sRuleName = RuleGetName(sTest)
+                                sRuleName = RuleGetName(Mid(sTest, 1, InStr(sTest, "</ValidationRules>")))
                             Loop
                             TrimString(sTest, "ValidationRules")
                         Else
@@ -359,9 +365,9 @@ Public Class cGetAttributeCS
                         lxValues = CInt(GetValue(sTest, "count"))
                         db.UpdateAdd("ValueCount", lxValues)
 
-                        ' Starting the search at 2 skips the <ValueList tag at position 1 and
-                        ' lands on the first <Value item.
-                        sTest = Mid(sTest, InStr(2, sTest, "<Value"))
+                        ' This skips the <ValueList opening tag at position 1 and lands on the
+                        ' first <Value item, or on </ValueList> when the list is empty.
+                        sTest = Mid(sTest, InStr(sTest, ">") + 1)
 
                         ' send the attribute value
                         db.UpdateAdd("AttributeID", ID)
@@ -472,6 +478,7 @@ Public Class cGetAttributeCS
                         End If
 
                         RecordsAffected = db.CreateWrite("CatsAttributes", "").RecordsAffected
+                        sTest = Mid(sTest, InStr(sTest, ">") + 1)
                     End If
 
                 End While
