@@ -92,11 +92,11 @@ Public Class cGetCategoryFeatures
     Public Function getItemsWithNoConditionSet() As Collection
 
         Dim _returnValue As New Collection
+        Dim _rds As New ADODB.Recordset
 
         Try
 
             Dim _selectQuery As String = "Select * from tblSavedListings where intItemConditionId < 1"
-            Dim _rds As New ADODB.Recordset
             _rds.ActiveConnection = cnn
             _rds.Open(_selectQuery)
             While Not _rds.EOF
@@ -142,6 +142,8 @@ Public Class cGetCategoryFeatures
         Catch ex As Exception
 
 
+        Finally
+            If _rds.State = ADODB.ObjectStateEnum.adStateOpen Then _rds.Close()
         End Try
 
         Return _returnValue
@@ -155,11 +157,11 @@ Public Class cGetCategoryFeatures
     Public Function getItemsWithNoConditionSetTemp() As Collection
 
         Dim _returnValue As New Collection
+        Dim _rds As New ADODB.Recordset
 
         Try
 
             Dim _selectQuery As String = "Select * from tblSavedListings where intItemConditionId < 1"
-            Dim _rds As New ADODB.Recordset
             _rds.ActiveConnection = cnn
             _rds.Open(_selectQuery)
             While Not _rds.EOF
@@ -198,6 +200,8 @@ Public Class cGetCategoryFeatures
         Catch ex As Exception
 
 
+        Finally
+            If _rds.State = ADODB.ObjectStateEnum.adStateOpen Then _rds.Close()
         End Try
 
         Return _returnValue
