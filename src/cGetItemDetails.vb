@@ -29,6 +29,7 @@ Public Class cGetItemDetails
         rs.CursorType = 3
         Dim tmpsql As String = "Select * from items where ItemID='" & Replace(itemid, "'", "''") & "'"
         rs.Open(tmpsql)
+        Try
         If rs.EOF = False Then
             ItemDetails.Title = rs.Fields("Title").Value
             If rs.Fields("SubTitle").Value Is DBNull.Value = False Then ItemDetails.SubTitle = rs.Fields("SubTitle").Value Else ItemDetails.SubTitle = ""
@@ -41,7 +42,7 @@ Public Class cGetItemDetails
             ItemDetails.BuyItNowItem = InStr(tmpstr, "FixedPrice") > 0
             Dim tmpBuyItNowPrice As Single = rs.Fields("BuyItNowPrice").Value
             If ItemDetails.BuyItNowItem = True Then
-                ItemDetails.BuyItNowPrice = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(ItemDetails.CurrentPrice, "0.00")
+                ItemDetails.BuyItNowPrice = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(rs.Fields("CurrentPrice").Value, "0.00")
             ElseIf ItemDetails.Bids = 0 And tmpBuyItNowPrice > 0 Then
                 ItemDetails.BuyItNowPrice = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(tmpBuyItNowPrice, "0.00")
             End If
@@ -50,8 +51,10 @@ Public Class cGetItemDetails
             Else
                 ItemDetails.Shipping = "--.--"
             End If
-            rs.Close()
         End If
+        Finally
+            rs.Close()
+        End Try
         Return ItemDetails
     End Function
 End Class
