@@ -152,6 +152,7 @@ Public Class cGetMemberMessages
             End If
             AddMessagesToDB(collExchanges)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
