@@ -71,7 +71,7 @@ Public Class cGetMyeBayBuying
         'clean out any items no longer closing soon
         While x <= ClosingSoonCol.Count
             ele = CType(ClosingSoonCol.Item(x), ClosingSoonType)
-            If ele.EndTime > Now.ToUniversalTime Then
+            If ele.EndTime < Now.ToUniversalTime Then
                 ClosingSoonCol.Remove(x)
             Else
                 x += 1
@@ -81,11 +81,11 @@ Public Class cGetMyeBayBuying
         SQLstr = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
         ' The # delimiters and month-first format make a Jet date literal, which is read as
         ' month/day whatever the machine's locale.
-        SQLstr = SQLstr & " AND (Endtime > #" & Format(System.DateTime.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        SQLstr = SQLstr & " AND (Endtime > #" & Format(System.DateTime.Now.ToUniversalTime, "MM\/dd\/yyyy HH\:mm\:ss") & "#) "
         ' The window runs from now to 310 minutes ahead in UTC. For example, at 12:00 UTC it
         ' covers listings ending before 17:10 UTC. AddToDB stores EndTime as UTC, which is why
         ' both bounds use ToUniversalTime.
-        SQLstr = SQLstr & " AND (Endtime < #" & Format(DateAdd(DateInterval.Minute, 310, System.DateTime.Now.ToUniversalTime), "MM/dd/yyyy HH:mm:ss") & "#) "
+        SQLstr = SQLstr & " AND (Endtime < #" & Format(DateAdd(DateInterval.Minute, 310, System.DateTime.Now.ToUniversalTime), "MM\/dd\/yyyy HH\:mm\:ss") & "#) "
         SQLstr = SQLstr & " Order by Endtime"
         rs.Open(SQLstr)
 
@@ -256,7 +256,7 @@ Public Class cGetMyeBayBuying
         rs.CursorType = CursorTypeEnum.adOpenDynamic
         ' Rows stored without an ItemId, such as an order-level row matched only on OrderId, are
         ' left out, so an order is counted through its per-item rows.
-        SQLstr = "Select * from WonItems where UserId=" & CurrentUserID.ToString & " and ItemId <> '' and PurchaseDate > #" & Format(DateAdd(DateInterval.Month, -1, Now), "MM/dd/yyyy HH:mm:ss") & "#"
+        SQLstr = "Select * from WonItems where UserId=" & CurrentUserID.ToString & " and ItemId <> '' and PurchaseDate > #" & Format(DateAdd(DateInterval.Month, -1, Now), "MM\/dd\/yyyy HH\:mm\:ss") & "#"
         rs.Open(SQLstr)
         If Not rs.EOF Then
             total = rs.RecordCount
@@ -271,7 +271,7 @@ Public Class cGetMyeBayBuying
         rs.ActiveConnection = cnn
         rs.CursorType = CursorTypeEnum.adOpenDynamic
         SQLstr = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
-        SQLstr = SQLstr & " AND (Endtime > #" & Format(System.DateTime.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        SQLstr = SQLstr & " AND (Endtime > #" & Format(System.DateTime.Now.ToUniversalTime, "MM\/dd\/yyyy HH\:mm\:ss") & "#) "
         ' HighBidderUserId holds the user name from SellingStatus.HighBidder, so it is compared
         ' with CurrentUserName, not CurrentUserID. A row with no high bidder stored is NULL, and
         ' NULL <> text is not true in SQL, so such listings are not counted as outbid.
@@ -294,7 +294,7 @@ Public Class cGetMyeBayBuying
         SQLstr = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
         ' Only listings still running count. Ended ones are dropped by the EndTime bound even
         ' while their BidList row remains.
-        SQLstr = SQLstr & " AND (Endtime > #" & Format(System.DateTime.Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        SQLstr = SQLstr & " AND (Endtime > #" & Format(System.DateTime.Now.ToUniversalTime, "MM\/dd\/yyyy HH\:mm\:ss") & "#) "
         SQLstr = SQLstr & " Order by Endtime"
         rs.Open(SQLstr)
 
@@ -374,6 +374,11 @@ Public Class cGetMyeBayBuying
             Return buy
         Catch ex As Exception
 
+        Finally
+            GetWatchingRunning = False
+            GetBuyingRunning = False
+            GetWonRunning = False
+            GetLostRunning = False
         End Try
     End Function
 
@@ -608,6 +613,7 @@ Public Class cGetMyeBayBuying
                 End If
                 ele = Nothing
             Catch ex As Exception
+                If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
                 MsgBox2.MsgBox3(ex.Message, "cGetMyeBayBuying.AddToDBWon", MsgBox2.MsgType.DatabaseError)
             End Try
         Next
@@ -624,7 +630,7 @@ Public Class cGetMyeBayBuying
         rs.ActiveConnection = cnn
         rs.CursorType = CursorTypeEnum.adOpenDynamic
         Dim SQLstr As String
-        For i = 0 To PagItem.PaginationResult.TotalNumberOfEntries - 1
+        For i = 0 To PagItem.ItemArray.Count - 1
             Try
                 Dim ele As ItemType = PagItem.ItemArray(i)
                 If BuyType = BuyingType.Watching Then
@@ -737,6 +743,7 @@ Public Class cGetMyeBayBuying
                 rs.Close()
                 ele = Nothing
             Catch ex As Exception
+                If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
                 MsgBox2.MsgBox3(ex.Message, "cGetMyeBayBuying.AddToDB2", MsgBox2.MsgType.DatabaseError)
             End Try
         Next
