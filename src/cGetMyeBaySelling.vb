@@ -138,6 +138,8 @@ Public Class cGetMyeBaySelling
         apiCall.DetailLevelList.Add(DetailLevelCodeType.ReturnAll)
         apiCall.UnsoldList = New ItemListCustomizationType
         apiCall.UnsoldList.DurationInDays = 28
+        apiCall.UnsoldList.Pagination = New PaginationType
+        apiCall.UnsoldList.Pagination.PageNumber = PageNum
         Try
             apiCall.GetMyeBaySelling()
             RetVal.Selling = apiCall.ActiveListReturn
@@ -266,6 +268,7 @@ Public Class cGetMyeBaySelling
 
                 End With
             Catch ex As Exception
+                If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
                 MsgBox2.MsgBox3(ex.Message(), "cGetMyeBayBuying.AddToDBWon", MsgBox2.MsgType.DatabaseError)
             End Try
         Next
@@ -405,6 +408,7 @@ Public Class cGetMyeBaySelling
 
                 End With
             Catch ex As Exception
+                If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
                 MsgBox2.MsgBox3(ex.Message(), "cGetMyeBayBuying.AddToDB2", MsgBox2.MsgType.DatabaseError)
             End Try
         Next
