@@ -67,6 +67,7 @@ Public Class cGetSellerEvents
 
             SQLstring = "Select * from Listings where ListingID='" & SqlText(SellerList(i).itemid) & "' and UserID=" & CurrentUserID.ToString
             rs.Open(SQLstring)
+            Try
             If rs.EOF Then
                 Dim itemdetail As New GetItemDetails
                 itemdetail.Context = Context
@@ -79,9 +80,9 @@ Public Class cGetSellerEvents
                 sqlWhat = sqlWhat & "[ListingID],"
                 sqlVals = sqlVals & "'" & SqlText(SellerList(i).itemid) & "',"
                 sqlWhat = sqlWhat & "[StartPrice],"
-                sqlVals = sqlVals & "" & GetItemInfo.StartPrice & ","
+                sqlVals = sqlVals & "" & GetItemInfo.StartPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlWhat = sqlWhat & "[CurrentPrice],"
-                sqlVals = sqlVals & "" & GetItemInfo.CurrentPrice & ","
+                sqlVals = sqlVals & "" & GetItemInfo.CurrentPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlWhat = sqlWhat & "[CurrencyId],"
                 sqlVals = sqlVals & "" & GetItemInfo.CurrentPriceCurrency & ","
                 sqlWhat = sqlWhat & "[BidCount],"
@@ -91,9 +92,9 @@ Public Class cGetSellerEvents
                 sqlWhat = sqlWhat & "[WatchCount],"
                 sqlVals = sqlVals & "" & SellerList(i).WatchCount & ","
                 sqlWhat = sqlWhat & "[ReservePrice],"
-                sqlVals = sqlVals & "" & GetItemInfo.ReservePrice & ","
+                sqlVals = sqlVals & "" & GetItemInfo.ReservePrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlWhat = sqlWhat & "[BuyItNowPrice],"
-                sqlVals = sqlVals & "" & GetItemInfo.BuyItNowPrice & ","
+                sqlVals = sqlVals & "" & GetItemInfo.BuyItNowPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlWhat = sqlWhat & "[DonateToCharity],"
                 sqlVals = sqlVals & "" & GetItemInfo.Charity.DonateToCharity & ","
                 sqlWhat = sqlWhat & "[DonateToCharityName],"
@@ -124,7 +125,7 @@ Public Class cGetSellerEvents
             Else
 
                 SQLstring = "Update Listings set "
-                SQLstring = SQLstring & "CurrentPrice=" & SellerList(i).CurrentPrice.ToString & ","
+                SQLstring = SQLstring & "CurrentPrice=" & SellerList(i).CurrentPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 SQLstring = SQLstring & "BidCount=" & SellerList(i).BidCount.ToString & ","
                 SQLstring = SQLstring & "WatchCount=" & SellerList(i).WatchCount.ToString & ","
                 SQLstring = SQLstring & "QuantitySold=" & SellerList(i).QuantitySold.ToString & ","
@@ -133,7 +134,9 @@ Public Class cGetSellerEvents
                 Dim ra
                 cnn.Execute(SQLstring, ra)
             End If
-            rs.Close()
+            Finally
+                rs.Close()
+            End Try
 
             If SellerList(i).BidCount > 0 Then
                 Dim getbidders As New GetAllBidders
@@ -272,6 +275,7 @@ Public Class cGetSellerEvents
             Loop
 
 
+            ReDim Preserve SellerListOut(row)
             WriteDB(SellerListOut)
             GetSellingRunning = False
         Catch ex As Exception
@@ -306,6 +310,7 @@ Public Class cGetSellerEvents
             SetLastUpdate("GetSelling")
             GetSellingRunning = False
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError(ex.ToString())
             GetSellingRunning = False
         End Try
 
@@ -358,7 +363,7 @@ Public Class cGetSellerEvents
             Return Itemcollection
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
