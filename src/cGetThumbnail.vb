@@ -3,7 +3,13 @@ Public Class cGetThumbnail
 
     Public Shared Function GetThumbnail(ByVal path As String) As Image
         Dim fs As IO.FileStream = IO.File.OpenRead(path)
-        Dim img As Image = Image.FromStream(fs, False)
+        Dim img As Image
+        Try
+            img = Image.FromStream(fs, False)
+        Catch
+            fs.Close()
+            Throw
+        End Try
 
         Dim Found As Boolean = False
         For x As Integer = 0 To img.PropertyIdList.Length - 1
