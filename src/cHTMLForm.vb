@@ -21,8 +21,9 @@ Public Class cHTMLForm
     ''' <param name="FieldType">Type of the Field</param>
     ''' <param name="FieldValue">Value of the Field</param>
     Private Sub AddField(ByVal FieldName As String, ByVal FieldType As String, ByVal FieldValue As String)
-        ' The field name is also the key, so a second input with the same name makes
-        ' Collection.Add throw.
+        ' The field name is also the key, so a second input with the same name is skipped
+        ' and the first one is kept.
+        If FieldName IsNot Nothing AndAlso Fields.Contains(FieldName) Then Exit Sub
         Fields.Add(FieldName, FieldName)
         Types.Add(FieldType, FieldName)
 
@@ -147,8 +148,8 @@ Public Class cHTMLForm
             Fields.Remove(1)
             Values.Remove(1)
             Types.Remove(1)
-            FormSource = ""
         Next
+        FormSource = ""
     End Sub
 
     ''' <summary>
