@@ -61,6 +61,8 @@ Public Class cIPtoCountry
             SR.Close()
             SR.Dispose()
         Catch ex As Exception
+            If Not SR Is Nothing Then SR.Close()
+            Return False
         End Try
         If Not SR Is Nothing Then SR.Close()
         If Not iptocountry Is Nothing Then
@@ -99,7 +101,7 @@ Public Class cIPtoCountry
         rs.CursorType = CursorTypeEnum.adOpenStatic
         rs.ActiveConnection = cnn
         Dim sql As String
-        sql = "Select * from IPtoCountry where fromIP < " & ip_dbl.ToString & " and toip > " & ip_dbl.ToString
+        sql = "Select * from IPtoCountry where fromIP <= " & ip_dbl.ToString & " and toip >= " & ip_dbl.ToString
         rs.Open(sql)
         ' Only the first matching row is used; with no match the result stays "".
         If Not rs.EOF Then
