@@ -67,9 +67,11 @@ Public Class cInvoicePrint
         '' This class provides printing functionality to the view
         '' This object will handle all the printing operations.
         '' First, Add the handler for the printpage event.
+        RemoveHandler pdoc.PrintPage, AddressOf pdoc_PrintInvoice
         AddHandler pdoc.PrintPage, AddressOf pdoc_PrintInvoice
 
         InitializePrinting()
+        If NumCopies > 0 Then pdoc.PrinterSettings.Copies = CShort(NumCopies)
 
         If PrintPreview = True Then
             ShowPrintPreview()
@@ -77,6 +79,7 @@ Public Class cInvoicePrint
             pdoc.Print()
         End If
 
+        Return True
     End Function
 
     Private Sub AddToPrintRun(ByVal strPrint As String, ByRef MaxLen As Integer, ByVal myFont As Font, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -122,7 +125,10 @@ Public Class cInvoicePrint
                 Dim LoadResizedImages As New LoadResizedImages
                 ' Everything drawn after the logo starts 20 units lower.
                 MT += 20
-                e.Graphics.DrawImage(LoadResizedImages.LoadThumbImagesBMInput(myImage, 0, 150), ML + 50, MT)
+                Dim thumbImage As Image = LoadResizedImages.LoadThumbImagesBMInput(myImage, 0, 150)
+                e.Graphics.DrawImage(thumbImage, ML + 50, MT)
+                thumbImage.Dispose()
+                myImage.Dispose()
             End If
         End If
 
@@ -278,6 +284,7 @@ Public Class cInvoicePrint
             sql += " AND Listings.ListingId=Winners.ListingId"
         End If
         ' From here on the table rows and totals use a 10 point regular font.
+        Fnt10.Dispose()
         Fnt10 = New Font("Arial", 10, FontStyle.Regular)
 
         rs.Open(sql)
@@ -337,9 +344,10 @@ Public Class cInvoicePrint
         Dim ShipType As String = ""
         Dim v As Decimal = 0
 
-        ' Going back to the first row relies on the static cursor set on this recordset. It needs
-        ' at least one item row, since MoveFirst on an empty recordset raises an error.
-        rs.MoveFirst()
+        ' Going back to the first row relies on the static cursor set on this recordset. With no
+        ' item rows the move is skipped and the totals stay 0.
+        If Not rs.BOF Then
+            rs.MoveFirst()
         If m_orderid <> "" Then
             Subtotal = rs.Fields("SubTotalPrice").Value
             Total = rs.Fields("Orders.TotalPrice").Value
@@ -357,6 +365,7 @@ Public Class cInvoicePrint
             ' remains. Example: 12.00 - 9.50 gives 2.50, and the adjustment stays 0.
             shippingTotal = Total - Subtotal
             insuranceTotal = 0
+        End If
         End If
         Dim fieldLength As Integer = 0
         row += Secondrow
@@ -413,6 +422,10 @@ Public Class cInvoicePrint
         ' The whole invoice is drawn on a single page.
         e.HasMorePages = False
 
+        Fnt8.Dispose()
+        Fnt10.Dispose()
+        FntArial12.Dispose()
+
     End Sub
     Private Sub InitializePrinting()
         If c_invoices.GetInvoicePrinter = "" Then
@@ -439,6 +452,8 @@ Public Class cInvoicePrint
             PPD.ShowDialog()
         Catch ex As Exception
             MessageBox.Show("Error", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            PPD.Dispose()
         End Try
     End Sub
 End Class

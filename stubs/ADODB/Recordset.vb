@@ -57,6 +57,13 @@ Namespace ADODB
             End Get
         End Property
 
+        ' Before the first row: this stand-in has no MovePrevious, so only an empty recordset is there.
+        Public ReadOnly Property BOF As Boolean
+            Get
+                Return rows.Count = 0
+            End Get
+        End Property
+
         Public ReadOnly Property RecordCount As Integer
             Get
                 Return rows.Count
