@@ -85,6 +85,7 @@ Public Class cInvoices
         End With
 
 
+        Try
         If Not rs.EOF Then
             With GetInvoiceDetails
                 .UserId = UserId
@@ -107,6 +108,8 @@ Public Class cInvoices
                 Next
             End With
         End If
-        rs.Close()
+        Finally
+            rs.Close()
+        End Try
     End Function
 End Class
