@@ -53,19 +53,20 @@ Public Class cItemConversion
             If rs.Fields("TemplateType").Value Is DBNull.Value Then
                 ' Exit Function returns the default value of the return type rather than
                 ' AddItemOut, and nothing is saved on this path.
+                rs.Close()
                 Exit Function
             End If
             intTemplateType = CInt(rs.Fields("TemplateType").Value)
 
             If CBool(rs.Fields("TemplateItem").Value) = True Then
                 ' LastTemplate is overwritten only when TemplateItem is true. Otherwise it keeps
-                ' whatever an earlier call left in it, and the TemplateId check below still reads
-                ' it.
+                ' whatever an earlier call left in it, so the TemplateId check below also requires
+                ' TemplateItem.
                 LastTemplate.TemplateId = IIf(rs.Fields("TemplateId").Value Is DBNull.Value = True, -1, rs.Fields("TemplateId").Value)
                 LastTemplate.TemplateString = IIf(rs.Fields("Template").Value Is DBNull.Value = True, "", rs.Fields("Template").Value)
                 LastTemplate.TemplateCategoryId = IIf(rs.Fields("TemplateCategoryId").Value Is DBNull.Value = True, -1, rs.Fields("TemplateCategoryId").Value)
             End If
-            If LastTemplate.TemplateId > 0 Then
+            If CBool(rs.Fields("TemplateItem").Value) = True AndAlso LastTemplate.TemplateId > 0 Then
                 MyAddItem.intTemplateId = CInt(LastTemplate.TemplateId)
             End If
             myitem.Title = CStr(rs.Fields("ItemTitle").Value)
@@ -476,7 +477,7 @@ Public Class cItemConversion
             If intTemplateType = 2 Then
                 If MultiPics.GetUpperBound(0) > 0 Then
                     Dim process As ProcessFiles = New ProcessFiles
-                    For intTempCount = 0 To MultiPics.GetUpperBound(0) - 1
+                    For intTempCount = 0 To MultiPics.GetUpperBound(0)
                         If MultiPics(intTempCount).Filename Is Nothing = False Then
                             MultiPics(intTempCount).LocalFilename = process.ProcessFileToEbay(MultiPics(intTempCount).Filename)
                             ' DoEvents lets the form repaint between uploads. It also lets other
@@ -490,7 +491,7 @@ Public Class cItemConversion
             ElseIf intTemplateType = 1 Then
                 ' An upper bound above 0 means at least one row was read, because the spare slot
                 ' makes the array one longer than the row count.
-                If UBound(dItemDescriptions) > 0 Then
+                If dItemDescriptions IsNot Nothing AndAlso UBound(dItemDescriptions) > 0 Then
                     Dim process As ProcessFiles = New ProcessFiles
                     For intTempCount = 0 To dItemDescriptions.GetUpperBound(0) - 1
                         If dItemDescriptions(intTempCount).PicImageFilename Is Nothing = False Then
