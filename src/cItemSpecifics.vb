@@ -60,6 +60,7 @@ Public Class cItemSpecifics
             AttCount = AttCount + 1
         Loop
         rstAttSet.Close()
+        res = (AttCount > 0)
 
 
         Return res
