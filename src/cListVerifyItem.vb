@@ -9,9 +9,8 @@ Imports System.IO
 ''' </summary>
 Public Class cListVerifyItem
     ''' <summary>
-    ''' itemd is created once per instance and never reset. A property that a call leaves unset,
-    ''' such as SecondaryCategory for a stored id of zero, keeps its value from an earlier call on
-    ''' the same instance.
+    ''' itemd is replaced with a new item at the start of each call that finds its saved row, so
+    ''' no property carries over from an earlier call on the same instance.
     ''' </summary>
     Dim itemd As New ItemType
     ''' <summary>
@@ -56,9 +55,14 @@ Public Class cListVerifyItem
         Dim AuctionTitle As String = ""
         Dim _ds As String
 
-        ' At EOF everything up to rc.Close is skipped, yet the footer and AddItem steps below
-        ' still run on whatever itemd holds.
+        ' At EOF the call stops here and returns res with ErrorString set, without listing.
+        If rc.EOF Then
+            rc.Close()
+            res.ErrorString = "Saved item " & PrevItemID.ToString & " not found"
+            Return res
+        End If
         If rc.EOF = False Then
+            itemd = New ItemType
 
             With itemd
                 ' TemplateType 0 uses ItemDescription as it stands. 1 builds the text from
@@ -311,8 +315,8 @@ Public Class cListVerifyItem
                     _the_Enhancements.Add(ListingEnhancementsCodeType.Highlight)
                 End If
 
-                ' The main-picture upload below replaces this PictureDetails, with its gallery
-                ' type and the gallery URL set further down, whenever a picture file is found.
+                ' The main-picture upload below adds its URL to this PictureDetails and keeps its
+                ' gallery type and the gallery URL set further down.
                 itemd.PictureDetails = New PictureDetailsType
                 If rc.Fields("GalleryFeatured").Value Or rc.Fields("GalleryOption").Value Then
 
@@ -367,6 +371,8 @@ Public Class cListVerifyItem
                 ' the template step below still replaces it.
                 If rs1.EOF Then
                     itemd.Description = rc.Fields("ItemDescription").Value
+                    ReDim TemplateItems(0)
+                    ReDim MultiPic(23)
                 Else
                     If PrevtemplateType = 1 Then 'Multiple ITEMS
                         _da = rc.Fields("ItemDescription").Value
@@ -689,6 +695,7 @@ Public Class cListVerifyItem
             Dim _img As System.Drawing.Image
 
             _img = bm.Clone
+            bm.Dispose()
             bm = CType(rotimage.DoRotate(_img, rotation), Bitmap)
             _img = bm.Clone
             bm.Dispose()
@@ -696,8 +703,8 @@ Public Class cListVerifyItem
 
             picfile = Replace$(picfile, "_resized", "_resizedRotated")
 
-            ' Errors from deleting an old rotated copy or saving the new one are ignored, and the
-            ' path is uploaded regardless.
+            ' Errors from deleting an old rotated copy are ignored. A failed save stops the call,
+            ' and the error is returned in ErrorString without listing.
             If System.IO.File.Exists(picfile) Then
                 Try
                     Kill(picfile)
@@ -710,7 +717,10 @@ Public Class cListVerifyItem
 
                 _img.Save(picfile, System.Drawing.Imaging.ImageFormat.Jpeg)
             Catch ex As Exception
-
+                _img.Dispose()
+                cLog.logScheduled("Failed to list item for reason : " + ex.Message)
+                res.ErrorString = ex.Message
+                Return res
             End Try
             _img.Dispose()
         End If
@@ -724,7 +734,7 @@ Public Class cListVerifyItem
 
             picrem = cEPSPictures.SendFile(picfile)
 
-            itemd.PictureDetails = New PictureDetailsType
+            If itemd.PictureDetails Is Nothing Then itemd.PictureDetails = New PictureDetailsType
             itemd.PictureDetails.PictureURL = New StringCollection
             itemd.PictureDetails.PhotoDisplay = PhotoDisplayCodeType.None
             itemd.PictureDetails.PictureURL.Add(picrem)
@@ -794,9 +804,14 @@ Public Class cListVerifyItem
         Dim AuctionTitle As String = ""
         Dim _ds As String
 
-        ' At EOF everything up to rc.Close is skipped, but the footer and AddItem steps still run
-        ' on whatever itemd holds.
+        ' At EOF the call stops here and returns res with ErrorString set, without listing.
+        If rc.EOF Then
+            rc.Close()
+            res.ErrorString = "Saved item " & PrevItemID.ToString & " not found"
+            Return res
+        End If
         If rc.EOF = False Then
+            itemd = New ItemType
 
             With itemd
                 PrevtemplateType = rc.Fields("TemplateType").Value
@@ -1056,6 +1071,8 @@ Public Class cListVerifyItem
 
                 If rs1.EOF Then
                     itemd.Description = rc.Fields("ItemDescription").Value
+                    ReDim TemplateItems(0)
+                    ReDim MultiPic(23)
                 Else
                     If PrevtemplateType = 1 Then 'Multiple ITEMS
                         _da = rc.Fields("ItemDescription").Value
@@ -1340,6 +1357,7 @@ Public Class cListVerifyItem
             Dim _img As System.Drawing.Image
 
             _img = bm.Clone
+            bm.Dispose()
             bm = CType(rotimage.DoRotate(_img, rotation), Bitmap)
             _img = bm.Clone
             bm.Dispose()
@@ -1359,7 +1377,10 @@ Public Class cListVerifyItem
 
                 _img.Save(picfile, System.Drawing.Imaging.ImageFormat.Jpeg)
             Catch ex As Exception
-
+                _img.Dispose()
+                cLog.logScheduled("Failed to list item for reason : " + ex.Message)
+                res.ErrorString = ex.Message
+                Return res
             End Try
             _img.Dispose()
         End If
