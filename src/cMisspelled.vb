@@ -26,9 +26,9 @@ Public Class cMisspelled
         tempstr = SearchInfoStruc.SiteAddress
         ' After this the option separator and the word separator are both "+", so the whole
         ' variant list goes out as one run of plus-joined terms.
-        Searchstring = Searchstring.Replace(",", "+")
+        Searchstring = HttpUtility.UrlEncode(Searchstring & OriginalString).Replace("%2c", "+").Replace("%2b", "+")
 
-        tempstr &= "/i.html?_nkw=" & Searchstring & "&_in_kw=2&_ex_kw=&_sacat=See-All-Categories&_okw=" & Searchstring
+        tempstr &= "/i.html?_nkw=" & Searchstring & "&_in_kw=2&_ex_kw=&_sacat=See-All-Categories&_okw=" & Searchstring & InsertString
         Return tempstr
     End Function
 
