@@ -480,12 +480,12 @@ Public Class cMyMessages
         For i As Integer = 0 To MessageIDList.Count - 1 Step 10
             Dim Msgs As eBay.Service.Core.Soap.MyMessagesMessageTypeCollection
             Msgs = GetMessages(i, FolderId)
-            WriteMessagesToDB(Msgs)
+            If Msgs IsNot Nothing Then WriteMessagesToDB(Msgs)
         Next i
         For i As Integer = 0 To AlertIDList.Count - 1 Step 10
             Dim Alerts As eBay.Service.Core.Soap.MyMessagesAlertTypeCollection
             Alerts = GetAlerts(i, FolderId)
-            WriteAlertsToDB(Alerts)
+            If Alerts IsNot Nothing Then WriteAlertsToDB(Alerts)
         Next i
     End Sub
 
