@@ -127,13 +127,13 @@ Public Class cMyMessagesOld
 		For i = 0 To MessageIDList.Count - 1 Step 10
 			Dim Msgs As eBay.Service.Core.Soap.MyMessagesMessageTypeCollection
 			Msgs = GetMessages(i)
-			WriteMessagesToDB(Msgs)
+			If Not Msgs Is Nothing Then WriteMessagesToDB(Msgs)
 		Next
 		
 		Dim Alerts As eBay.Service.Core.Soap.MyMessagesAlertTypeCollection
 		For i = 0 To AlertIDList.Count - 1 Step 10
 			Alerts = Me.GetAlerts(i)
-			WriteAlertsToDB(Alerts)
+			If Not Alerts Is Nothing Then WriteAlertsToDB(Alerts)
 		Next
 	End Sub
 	
