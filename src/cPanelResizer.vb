@@ -155,13 +155,11 @@ Public Class cPanelResizer
                     ' the new height.
                     ctl.Font = New Font(ctl.Font.Name, ctl.Height / 2, ctl.Font.Style, GraphicsUnit.Pixel)
                 Case 2
-                    ctl.Height = ctl.Height + iSdiff
+                    ctl.Font = New Font(ctl.Font.Name, ctl.Font.Size + iSdiff, ctl.Font.Style, ctl.Font.Unit)
 
                 Case 3
-                    If ctl.Height + iSdiff < 0 Then
-                        ctl.Height = 0
-                    Else
-                        ctl.Height = ctl.Height + iSdiff
+                    If ctl.Font.Size + iSdiff > 0 Then
+                        ctl.Font = New Font(ctl.Font.Name, ctl.Font.Size + iSdiff, ctl.Font.Style, ctl.Font.Unit)
                     End If
 
             End Select
@@ -180,9 +178,9 @@ L0:
         If Err.Number = 438 Then Err.Clear() : Resume Next 'Method not found error
         If Err.Number = 11 Then Err.Clear() : Resume Next 'Divide by zero error
         ' 80000 is raised above when InitResizer has not run, and the call then does nothing.
-        ' Error 5 also ends quietly. Any other error is shown to the user.
+        ' Error 5 also resumes at the next statement. Any other error is shown to the user.
         If Err.Number = 80000 Then Exit Sub 'pnl is not initted yet
-        If Err.Number = 5 Then Exit Sub
+        If Err.Number = 5 Then Err.Clear() : Resume Next
         MsgBox2.MsgBox3("Error " & Err.Number & vbNewLine & Err.Description, "cPanelResizer.PanelResized", MsgBox2.MsgType.ProgramError)
     End Sub
 
