@@ -9,6 +9,7 @@ Public Class cRelistItem
         Dim Item As New eBay.Service.Core.Soap.ItemType
         Item.ItemID = ItemId
         Dim fees As eBay.Service.Core.Soap.FeeTypeCollection = RelistItem(Item)
+        Return fees IsNot Nothing
 
     End Function
 
