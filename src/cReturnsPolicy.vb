@@ -170,7 +170,7 @@ Public Class cReturnsPolicy
   Public Function GetPolicyForUS() As ReturnPolicyType
     Dim iPolicy As ReturnPolicyType
     iPolicy = New ReturnPolicyType
-    iPolicy.Refund = "MoneyBack"
+    iPolicy.RefundOption = "MoneyBack"
     iPolicy.ReturnsWithinOption = "Days_3"
     iPolicy.ReturnsAcceptedOption = "ReturnsAccepted"
     iPolicy.ShippingCostPaidByOption = "Buyer"
