@@ -19,14 +19,14 @@ Public Class cSavedItems
         If SKU.Length > 0 Then
             ' Newest SavedItemId first, so when several saved items share a SKU or name the latest
             ' one is returned.
-            sSql = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType <> null and txtSKU='" & removebadchars(SKU) & "' ORDER by SavedItemId desc"
+            sSql = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType IS NOT NULL and txtSKU='" & removebadchars(SKU) & "' ORDER by SavedItemId desc"
             rs.Open(sSql)
             If rs.EOF = False Then
                 getSavedItemId = rs.Fields("SavedItemId").Value
             End If
             rs.Close()
         ElseIf savedListingName.Length > 0 Then
-            sSql = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType <> null and txtSavedListingName='" & removebadchars(savedListingName) & "' ORDER by SavedItemId desc"
+            sSql = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType IS NOT NULL and txtSavedListingName='" & removebadchars(savedListingName) & "' ORDER by SavedItemId desc"
             rs.Open(sSql)
             If rs.EOF = False Then
                 getSavedItemId = rs.Fields("SavedItemId").Value
@@ -39,7 +39,7 @@ Public Class cSavedItems
         GetSavedItems = New Collection
         Dim rs As Recordset = Nothing
         ' Newest saved items come first.
-        Dim sSql As String = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType <> null ORDER by SavedItemId desc"
+        Dim sSql As String = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType IS NOT NULL ORDER by SavedItemId desc"
         rs = New Recordset
         rs.ActiveConnection = cnn
         rs.CursorType = CursorTypeEnum.adOpenStatic
@@ -56,7 +56,7 @@ Public Class cSavedItems
         Dim rs As Recordset = Nothing
         ' Exact title match. The latest UpdateTime wins and SavedItemId breaks ties; returns 0
         ' when none match.
-        Dim sSql As String = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType <> null  AND ItemTitle = '" & Replace(ItemTitle, "'", "''") & "' ORDER by UpdateTime desc, SavedItemId desc"
+        Dim sSql As String = "Select * from listedItems where UserID=" & CurrentUserID.ToString & " AND ListingType IS NOT NULL  AND ItemTitle = '" & Replace(ItemTitle, "'", "''") & "' ORDER by UpdateTime desc, SavedItemId desc"
         rs = New Recordset
         rs.ActiveConnection = cnn
         rs.CursorType = CursorTypeEnum.adOpenStatic
