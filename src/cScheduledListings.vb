@@ -62,6 +62,7 @@ Public Class cScheduledListings
             myListing.Context = Context
             myListing.intUserId = CurrentUserID
             success = myListing.loadListingAS(intSavedListingId, True)
+            If success Then
             resultAddItemAS = myListing.listItemAS()
             ' An empty ItemID means the listing failed. The row stays unlisted and is tried again
             ' on the next run.
@@ -87,6 +88,9 @@ Public Class cScheduledListings
 
               End Try
             End If
+            Else
+              cLog.logScheduled("Could not load saved listing for Schedule Id " & ScheduleId)
+            End If
           End If
 
         End If
@@ -97,6 +101,9 @@ Public Class cScheduledListings
       Loop
       mySRec.Close()
     Catch ex As Exception
+      cLog.logScheduled("Scheduled listing run stopped at Schedule Id " & ScheduleId & ": " & ex.Message)
+    Finally
+      If mySRec.State <> ADODB.ObjectStateEnum.adStateClosed Then mySRec.Close()
     End Try
     ' Also reached after an exception in the loop, so the next run is not blocked.
     ScheduleListingsInProgress = False
