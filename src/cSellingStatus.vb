@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class cSellingStatus
     Public Context As eBay.Service.Core.Sdk.ApiContext
+    Private SellingCallFailed As Boolean
 
     ''' <summary>
     ''' The Object parameter gives this method the shape of a timer or thread-pool callback. state
@@ -13,9 +14,13 @@ Public Class cSellingStatus
         GetSellingRunning = True
         Dim SellingReturn As SellingReturnType
         SellingReturn = ReturnMyeBaySelling()
-        ' If no active list came back, every listing of the current user is flagged inactive in
-        ' one statement.
-        If Not SellingReturn.Selling Is Nothing Then WriteSellingToDB(SellingReturn) Else cnn.Execute("Update Listings set inactive=true where UserId=" & CurrentUserID)
+        ' If no active list came back and the call succeeded, every listing of the current user is
+        ' flagged inactive in one statement.
+        If Not SellingReturn.Selling Is Nothing Then
+            WriteSellingToDB(SellingReturn)
+        ElseIf Not SellingCallFailed Then
+            cnn.Execute("Update Listings set inactive=true where UserId=" & CurrentUserID)
+        End If
 
         If Not SellingReturn.Sold Is Nothing Then
             Dim OrderArray As eBay.Service.Core.Soap.StringCollection
@@ -192,8 +197,8 @@ Public Class cSellingStatus
             If Not .ShippingServiceSelected Is Nothing Then
                 With .ShippingServiceSelected
                     Database.UpdateAdd("ShippingService", .ShippingService.ToString)
-                    Database.UpdateAdd("ShippingServiceCost", .ShippingServiceCost.Value)
-                    Database.UpdateAdd("ShippingInsuranceCost", .ShippingInsuranceCost.Value)
+                    If Not .ShippingServiceCost Is Nothing Then Database.UpdateAdd("ShippingServiceCost", .ShippingServiceCost.Value)
+                    If Not .ShippingInsuranceCost Is Nothing Then Database.UpdateAdd("ShippingInsuranceCost", .ShippingInsuranceCost.Value)
                     Database.UpdateAdd("ExpeditedService", .ExpeditedService)
                 End With
             End If
@@ -452,8 +457,8 @@ Public Class cSellingStatus
     ''' <summary>
     ''' Fetches the active, sold and unsold lists in one call, with the unsold list limited to 28
     ''' days. Only the first page of each list is requested. On any exception this returns Nothing,
-    ''' which for this structure gives all three fields as Nothing. GetSelling then treats that as
-    ''' no active, sold or unsold listings.
+    ''' which for this structure gives all three fields as Nothing, and sets SellingCallFailed so
+    ''' that GetSelling leaves the stored listings as they are.
     ''' </summary>
     Public Function ReturnMyeBaySelling(Optional ByVal PageNum As Integer = 1) As SellingReturnType
 
@@ -465,13 +470,14 @@ Public Class cSellingStatus
         apiCall.UnsoldList = New eBay.Service.Core.Soap.ItemListCustomizationType
         apiCall.UnsoldList.DurationInDays = 28
 
-
+        SellingCallFailed = False
         Try
             apiCall.GetMyeBaySelling()
             CurrentSelling.Selling = apiCall.ActiveListReturn
             CurrentSelling.Sold = apiCall.SoldListReturn
             CurrentSelling.Unsold = apiCall.UnsoldListReturn
         Catch ex As Exception
+            SellingCallFailed = True
             Return Nothing
         End Try
 
