@@ -10,7 +10,7 @@ Public Class cSendEmail
   Public Sub SendEmailMessage(ByVal strFrom As String, ByVal strTo As String(), ByVal strSubject As String, ByVal strMessage As String, ByVal fileList As String())
     Try
       For Each sTo As String In strTo
-        Dim myMessage As New System.Net.Mail.MailMessage(New System.Net.Mail.MailAddress(strFrom.Trim), New System.Net.Mail.MailAddress(sTo))
+        Using myMessage As New System.Net.Mail.MailMessage(New System.Net.Mail.MailAddress(strFrom.Trim), New System.Net.Mail.MailAddress(sTo))
         ' Encoding.Default is the machine's ANSI code page on .NET Framework.
         myMessage.BodyEncoding = System.Text.Encoding.Default
         myMessage.Subject = strSubject.Trim
@@ -23,10 +23,12 @@ Public Class cSendEmail
             myMessage.Attachments.Add(sFiles)
           End If
         Next
-        Dim myMailer As New System.Net.Mail.SmtpClient
+        Using myMailer As New System.Net.Mail.SmtpClient
         myMailer.Credentials = New NetworkCredential("support@mailer.example", "SMTP_PASSWORD")
         myMailer.Host = "smtp.mailer.example"
         myMailer.Send(myMessage)
+        End Using
+        End Using
       Next
     Catch ex As Exception
 
@@ -42,7 +44,7 @@ Public Class cSendEmail
       , ByVal file As String) As Boolean
     Dim success As Boolean = True
     Try
-      Dim myMessage As New System.Net.Mail.MailMessage(New System.Net.Mail.MailAddress(strFrom.Trim), New System.Net.Mail.MailAddress(strTo))
+      Using myMessage As New System.Net.Mail.MailMessage(New System.Net.Mail.MailAddress(strFrom.Trim), New System.Net.Mail.MailAddress(strTo))
       myMessage.BodyEncoding = System.Text.Encoding.Default
       myMessage.Subject = strSubject.Trim
       myMessage.Body = strMessage.Trim & vbCrLf
@@ -52,10 +54,12 @@ Public Class cSendEmail
         Dim files As New System.Net.Mail.Attachment(file)
         myMessage.Attachments.Add(files)
       End If
-      Dim myMailer As New System.Net.Mail.SmtpClient
+      Using myMailer As New System.Net.Mail.SmtpClient
       myMailer.Credentials = New NetworkCredential("support@mailer.example", "SMTP_PASSWORD")
       myMailer.Host = "smtp.mailer.example"
       myMailer.Send(myMessage)
+      End Using
+      End Using
     Catch ex As Exception
 
       success = False
