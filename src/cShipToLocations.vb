@@ -40,6 +40,7 @@ Public Class cShipToLocations
 
                     rss.MoveNext()
                 Loop
+                rss.Close()
                 Return StringCol
             Else
 
