@@ -62,13 +62,12 @@ TryAgainMirror:
         Count = 0
 
         If rs.EOF Then
+            rs.Close()
             If MirrorTry Then
                 UpdatedOK = UpdateShippingPackages()
             Else
-                rs.Close()
                 Return Nothing
             End If
-            rs.Close()
             ' Clearing the flag before the retry limits the refill to one attempt. A reply with no
             ' packages therefore ends in Nothing instead of looping.
             MirrorTry = False
