@@ -69,9 +69,7 @@ Public Class cShortcut
         'and to Startup if asked. 
 
         Dim MyShortcutString As String = My.Application.Info.AssemblyName & ".appref-ms"
-        Dim DesktopPath As String = ("C:\Documents and Settings\" & _
-                                     Environment.UserName & _
-                                     "\Desktop\")
+        Dim DesktopPath As String = (Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\")
         Dim CompanyName As String = My.Application.Info.CompanyName
 
         ' The fallback must match the folder name under Start Menu\Programs, or the shortcut will
@@ -80,12 +78,9 @@ Public Class cShortcut
             CompanyName = "Sample Vendor Inc"
         End If
 
-        Dim StartMenuPath As String = ("C:\Documents and Settings\" & _
-                                       Environment.UserName & _
-                                       "\Start Menu\Programs\" & CompanyName & "\")
-        Dim StartUpPath As String = ("C:\Documents and Settings\" & _
-                                     Environment.UserName & _
-                                     "\Start Menu\Programs\Startup\")
+        Dim StartMenuPath As String = (Environment.GetFolderPath(Environment.SpecialFolder.Programs) & _
+                                       "\" & CompanyName & "\")
+        Dim StartUpPath As String = (Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "\")
 
         ' Dir returns the file name only when the file exists and an empty string otherwise, so
         ' this comparison is an existence test.
