@@ -18,6 +18,7 @@ Public Class cUpdateCategories
     ''' </summary>
     Public Function UpdateCategories() As Boolean
         Dim bret As Boolean = False
+        Dim inTrans As Boolean = False
         Try
             Dim apicall As GetCategoriesCall
             apicall = New GetCategoriesCall(Context)
@@ -35,17 +36,22 @@ Public Class cUpdateCategories
             ' The download has already finished here, so a failed API call leaves the existing
             ' rows untouched.
             sql = "DELETE * FROM Categories"
+            cnn.BeginTrans()
+            inTrans = True
             cnn.Execute(sql, x)
 
             For Each c In catAry
                 ' Reserve price values come from the whole response, so every row gets the same
                 ' pair.
-                Dim nocr As Boolean = Not apicall.ApiResponse.ReservePriceAllowed
+                Dim nocr As Boolean = apicall.ApiResponse.ReservePriceAllowed
                 ' Level 1 categories are stored with ParentID 0.
                 sql = "INSERT INTO Categories([CategoryID],[Level],[Name],[ParentID],[Leaf],[BestOfferEnabled],[ReservePriceAllowed],[MinimumReservePrice],[intSiteid]) VALUES(" & c.CategoryID & "," & c.CategoryLevel & ",'" & Replace(c.CategoryName, "'", "''") & "'," & IIf(c.CategoryLevel = 1, "0", c.CategoryParentID(0)) & "," & c.LeafCategory & "," & c.BestOfferEnabled & "," & nocr & "," & apicall.ApiResponse.MinimumReservePrice & "," & Context.Site & ")"
                 cnn.Execute(sql, x)
             Next
+            cnn.CommitTrans()
+            inTrans = False
         Catch ex As Exception
+            If inTrans Then cnn.RollbackTrans()
             Return False
         End Try
         Return True

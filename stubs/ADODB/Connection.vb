@@ -45,6 +45,22 @@ Namespace ADODB
             End If
         End Sub
 
+        Private Trans As SqliteTransaction
+
+        Public Sub BeginTrans()
+            Trans = Db.BeginTransaction()
+        End Sub
+
+        Public Sub CommitTrans()
+            Trans.Commit()
+            Trans = Nothing
+        End Sub
+
+        Public Sub RollbackTrans()
+            Trans.Rollback()
+            Trans = Nothing
+        End Sub
+
         Public Sub Close()
             If Db IsNot Nothing Then Db.Close()
             Db = Nothing
