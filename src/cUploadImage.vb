@@ -33,7 +33,7 @@ Public Class cUploadImage
                 Resize = True
             End If
         Else
-            If tmpImage.Width > [Global].ResizeSizeY Then
+            If tmpImage.Height > [Global].ResizeSizeX Then
                 Resize = True
             End If
         End If
@@ -53,6 +53,7 @@ Public Class cUploadImage
 
         ' The image is always re-encoded as JPEG, even when no resize is done.
         ResizedImage.Save(strm, Imaging.ImageFormat.Jpeg)
+        ResizedImage.Dispose()
 
         Dim filedata() As Byte = strm.ToArray
 
