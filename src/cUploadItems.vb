@@ -21,6 +21,7 @@ Public Class cUploadItems
                             Dim oBMPorig As System.Drawing.Bitmap = CType(Image.FromFile(ImageFilenameRS), System.Drawing.Bitmap)
                             Dim oRotate As RotateImage = New RotateImage
                             Dim oBMPorigTmp As Image = CType(oBMPorig.Clone(), Image)
+                            oBMPorig.Dispose()
                             oBMPorig = oRotate.DoRotate(oBMPorigTmp, ImageRotated)
                             oBMPorigTmp = CType(oBMPorig.Clone(), Image)
                             oBMPorig.Dispose()
@@ -54,6 +55,7 @@ Public Class cUploadItems
 
                             Dim oRotate As RotateImage = New RotateImage
                             Dim oBMPorigTmp As Image = CType(oBMPorig.Clone(), Image)
+                            oBMPorig.Dispose()
                             oBMPorig = oRotate.DoRotate(oBMPorigTmp, ImageRotated)
                             oBMPorigTmp = CType(oBMPorig.Clone(), Image)
                             oBMPorig.Dispose()
@@ -96,6 +98,7 @@ Public Class cUploadItems
                         Catch ex As Exception
 
                         End Try
+                        oBMPrs.Dispose()
                     End If
                     sFilename = [Global].UploadImage(ImageFilenameRS, RemoteFilename)
                 End If
@@ -141,8 +144,8 @@ Public Class cUploadItems
 
         Dim Success As Boolean = True
 
+        Dim connUploadFiles As ADODB.Recordset = New ADODB.Recordset
         Try
-            Dim connUploadFiles As ADODB.Recordset = New ADODB.Recordset
 
             connUploadFiles.ActiveConnection = [Global].cnn
             connUploadFiles.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
@@ -234,6 +237,11 @@ Public Class cUploadItems
 
         Catch ex As Exception
             Success = False
+            Try
+                If connUploadFiles.State <> ADODB.ObjectStateEnum.adStateClosed Then connUploadFiles.Close()
+            Catch exClose As Exception
+
+            End Try
         End Try
 
         ' The flags are reset even after a failure, because the exception is not rethrown.
