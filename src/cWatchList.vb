@@ -148,8 +148,9 @@ Public Class cWatchList
         ' count check sees the filtered list.
         CheckItemsInWatchList(StoredItemIds)
         If StoredItemIds.Count > 0 Then
-            AddToWatchList(StoredItemIds)
-            SaveItemsInDB()
+            If AddToWatchList(StoredItemIds).NumberAdded > 0 Then
+                SaveItemsInDB()
+            End If
             ' Runs last because SaveItemsInDB reads the queue.
             ClearItemWatchList()
         End If
