@@ -53,15 +53,21 @@ Public Class cWatermark
             fontSize = inRectWidth / widthInPoints
 
             'create new font
+            inFont.Dispose()
             inFont = New Font(fontName, fontSize, FontStyle.Bold)
 
             'draw shadow string
-            inGraphics.DrawString(watermarkString, inFont, _
-                    New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(32, 0, 0, 0)), 2, 2)
+            Using shadowBrush As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(32, 0, 0, 0))
+                inGraphics.DrawString(watermarkString, inFont, shadowBrush, 2, 2)
+            End Using
 
             'draw watermark string
-            inGraphics.DrawString(watermarkString, inFont, _
-                    New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(32, 255, 255, 255)), 0, 0)
+            Using textBrush As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(32, 255, 255, 255))
+                inGraphics.DrawString(watermarkString, inFont, textBrush, 0, 0)
+            End Using
+
+            inFont.Dispose()
+            inGraphics.Dispose()
 
         Catch ex As Exception
             ' Do nothing
@@ -105,15 +111,21 @@ Public Class cWatermark
             fontSize = inRectWidth / widthInPoints
 
             'create new font
+            inFont.Dispose()
             inFont = New Font(fontName, fontSize, FontStyle.Bold)
 
             'draw shadow string
-            inGraphics.DrawString(watermarkString, inFont, _
-                    New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 0, 0, 0)), 2, 2)
+            Using shadowBrush As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 0, 0, 0))
+                inGraphics.DrawString(watermarkString, inFont, shadowBrush, 2, 2)
+            End Using
 
             'draw watermark string
-            inGraphics.DrawString(watermarkString, inFont, _
-                    New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 255, 0, 0)), 0, 0)
+            Using textBrush As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 255, 0, 0))
+                inGraphics.DrawString(watermarkString, inFont, textBrush, 0, 0)
+            End Using
+
+            inFont.Dispose()
+            inGraphics.Dispose()
 
         Catch ex As Exception
             ' Do nothing
