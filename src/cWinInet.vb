@@ -205,6 +205,8 @@ Public Class cWinInet
     Private Const INTERNET_DEFAULT_HTTP_PORT As Integer = 80      '    default for HTTP servers
     Private Const INTERNET_DEFAULT_HTTPS_PORT As Integer = 443     '    default for secure HTTP servers
     Private Const INTERNET_SERVICE_HTTP As Integer = 3
+    Private Const INTERNET_OPTION_PROXY_USERNAME As Integer = 43
+    Private Const INTERNET_OPTION_PROXY_PASSWORD As Integer = 44
 
     '   Query constants
 
@@ -214,25 +216,26 @@ Public Class cWinInet
     ''' The "A" aliases take ANSI strings. Declare without Unicode or Auto marshals String arguments
     ''' as ANSI.
     ''' </summary>
-    Private Declare Function InternetOpen Lib "wininet.dll" Alias "InternetOpenA" (ByVal lpszCallerName As String, ByVal dwAccessType As Long, ByVal lpszProxyName As String, ByVal lpszProxyBypass As String, ByVal dwFlags As Long) As Long
-    Private Declare Function InternetOpenUrl Lib "wininet.dll" Alias "InternetOpenUrlA" (ByVal hInet As Long, ByVal lpszUrl As String, ByVal lpszHeaders As String, ByVal dwHeadersLength As Long, ByVal dwFlags As Long, ByVal dwContext As Long) As Long
-    Private Declare Function InternetConnect Lib "wininet.dll" Alias "InternetConnectA" (ByVal hInternetSession As Long, ByVal lpszServerName As String, ByVal nProxyPort As Integer, ByVal lpszUsername As String, ByVal lpszPassword As String, ByVal dwService As Long, ByVal dwFlags As Long, ByVal dwContext As Long) As Long
-    Private Declare Function InternetReadFile Lib "wininet.dll" (ByVal hFile As Long, ByVal sBuffer As String, ByVal lNumBytesToRead As Long, ByVal lNumberOfBytesRead As Long) As Integer
+    Private Declare Function InternetOpen Lib "wininet.dll" Alias "InternetOpenA" (ByVal lpszCallerName As String, ByVal dwAccessType As Integer, ByVal lpszProxyName As String, ByVal lpszProxyBypass As String, ByVal dwFlags As Integer) As Integer
+    Private Declare Function InternetOpenUrl Lib "wininet.dll" Alias "InternetOpenUrlA" (ByVal hInet As Integer, ByVal lpszUrl As String, ByVal lpszHeaders As String, ByVal dwHeadersLength As Integer, ByVal dwFlags As Integer, ByVal dwContext As Integer) As Integer
+    Private Declare Function InternetConnect Lib "wininet.dll" Alias "InternetConnectA" (ByVal hInternetSession As Integer, ByVal lpszServerName As String, ByVal nProxyPort As Integer, ByVal lpszUsername As String, ByVal lpszPassword As String, ByVal dwService As Integer, ByVal dwFlags As Integer, ByVal dwContext As Integer) As Integer
+    Private Declare Function InternetReadFile Lib "wininet.dll" (ByVal hFile As Integer, ByVal sBuffer As String, ByVal lNumBytesToRead As Integer, ByRef lNumberOfBytesRead As Integer) As Integer
 
 
-    Private Declare Function HttpOpenRequest Lib "wininet.dll" Alias "HttpOpenRequestA" (ByVal hInternetSession As Long, ByVal lpszVerb As String, ByVal lpszObjectName As String, ByVal lpszVersion As String, ByVal lpszReferer As String, ByVal lpszAcceptTypes As Long, ByVal dwFlags As Long, ByVal dwContext As Long) As Long
-    Private Declare Function HttpSendRequest Lib "wininet.dll" Alias "HttpSendRequestA" (ByVal hHttpRequest As Long, ByVal sHeaders As String, ByVal lHeadersLength As Long, ByVal sOptional As String, ByVal lOptionalLength As Long) As Boolean
-    Private Declare Function InternetCloseHandle Lib "wininet.dll" (ByVal hInternetHandle As Long) As Boolean
-    Private Declare Function HttpAddRequestHeaders Lib "wininet.dll" Alias "HttpAddRequestHeadersA" (ByVal hHttpRequest As Long, ByVal sHeaders As String, ByVal lHeadersLength As Long, ByVal lModifiers As Long) As Integer
+    Private Declare Function HttpOpenRequest Lib "wininet.dll" Alias "HttpOpenRequestA" (ByVal hInternetSession As Integer, ByVal lpszVerb As String, ByVal lpszObjectName As String, ByVal lpszVersion As String, ByVal lpszReferer As String, ByVal lpszAcceptTypes As Integer, ByVal dwFlags As Integer, ByVal dwContext As Integer) As Integer
+    Private Declare Function HttpSendRequest Lib "wininet.dll" Alias "HttpSendRequestA" (ByVal hHttpRequest As Integer, ByVal sHeaders As String, ByVal lHeadersLength As Integer, ByVal sOptional As String, ByVal lOptionalLength As Integer) As Boolean
+    Private Declare Function InternetCloseHandle Lib "wininet.dll" (ByVal hInternetHandle As Integer) As Boolean
+    Private Declare Function InternetSetOption Lib "wininet.dll" Alias "InternetSetOptionA" (ByVal hInternet As Integer, ByVal dwOption As Integer, ByVal lpBuffer As String, ByVal dwBufferLength As Integer) As Boolean
+    Private Declare Function HttpAddRequestHeaders Lib "wininet.dll" Alias "HttpAddRequestHeadersA" (ByVal hHttpRequest As Integer, ByVal sHeaders As String, ByVal lHeadersLength As Integer, ByVal lModifiers As Integer) As Integer
     ''' <summary>
     ''' lBufferLength is in and out: it gives the buffer size on entry and receives the length
     ''' written.
     ''' </summary>
-    Private Declare Function HttpQueryInfo Lib "wininet.dll" Alias "HttpQueryInfoA" (ByVal hHttpRequest As Long, ByVal lInfoLevel As Long, ByVal sBuffer As String, ByRef lBufferLength As Long, ByRef lIndex As Long) As Boolean
+    Private Declare Function HttpQueryInfo Lib "wininet.dll" Alias "HttpQueryInfoA" (ByVal hHttpRequest As Integer, ByVal lInfoLevel As Integer, ByVal sBuffer As String, ByRef lBufferLength As Integer, ByRef lIndex As Integer) As Boolean
 
     Private Declare Function FormatMessage Lib "kernel32" Alias "FormatMessageA" (ByVal dwFlags As Long, ByVal lpSource As Object, ByVal dwMessageId As Long, ByVal dwLanguageId As Long, ByVal lpBuffer As String, ByVal nSize As Long, ByVal Arguments As Long) As Long
 
-    Private Declare Function InternetGetLastResponseInfo Lib "wininet.dll" Alias "InternetGetLastResponseInfoA" (ByRef lpdwError As Long, ByVal lpszBuffer As String, ByRef lpdwBufferLength As Long) As Boolean
+    Private Declare Function InternetGetLastResponseInfo Lib "wininet.dll" Alias "InternetGetLastResponseInfoA" (ByRef lpdwError As Integer, ByVal lpszBuffer As String, ByRef lpdwBufferLength As Integer) As Boolean
 
     ''' <summary>
     ''' Fetches a page through HttpWebRequest. It returns the body text, or "Redirect:" followed by
@@ -330,23 +333,32 @@ Public Class cWinInet
             myHttpWebRequest.Accept = "*/*"
             myHttpWebRequest.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.1; Q312461; .NET CLR 1.0.3705)"
 
-            myHttpWebRequest.Accept = "image/*"
+            myHttpWebRequest.Accept = "image/gif, image/x-xbitmap, image/jpeg, image/pjpeg, */*"
 
             myHttpWebRequest.Headers.Add("Accept-Language", BrowserLanguage)
 
 
             myHttpWebRequest.KeepAlive = True
+            myHttpWebRequest.AllowAutoRedirect = False
+            Dim postBytes As Byte() = Nothing
 
             If Len(PostData) > 0 Then
 
                 'This is for posting request
-                myHttpWebRequest.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
+                postBytes = System.Text.Encoding.Default.GetBytes(PostData)
+                myHttpWebRequest.ContentType = "application/x-www-form-urlencoded"
 
-                myHttpWebRequest.Headers.Add("Content-Length", Len(PostData).ToString)
+                myHttpWebRequest.ContentLength = postBytes.Length
 
             End If
 
             myHttpWebRequest.CookieContainer = myContainer
+
+            If postBytes IsNot Nothing Then
+                Dim reqStream As Stream = myHttpWebRequest.GetRequestStream()
+                reqStream.Write(postBytes, 0, postBytes.Length)
+                reqStream.Close()
+            End If
 
             'Get the associated response for the above request.
 
@@ -363,7 +375,7 @@ Public Class cWinInet
             Dim retStr As String = buff
 
             sRawHeaders = Space(10000)
-            sRawHeaders = myHttpWebResponse.Headers(4)
+            sRawHeaders = "HTTP/" & myHttpWebResponse.ProtocolVersion.ToString() & " " & CInt(myHttpWebResponse.StatusCode) & " " & myHttpWebResponse.StatusDescription & ControlChars.CrLf & myHttpWebResponse.Headers.ToString()
 
             '\\ see if we need to redirect to a secure URL and take appropriate action
             If sRawHeaders Like "HTTP* 3## *" Then
@@ -497,14 +509,18 @@ Public Class cWinInet
 
         If hReqOpen Then
             Application.DoEvents()
-            ' The credentials are the proxy ones chosen above and are empty when proxy
-            ' authentication is off.
-            hConnection = InternetConnect(hReqOpen, sServer, lPort, sProxyUser, sProxyPass, INTERNET_SERVICE_HTTP, 0, 0)
+            ' No server credentials are given here; the proxy ones chosen above are set on the
+            ' request handle when proxy authentication is on.
+            hConnection = InternetConnect(hReqOpen, sServer, lPort, vbNullString, vbNullString, INTERNET_SERVICE_HTTP, 0, 0)
             If hConnection Then
                 ' A zero for accept types adds none here; the Accept header comes from sReqHeaders
                 ' instead.
                 hFile = HttpOpenRequest(hConnection, sVerb, sPath, "HTTP/1.0", Referer, 0, lServFlags, 0)
                 If hFile Then
+                    If UseProxyAuthentication Then
+                        InternetSetOption(hFile, INTERNET_OPTION_PROXY_USERNAME, sProxyUser, Len(sProxyUser))
+                        InternetSetOption(hFile, INTERNET_OPTION_PROXY_PASSWORD, sProxyPass, Len(sProxyPass))
+                    End If
                     '\\ Add required headers
                     lFlags = HttpAddRequestHeaders(hFile, sReqHeaders, Len(sReqHeaders), &HA0000000)
                     ' A zero result means the call failed and the error path reads
@@ -527,7 +543,7 @@ Public Class cWinInet
 
                     Dim mProceed As Boolean = True
                     While mProceed
-                        sTempRead = Nothing
+                        sTempRead = Space(10000)
                         mProceed = InternetReadFile(hFile, sTempRead, Len(sTempRead), lBytesRead)
                         ' Left$ keeps only the bytes actually read, so leftover buffer content
                         ' never reaches the result.
@@ -550,6 +566,7 @@ Public Class cWinInet
                                 ' The length lFoundLen - iStart stops just before the next CrLf,
                                 ' so only the location value is returned. Callers tell a redirect
                                 ' from page text by the "Redirect:" prefix.
+                                CloseInetHandles(hFile, hConnection, hReqOpen)
                                 Return "Redirect:" & Mid(sRawHeaders, iStart, lFoundLen - iStart)
                             End If
                         End If
@@ -581,6 +598,7 @@ mError:
         ' attempted.
         If Err.LastDllError < INTERNET_ERROR_BASE Then
             sLastErrDesc = Err.LastDllError
+            CloseInetHandles(hFile, hConnection, hReqOpen)
             Exit Function
         End If
 
@@ -591,6 +609,7 @@ mError:
         Else
             sLastErrDesc = GetWinInetErrDesc(Err.LastDllError)
         End If
+        CloseInetHandles(hFile, hConnection, hReqOpen)
 
     End Function
 
@@ -623,6 +642,12 @@ mError:
         Next
         repeat = sTr
     End Function
+
+    Private Sub CloseInetHandles(ByVal hFile As Long, ByVal hConnection As Long, ByVal hReqOpen As Long)
+        If hFile <> 0 Then InternetCloseHandle(hFile)
+        If hConnection <> 0 Then InternetCloseHandle(hConnection)
+        If hReqOpen <> 0 Then InternetCloseHandle(hReqOpen)
+    End Sub
 
     Private Function GetPort(ByVal URL As String) As Long
         Dim lTemp As Long
