@@ -7,6 +7,7 @@ Public Class ctlItemView
     Private m_bids As Integer
     Private m_timeleft As Long
     Private m_picurl As String
+    Private m_fileImage As Image
     Private m_endtime As Date
     Private m_shadowcolor As Color
     Private m_shadowfixed As Boolean = False
@@ -129,7 +130,7 @@ Public Class ctlItemView
         End Get
         Set(ByVal value As Boolean)
             m_buyingitem = value
-            btnRemoveItem.Visible = Not m_buyingitem
+            btnRemoveItem.Visible = m_watchitem And Not m_buyingitem
         End Set
     End Property
 
@@ -338,9 +339,14 @@ Public Class ctlItemView
         Set(ByVal value As String)
             'value is the picture url
             m_picurl = value
-            ' FromFile keeps the file open while the image lives, and it throws if the path is
-            ' missing or is not an image.
-            picBox.Image = Bitmap.FromFile(m_picurl)
+            ' A copy is shown, so the file is not kept open, and the copy shown before is released.
+            ' FromFile throws if the path is missing or is not an image.
+            Dim oldImage As Image = m_fileImage
+            Using loadedImage As Image = Bitmap.FromFile(m_picurl)
+                m_fileImage = New Bitmap(loadedImage)
+            End Using
+            picBox.Image = m_fileImage
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End Set
     End Property
 
@@ -407,7 +413,7 @@ Public Class ctlItemView
         If Mins > 0 Then
             TimeString = TimeString & (Mins) & "m"
         End If
-        If Mins <= 0 Then
+        If TimeString = "" And Mins <= 0 Then
             TimeString = "Ended"
         End If
         If TimeString = "" Then
