@@ -20,6 +20,7 @@ Public Class ctlItemViewDelegate
     Private m_listingType As Integer
     Private m_watchitem As Boolean
     Private m_picimage As Image
+    Private m_fileImage As Image
 
     Private m_numSold As Integer = 0
     Private m_numAvailable As Integer = 0
@@ -200,7 +201,7 @@ Public Class ctlItemViewDelegate
             m_buyingitem = value
             ' p_watchitem also sets this button, so whichever of the two is set last decides
             ' whether it is visible.
-            SetCtlVisible(btnRemoveItem, Not m_buyingitem)
+            SetCtlVisible(btnRemoveItem, m_watchitem And Not m_buyingitem)
         End Set
     End Property
 
@@ -401,7 +402,14 @@ Public Class ctlItemViewDelegate
     End Property
 
     Private Sub SetImage()
-        picBox.Image = System.Drawing.Bitmap.FromFile(m_picurl)
+        Dim oldImage As Image = m_fileImage
+        Using loadedImage As Image = System.Drawing.Bitmap.FromFile(m_picurl)
+            m_fileImage = New Bitmap(loadedImage)
+        End Using
+        picBox.Image = m_fileImage
+        If oldImage IsNot Nothing Then
+            oldImage.Dispose()
+        End If
     End Sub
 
     Private Sub SetImagefromImage()
@@ -481,7 +489,7 @@ Public Class ctlItemViewDelegate
             retval &= Mins & "m"
         End If
 
-        If Mins <= 0 Then
+        If retval = "" And Mins <= 0 Then
             retval = "Ended"
         End If
 
@@ -497,6 +505,10 @@ Public Class ctlItemViewDelegate
 
         ' Stops ticks from calling Invoke on a disposed control.
         ETTimer.Enabled = False
+        If m_fileImage IsNot Nothing Then
+            m_fileImage.Dispose()
+            m_fileImage = Nothing
+        End If
 
     End Sub
 
