@@ -33,7 +33,7 @@ Public Class ctlSelectPicture
 		'Called from Inventory form to display the thumbnail image in the correct pictureframe
 		
 		If picFilename Is Nothing Then
-			picFilename = ""
+			imageFilename = ""
 			pic1.Image = Nothing
 		Else
 			imageFilename = picFilename
