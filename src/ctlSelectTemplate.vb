@@ -173,13 +173,13 @@ Public Class ctlSelectTemplate
   End Sub
 
   Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-    SetSelected(True)
+    p_Selected = True
     ' The buttons switch before the event, so handlers see the card already in the added state.
     RaiseEvent TemplateAdded(m_TemplateId)
   End Sub
 
   Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
-    SetSelected(False)
+    p_Selected = False
     RaiseEvent TemplateRemoved(m_TemplateId)
   End Sub
 
