@@ -84,6 +84,11 @@ Public Class ctlShipToLocations
             If chkGroup3Item4.Checked = True Then col.Add(chkGroup3Item4.Tag)
 
         End If
+        ' A box the site does not use keeps the designer's tag "1111". A group's tick reaches it too
+        ' and an item unticked below keeps it, so that tag is no code.
+        Do While col.Contains("1111")
+            col.Remove("1111")
+        Loop
         Return col
     End Function
     Public Sub FillInitialValuesFromString(ByVal colString As String)
@@ -102,8 +107,8 @@ Public Class ctlShipToLocations
         FillInitialValues(col)
     End Sub
     ''' <summary>
-    ''' All checkboxes are cleared before the codes are applied. Clearing a group fires its handler,
-    ''' which also clears that group's items.
+    ''' All checkboxes are cleared before the codes are applied. Clearing a fully ticked group fires
+    ''' its handler, which also clears that group's items.
     ''' </summary>
     Public Sub FillInitialValues(ByVal col As StringCollection)
         Dim ctl As Control
@@ -187,6 +192,7 @@ Public Class ctlShipToLocations
             ' If the refresh fails, the sub also returns and nothing is loaded.
             If blnUpdated = False Then Exit Sub
         Loop
+        Try
         Do Until rs.EOF = True
             GroupId = rs.Fields("GroupId").Value
             strText = rs.Fields("ShipToLocationText").Value
@@ -300,6 +306,9 @@ Public Class ctlShipToLocations
             End If
             rs.MoveNext()
         Loop
+        Finally
+            rs.Close()
+        End Try
     End Sub
 
     Private Sub ctlShipToLocations_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -307,40 +316,49 @@ Public Class ctlShipToLocations
     End Sub
 
     ''' <summary>
-    ''' Worldwide pushes its state to the three groups, and they push it on to their items. WinForms
+    ''' Worldwide pushes its state to the three groups, and they push it on to their items, unless
+    ''' the uncheck came from a group or item below. WinForms
     ''' raises CheckedChanged only when the value actually changes, which stops these handlers from
     ''' calling each other forever.
     ''' </summary>
     Private Sub chkWorldwide_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWorldwide.CheckedChanged
-        chkGroup1.Checked = chkWorldwide.Checked
-        chkGroup2.Checked = chkWorldwide.Checked
-        chkGroup3.Checked = chkWorldwide.Checked
+        If chkWorldwide.Checked OrElse (chkGroup1.Checked AndAlso chkGroup2.Checked AndAlso chkGroup3.Checked) Then
+            chkGroup1.Checked = chkWorldwide.Checked
+            chkGroup2.Checked = chkWorldwide.Checked
+            chkGroup3.Checked = chkWorldwide.Checked
+        End If
     End Sub
 
     Private Sub chkGroup1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGroup1.CheckedChanged
-        chkGroup1Item1.Checked = chkGroup1.Checked
-        chkGroup1Item2.Checked = chkGroup1.Checked
-        chkGroup1Item3.Checked = chkGroup1.Checked
-        chkGroup1Item4.Checked = chkGroup1.Checked
-        ' If Worldwide was checked, unchecking this group clears Worldwide. That in turn unchecks
-        ' the other two groups and all of their items.
+        If chkGroup1.Checked OrElse (chkGroup1Item1.Checked AndAlso chkGroup1Item2.Checked AndAlso chkGroup1Item3.Checked AndAlso chkGroup1Item4.Checked) Then
+            chkGroup1Item1.Checked = chkGroup1.Checked
+            chkGroup1Item2.Checked = chkGroup1.Checked
+            chkGroup1Item3.Checked = chkGroup1.Checked
+            chkGroup1Item4.Checked = chkGroup1.Checked
+        End If
+        ' If Worldwide was checked, unchecking this group clears Worldwide. The other two groups
+        ' and their items keep their state.
         If chkGroup1.Checked = False Then chkWorldwide.Checked = False
 
     End Sub
 
     Private Sub chkGroup2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGroup2.CheckedChanged
-        chkGroup2Item1.Checked = chkGroup2.Checked
-        chkGroup2Item2.Checked = chkGroup2.Checked
-        chkGroup2Item3.Checked = chkGroup2.Checked
-        chkGroup2Item4.Checked = chkGroup2.Checked
+        If chkGroup2.Checked OrElse (chkGroup2Item1.Checked AndAlso chkGroup2Item2.Checked AndAlso chkGroup2Item3.Checked AndAlso chkGroup2Item4.Checked) Then
+            chkGroup2Item1.Checked = chkGroup2.Checked
+            chkGroup2Item2.Checked = chkGroup2.Checked
+            chkGroup2Item3.Checked = chkGroup2.Checked
+            chkGroup2Item4.Checked = chkGroup2.Checked
+        End If
         If chkGroup2.Checked = False Then chkWorldwide.Checked = False
     End Sub
 
     Private Sub chkGroup3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGroup3.CheckedChanged
-        chkGroup3Item1.Checked = chkGroup3.Checked
-        chkGroup3Item2.Checked = chkGroup3.Checked
-        chkGroup3Item3.Checked = chkGroup3.Checked
-        chkGroup3Item4.Checked = chkGroup3.Checked
+        If chkGroup3.Checked OrElse (chkGroup3Item1.Checked AndAlso chkGroup3Item2.Checked AndAlso chkGroup3Item3.Checked AndAlso chkGroup3Item4.Checked) Then
+            chkGroup3Item1.Checked = chkGroup3.Checked
+            chkGroup3Item2.Checked = chkGroup3.Checked
+            chkGroup3Item3.Checked = chkGroup3.Checked
+            chkGroup3Item4.Checked = chkGroup3.Checked
+        End If
         If chkGroup3.Checked = False Then chkWorldwide.Checked = False
     End Sub
 
@@ -398,8 +416,8 @@ Public Class ctlShipToLocations
     End Sub
 
     ''' <summary>
-    ''' If the group was fully checked, unchecking one item unchecks the group. The group's handler
-    ''' then clears the other three items too.
+    ''' If the group was fully checked, unchecking one item unchecks the group. The other three
+    ''' items keep their state.
     ''' </summary>
     Private Sub chkGroup1Item1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGroup1Item1.CheckedChanged
         If sender.checked = False Then chkGroup1.Checked = False
