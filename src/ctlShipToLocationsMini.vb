@@ -282,6 +282,7 @@ again:
                 End If
                 rs.MoveNext()
             Loop
+            rs.Close()
         End If
 
     End Sub
