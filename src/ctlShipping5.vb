@@ -125,9 +125,9 @@ Partial Public Class ctlShipping
                     Ins = GetInsuranceType(cboIntInsuranceOptions, txtIntInsuranceCost1)
                     ship1.ShipToLocation = New StringCollection
                     ' SelectedItem is assumed to be a ComboListBox, and its ItemData becomes the
-                    ' ship-to list. For "Worldwide" that list is a single "Worldwide" entry.
+                    ' ship-to list when it holds one. For "Worldwide" that list is a single "Worldwide" entry.
                     Dim stl As ComboListBox = cboIntLocation1.SelectedItem
-                    ship1.ShipToLocation = stl.ItemData
+                    If TypeOf stl.ItemData Is StringCollection Then ship1.ShipToLocation = stl.ItemData
                     ' The priority follows the slot number, so slot 1 is offered first.
                     ship1.ShippingServicePriority = 1
                     lcl.Add(ship1)
@@ -149,7 +149,7 @@ Partial Public Class ctlShipping
                     End If
                     ship1.ShipToLocation = New StringCollection
                     Dim stl As ComboListBox = cboIntLocation2.SelectedItem
-                    ship1.ShipToLocation = stl.ItemData
+                    If TypeOf stl.ItemData Is StringCollection Then ship1.ShipToLocation = stl.ItemData
                     ship1.ShippingServicePriority = 2
                     lcl.Add(ship1)
                 End If
@@ -170,7 +170,7 @@ Partial Public Class ctlShipping
                     End If
                     ship1.ShipToLocation = New StringCollection
                     Dim stl As ComboListBox = cboIntLocation3.SelectedItem
-                    ship1.ShipToLocation = stl.ItemData
+                    If TypeOf stl.ItemData Is StringCollection Then ship1.ShipToLocation = stl.ItemData
                     ship1.ShippingServicePriority = 3
                     lcl.Add(ship1)
                 End If
