@@ -64,7 +64,8 @@ Public Class ctlStatusBuying
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
-        ' Same logic as the feedback link's click handler.
+        ' Refreshes every count, then follows the same logic as the feedback link's click handler.
+        RefreshStatus()
         If (llblWaitingFeedback.Text = "......") Then
             Dim Feedback As cFeedback = New cFeedback
             Feedback.context = Me.Context
