@@ -181,7 +181,7 @@ Partial Public Class FrmAddTemplateItem
                 If i > -1 Then
                     Me.cmbPreferenceName.SelectedIndex = i
                 Else
-                    Me.cmbPreferenceName.SelectedIndex = 0
+                    If cmbPreferenceName.Items.Count > 0 Then Me.cmbPreferenceName.SelectedIndex = 0
                 End If
             Else
                 ' The index is only set when at least one preference was loaded.
