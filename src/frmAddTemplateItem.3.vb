@@ -37,8 +37,12 @@ Partial Public Class FrmAddTemplateItem
             ProgressForm.TitleText = "Verify Listing"
             ProgressForm.TopMost = True
             ShowThreadForm(ProgressForm)
-            Dim VerifyOut As AddVerifyItem.AddItemOut = Verify.VerifyItem(ItemDetails)
-            ProgressForm.CloseProgress()
+            Dim VerifyOut As AddVerifyItem.AddItemOut
+            Try
+                VerifyOut = Verify.VerifyItem(ItemDetails)
+            Finally
+                ProgressForm.CloseProgress()
+            End Try
             If VerifyOut.ErrorString = "" Then
 
                 Dim FeesForm As New frmFees
@@ -79,6 +83,7 @@ Partial Public Class FrmAddTemplateItem
 
         Catch err As Exception
             MsgBox2.MsgBox3("frmAddTemplateItem btnAddItem.click1 : " & err.Message, MsgBox2.MsgType.ProgramError)
+            Exit Sub
         End Try
         Try
             Dim j As Integer
@@ -135,8 +140,11 @@ Partial Public Class FrmAddTemplateItem
             Me.Refresh()
 
 
-            AddItemOut = Verify.AddItem(ItemDetails)
-            ProgressForm1.CloseProgress()
+            Try
+                AddItemOut = Verify.AddItem(ItemDetails)
+            Finally
+                ProgressForm1.CloseProgress()
+            End Try
 
             Me.TxtItemId.Text = AddItemOut.ItemID
             ' An empty ItemID means the listing failed, so nothing is saved, logged or reset and
@@ -288,6 +296,7 @@ Partial Public Class FrmAddTemplateItem
                 strsql = "update PreviousCategories set LastTimeUsed='" & Now.ToString & "' where userid=" & CurrentUserID.ToString & " and CategoryID=" & NewCategoryID.ToString
                 cnn.Execute(strsql, Dummy)
             End If
+            rsCat.Close()
         Catch ex As Exception
             MsgBox2.MsgBox3(ex.Message, "frmAddTemplateItem - AddToCategories", MsgBox2.MsgType.ProgramError)
         End Try
