@@ -58,7 +58,7 @@ Partial Public Class FrmAddTemplateItem
         Try
 
             If DescRItems Is Nothing Then
-                Return False
+                Return ""
             End If
             Dim s As String
             Dim mainhtml As String = TemplateString
@@ -137,7 +137,7 @@ Partial Public Class FrmAddTemplateItem
         Try
 
             If DescRItems Is Nothing Then
-                Return False
+                Return ""
             End If
             Dim s As String
             Dim mainhtml As String
@@ -164,7 +164,7 @@ Partial Public Class FrmAddTemplateItem
             ReplaceBracketed(TemplateString, "{AUCTION_TITLE}", TxtTitle.Text)
             ReplaceBracketed(TemplateString, "{MAIN_DESCRIPTION}", txtAuctionDescription.Text)
             GalleryIndex = GetCheckedGalleryItem()
-            ReplaceBracketed(TemplateString, "{MAIN_IMAGE_FILENAME}", DescItems(GalleryIndex).UploadedFilename)
+            ReplaceBracketed(TemplateString, "{MAIN_IMAGE_FILENAME}", DescRItems(GalleryIndex).UploadedFilename)
             If txtPayment.Text = "" Then
                 DeleteBit(TemplateString, "PAYMENT_POLICY")
             Else
@@ -348,7 +348,7 @@ Partial Public Class FrmAddTemplateItem
             Item.ShipToLocations = CtlShipToLocations.ReturnValuesAsCollection()
 
 
-            Item.BestOfferEnabled = ChkEnableBestOffer.Checked
+            If ChkEnableBestOffer.Visible Then Item.BestOfferEnabled = ChkEnableBestOffer.Checked
             If chkPaypal.Checked Then Item.PaypalEmailAddress = (txtPaypalemail.Text)
             ' Immediate payment needs both the checkbox and ImmediatePaymentPossible() to be true.
             If chkBuyNowImmediate.Checked = True AndAlso ImmediatePaymentPossible() = True Then
@@ -423,6 +423,8 @@ Partial Public Class FrmAddTemplateItem
             FillTemplateInfo()
             ' False means a preview build, so no images are uploaded while storing.
             Dim Item As AddVerifyItem.AddItemType = FillItemDetails(False)
+            ' A failed fill returns the default item, whose Title is Nothing; its error was already shown.
+            If Item.Title Is Nothing Then Return
             Dim avi As New AddVerifyItem
             avi.Context = Context
             Dim data As AddVerifyItem.AddItemOut
@@ -455,7 +457,9 @@ Partial Public Class FrmAddTemplateItem
                     Dim i As Image = bmOuter.Clone()
 
                     If GalleryImageRotated = True Then
+                        Dim bmFile As Bitmap = bmOuter
                         bmOuter = RotImage.DoRotate(i, 90)
+                        bmFile.Dispose()
                     End If
                     i = bmOuter.Clone()
                     bmOuter.Dispose()
