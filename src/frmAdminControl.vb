@@ -148,8 +148,9 @@ Public Class frmAdminControl
                 ' Charities opens as a modal dialog over the current page. AfterSelect fires only
                 ' when the selection changes, so clicking the same node again after the dialog
                 ' closes does not reopen it.
-                Dim frm As New frmCharities
-                frm.ShowDialog()
+                Using frm As New frmCharities
+                    frm.ShowDialog()
+                End Using
             Case AdminEntityType.Users
                 f_SubForm.Close()
                 f_SubForm = New sfrmUsers
