@@ -96,13 +96,14 @@ Public Class frmAlertsAdmin
         cboOutbidAlert.SelectedIndex = 0
         cboOutbidAlert.Visible = False
 
-        ' The inner join returns only alerts whose AlertSoundId exists in AlertSounds. Ascending
+        ' The left join also returns alerts whose AlertSoundId has no row in AlertSounds, with a
+        ' Null AlertSound. Ascending
         ' AlertLevel puts the fewest minutes in slot 1, the "closest to end" row.
-        rs.Open("Select * from Alerts, AlertSounds where Alerts.AlertSoundId=AlertSounds.AlertSoundId and Alerts.UserId=" & CurrentUserID & " and AlertTypeId=0 order by alertlevel asc")
+        rs.Open("Select * from Alerts LEFT JOIN AlertSounds ON Alerts.AlertSoundId=AlertSounds.AlertSoundId where Alerts.UserId=" & CurrentUserID & " and AlertTypeId=0 order by alertlevel asc")
         i = 0
         While Not rs.EOF
             'set drop down item string to right one
-            If rs.Fields("AlertSound").Value = "" Then
+            If IsDBNull(rs.Fields("AlertSound").Value) OrElse rs.Fields("AlertSound").Value = "" Then
                 ' Slots are filled from index 1 upward in row order. A slot with no row keeps the
                 ' "No Sound" and first-level defaults set above.
                 cbWatchingSounds(i + 1).SelectedIndex = 0
@@ -117,11 +118,11 @@ Public Class frmAlertsAdmin
         End While
         rs.Close()
 
-        rs.Open("Select * from Alerts, AlertSounds where Alerts.AlertSoundId=AlertSounds.AlertSoundId and Alerts.UserId=" & CurrentUserID & " and AlertTypeId=1 order by alertlevel asc")
+        rs.Open("Select * from Alerts LEFT JOIN AlertSounds ON Alerts.AlertSoundId=AlertSounds.AlertSoundId where Alerts.UserId=" & CurrentUserID & " and AlertTypeId=1 order by alertlevel asc")
         i = 0
         While Not rs.EOF
             'set drop down item string to right one
-            If rs.Fields("AlertSound").Value = "" Then
+            If IsDBNull(rs.Fields("AlertSound").Value) OrElse rs.Fields("AlertSound").Value = "" Then
                 cbBuyingSounds(i + 1).SelectedIndex = 0
             Else
                 cbBuyingSounds(i + 1).SelectedIndex = cbBuyingSounds(i + 1).FindString(rs.Fields("AlertSound").Value)
