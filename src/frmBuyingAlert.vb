@@ -66,10 +66,9 @@ Public Class frmBuyingAlert
     Private Sub SetMainText(ByVal lbl As Label, ByVal ctl As ctlItemViewDelegate, ByVal AlertTime As Integer)
         Select Case lbl.Name
             Case "lblWatchItemEnding"
-                ' For watch items only, a negative time left reloads every list. When reached
-                ' through Invoke, this reload runs on the UI thread, including its pauses.
+                ' A negative time left means no watch item is pending.
                 If ctl.p_timeleft < 0 Then
-                    ReloadAllItems()
+                    Me.lblWatchItemEnding.Text = "No Watch Items"
                 ElseIf ctl.p_timeleft < AlertTime Then
                     Me.lblWatchItemEnding.Text = "Watch Item Ending in " + ctl.p_timeleft.ToString + " Mins"
                 Else
@@ -157,12 +156,16 @@ Public Class frmBuyingAlert
                     If Not OutBidAlerts.RepeatSound Then
                         bat.Triggered = True
                         ' Removing and re-adding writes back the alert with Triggered set and
-                        ' moves it to the end of the collection. This only happens when a sound is
-                        ' configured and RepeatSound is off. An alert with an empty sound is never
-                        ' marked triggered, so it stays the earliest candidate on every call.
+                        ' moves it to the end of the collection. This happens when RepeatSound is
+                        ' off, or when no sound is configured. An alert with an empty sound is
+                        ' marked triggered without playing anything.
                         AllAlertsCollection.Remove(g)
                         AllAlertsCollection.Add(bat)
                     End If
+                Else
+                    bat.Triggered = True
+                    AllAlertsCollection.Remove(g)
+                    AllAlertsCollection.Add(bat)
                 End If
             ElseIf bat.AlertType = BuyingAlertsEnum.Buying Then
                 If BuyingAlerts(AllAlertsCollection(g).eventno).AlertSound <> "" Then
@@ -176,6 +179,10 @@ Public Class frmBuyingAlert
                         AllAlertsCollection.Remove(g)
                         AllAlertsCollection.Add(bat)
                     End If
+                Else
+                    bat.Triggered = True
+                    AllAlertsCollection.Remove(g)
+                    AllAlertsCollection.Add(bat)
                 End If
             ElseIf bat.AlertType = BuyingAlertsEnum.Watch Then
                 If WatchingAlerts(AllAlertsCollection(g).eventno).AlertSound <> "" Then
@@ -190,6 +197,10 @@ Public Class frmBuyingAlert
                         AllAlertsCollection.Remove(g)
                         AllAlertsCollection.Add(bat)
                     End If
+                Else
+                    bat.Triggered = True
+                    AllAlertsCollection.Remove(g)
+                    AllAlertsCollection.Add(bat)
                 End If
             End If
 
@@ -320,10 +331,10 @@ Public Class frmBuyingAlert
                             PlaySound(SoundsDir + "\" + OutBidAlerts.AlertSound)
                         Catch ex As Exception
                         End Try
-                        ' While the window is visible, the outbid sound plays at most once,
-                        ' whatever RepeatSound says. ClearAllOutBidAlerts does not reset
-                        ' SoundPlayed.
-                        OutBidAlerts.SoundPlayed = True
+                        ' ClearAllOutBidAlerts does not reset SoundPlayed.
+                        If Not OutBidAlerts.RepeatSound Then
+                            OutBidAlerts.SoundPlayed = True
+                        End If
                     End If
                 End If
             End If
@@ -349,12 +360,12 @@ Public Class frmBuyingAlert
     End Sub
 
     ''' <summary>
-    ''' Only the closed flags 0 to 4 are reset here. The buying SoundPlayed flags are left as they
-    ''' are.
+    ''' Only entries 0 to 4 are reset; entry 5 keeps its value.
     ''' </summary>
     Private Sub ClearAllBuyingAlerts()
         For g = 0 To 4
             BuyingAlertsClosed(g) = False
+            BuyingAlerts(g).SoundPlayed = False
 
         Next
 
@@ -413,7 +424,7 @@ Public Class frmBuyingAlert
         sql = "Select * from WatchList,Items where items.itemid=watchlist.itemid and removed=false and WatchList.userid=" & CurrentUserID.ToString
         ' The cutoff is UTC now written as a Jet date literal in month/day/year order. Rows are
         ' sorted by Endtime, so the soonest-ending item becomes control 0.
-        sql = sql & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " Order by Endtime"
 
         rsWatchingItems.Open(sql)
@@ -452,6 +463,7 @@ Public Class frmBuyingAlert
 
             rsWatchingItems.MoveNext()
         Loop
+        rsWatchingItems.Close()
 
     End Sub
 
@@ -464,18 +476,18 @@ Public Class frmBuyingAlert
         rsWatchingItems.CursorType = CursorTypeEnum.adOpenStatic
         Dim sql As String
         sql = "Select * from WatchList,Items where items.itemid=watchlist.itemid and removed=false and WatchList.userid=" & CurrentUserID.ToString
-        sql = sql & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " Order by Endtime"
 
         rsWatchingItems.Open(sql)
         If rsWatchingItems.EOF Then
+            rsWatchingItems.Close()
             Exit Sub
         End If
         Count = 1
         ' Only the first nine rows are compared with the ids already shown. A mismatch rebuilds
-        ' the whole list. A row beyond WatchItems.Count is not compared, so an item added after
-        ' the last shown one does not by itself cause a reload. An empty result exits early and
-        ' leaves the shown items as they are.
+        ' the whole list, and so does a row count that differs from a shown list of fewer than
+        ' ten items. An empty result exits early and leaves the shown items as they are.
         While Not rsWatchingItems.EOF And Count <= WatchItems.Count And Count < 10
             If WatchItems(Count) <> rsWatchingItems.Fields("WatchList.ItemId").Value Then
                 rsWatchingItems.Close()
@@ -485,6 +497,11 @@ Public Class frmBuyingAlert
             Count = Count + 1
             rsWatchingItems.MoveNext()
         End While
+        If (rsWatchingItems.EOF And Count <= WatchItems.Count) Or (Not rsWatchingItems.EOF And Count > WatchItems.Count) Then
+            rsWatchingItems.Close()
+            ReloadWatchItems()
+            Exit Sub
+        End If
         rsWatchingItems.MoveFirst()
         rsWatchingItems.Close()
     End Sub
@@ -508,7 +525,7 @@ Public Class frmBuyingAlert
         Dim sql As String
 
         sql = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
-        sql = sql & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " Order by Endtime"
 
         rsBidding.Open(sql)
@@ -552,6 +569,7 @@ Public Class frmBuyingAlert
             count = count + 1
             rsBidding.MoveNext()
         Loop
+        rsBidding.Close()
 
     End Sub
 
@@ -564,14 +582,20 @@ Public Class frmBuyingAlert
         rsWatchingItems.CursorType = CursorTypeEnum.adOpenStatic
         Dim sql As String
         sql = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
-        sql = sql & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " Order by Endtime"
 
         rsWatchingItems.Open(sql)
         If rsWatchingItems.EOF Then
+            rsWatchingItems.Close()
             Exit Sub
         End If
         count = 1
+        If BiddingItems.Count = 0 Then
+            rsWatchingItems.Close()
+            ReloadBuyingItems()
+            Exit Sub
+        End If
         Do While Not rsWatchingItems.EOF And count <= BiddingItems.Count And count < 10
             If BiddingItems(count) <> rsWatchingItems.Fields("bidList.ItemId").Value Then
                 rsWatchingItems.Close()
@@ -581,6 +605,11 @@ Public Class frmBuyingAlert
             count = count + 1
             rsWatchingItems.MoveNext()
         Loop
+        If (rsWatchingItems.EOF And count <= BiddingItems.Count) Or (Not rsWatchingItems.EOF And count > BiddingItems.Count) Then
+            rsWatchingItems.Close()
+            ReloadBuyingItems()
+            Exit Sub
+        End If
         rsWatchingItems.MoveFirst()
         rsWatchingItems.Close()
 
@@ -605,7 +634,7 @@ Public Class frmBuyingAlert
         Dim sql As String
 
         sql = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
-        sql = sql & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         ' Outbid means the user has a bid but is not the high bidder. Single quotes are doubled so
         ' the user name stays inside the SQL string literal.
         sql = sql & " AND (HighBidderUserId <> '" & Replace(CurrentUserName, "'", "''") & "') "
@@ -650,6 +679,7 @@ Public Class frmBuyingAlert
             count = count + 1
             rsOutBid.MoveNext()
         Loop
+        rsOutBid.Close()
 
 
     End Sub
@@ -663,12 +693,13 @@ Public Class frmBuyingAlert
         rsWatchingItems.CursorType = CursorTypeEnum.adOpenStatic
         Dim sql As String
         sql = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
-        sql = sql & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " AND (HighBidderUserId <> '" & Replace(CurrentUserName, "'", "''") & "') "
         sql = sql & " Order by Endtime"
 
         rsWatchingItems.Open(sql)
         If rsWatchingItems.EOF Then
+            rsWatchingItems.Close()
             Exit Sub
         End If
         count = 1
@@ -692,6 +723,11 @@ Public Class frmBuyingAlert
 
             rsWatchingItems.MoveNext()
         Loop
+        If (rsWatchingItems.EOF And count <= OutbidItems.Count) Or (Not rsWatchingItems.EOF And count > OutbidItems.Count) Then
+            rsWatchingItems.Close()
+            ReloadOutBidItems()
+            Exit Sub
+        End If
         rsWatchingItems.MoveFirst()
         rsWatchingItems.Close()
     End Sub
