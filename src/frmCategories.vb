@@ -3,6 +3,8 @@ Public Class frmCategories
     Private Cats() As String
     Dim PreviousCat As Boolean = False
     Dim PreviousCatCount As Integer = 0
+    Dim SavedCategoryID As Object
+    Dim SavedCategory As String
 
     ''' <summary>
     ''' Load shows the form first and starts a 100 ms one-shot timer, so the database read and
@@ -10,6 +12,8 @@ Public Class frmCategories
     ''' </summary>
     Private Sub frmCategories_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
       
+        SavedCategoryID = CategoryID
+        SavedCategory = Category
         Me.Show()
 
         Timer1.Interval = 100
@@ -58,6 +62,8 @@ Public Class frmCategories
             Me.Cat5.Items.Clear()
             Me.Cat5.Text = "Select 5th Level Category"
 
+            Me.Cat6.Items.Clear()
+            Me.Cat6.Text = "Select 6th Level Category"
             Dim currentcat As Categories = Me.Cat1.SelectedItem
 
             CategoryID = currentcat.catid
@@ -78,8 +84,8 @@ Public Class frmCategories
                 If PreviousCatCount > 1 Then
                     Dim i As Integer = Cat2.FindStringExact(Cats(1))
                     ' Setting SelectedIndex raises Cat2's handler, which continues the cascade.
-                    ' PreviousCatCount is never reset, so a later manual pick higher up still
-                    ' tries the saved name here.
+                    ' PreviousCatCount is reset once the saved path has been applied, so a later
+                    ' manual pick higher up does not try the saved name here.
                     If i > -1 Then Cat2.SelectedIndex = i
                 End If
                 ' With no saved match, the list is opened so the user picks this level.
@@ -93,7 +99,7 @@ Public Class frmCategories
             End If
             rst.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -107,6 +113,8 @@ Public Class frmCategories
             Me.Cat4.Text = "Select 4th Level Category"
             Me.Cat5.Items.Clear()
             Me.Cat5.Text = "Select 5th Level Category"
+            Me.Cat6.Items.Clear()
+            Me.Cat6.Text = "Select 6th Level Category"
             Dim currentcat As Categories = Me.Cat2.SelectedItem
             ' The path is built from the upper boxes' text plus this item, e.g. "Books" and
             ' "Fiction" give "Books>Fiction". It must keep ">" so ParsePreviousCategory can split
@@ -151,6 +159,8 @@ Public Class frmCategories
             Me.Cat4.Text = "Select 4th Level Category"
             Me.Cat5.Items.Clear()
             Me.Cat5.Text = "Select 5th Level Category"
+            Me.Cat6.Items.Clear()
+            Me.Cat6.Text = "Select 6th Level Category"
             Dim currentcat As Categories = Me.Cat3.SelectedItem
             CatString = Cat1.Text & ">" & Cat2.Text & ">" & currentcat.catname
             CategoryID = currentcat.catid
@@ -188,6 +198,8 @@ Public Class frmCategories
         Try
             Me.Cat5.Items.Clear()
             Me.Cat5.Text = "Select 5th Level Category"
+            Me.Cat6.Items.Clear()
+            Me.Cat6.Text = "Select 6th Level Category"
             Dim currentcat As Categories = Me.Cat4.SelectedItem
             CatString = Cat1.Text & ">" & Cat2.Text & ">" & Cat3.Text & ">" & currentcat.catname
             CategoryID = currentcat.catid
@@ -283,9 +295,11 @@ Public Class frmCategories
     End Sub
 
     ''' <summary>
-    ''' Only closes the form. Values set by the selection handlers are not restored.
+    ''' Restores the values held before the form loaded, then closes the form.
     ''' </summary>
     Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        CategoryID = SavedCategoryID
+        Category = SavedCategory
         Me.Close()
     End Sub
 
@@ -315,6 +329,7 @@ Public Class frmCategories
                 Dim i As Integer = Cat1.FindStringExact(Cats(0))
                 If i > -1 Then Cat1.SelectedIndex = i : Cat1.DroppedDown = False
             End If
+            PreviousCatCount = 0
             
         Else
             PreviousCat = False
