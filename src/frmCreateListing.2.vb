@@ -75,6 +75,7 @@ Partial Public Class frmCreateListing
             ThreadForm.TopMost = True
 
         Catch ex As Exception
+            ThreadForm2.CloseProgress()
             MsgBox2.MsgBox3("frmAddTemplateItem btnAddItem.click1 : " & ex.Message, MsgBox2.MsgType.ProgramError)
             Exit Sub
         End Try
@@ -320,6 +321,7 @@ Partial Public Class frmCreateListing
                 sql = "update PreviousCategories set LastTimeUsed='" & Now.ToString & "' where userid=" & CurrentUserID.ToString & " and CategoryID=" & Categoryid.ToString
                 cnn.Execute(sql, outwarn)
             End If
+            rs.Close()
 
         Catch ex As Exception
             MsgBox2.MsgBox3(ex.Message, "frmAddTemplateItem - AddToCategories", MsgBox2.MsgType.ProgramError)
