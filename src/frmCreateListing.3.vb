@@ -90,15 +90,19 @@ Partial Public Class frmCreateListing
             rs.Open(strString)
             ' Only the first TemplateInfo row is used. Its MultiPicsIndex holds the image block
             ' that replaces the matching template section. With no row the method returns "".
-            If Not rs.EOF Then
-                BaseImgSet = rs.Fields("MultiPicsIndex").Value
+            Try
+                If Not rs.EOF Then
+                    BaseImgSet = rs.Fields("MultiPicsIndex").Value
 
-                rs.Close()
-            Else
-                'no template so simple html
+                    rs.Close()
+                Else
+                    'no template so simple html
 
-                Return ""
-            End If
+                    Return ""
+                End If
+            Finally
+                If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+            End Try
             ' ImgSet is the section as it stands in the template; BaseImgSet becomes its filled-in
             ' replacement.
             ImgSet = GetReplaceSection(mainTemplateString, "div", BaseImgSet)
@@ -120,11 +124,13 @@ Partial Public Class frmCreateListing
                         ReplaceBracketed(BaseImgSet, "{IMAGE_" + imgNumber.ToString + "}", SelectedPics(picIndex).RemoteFilename)
                         'remove image name if preceding
                         tstart = InStr(BaseImgSet, "<!--image_" + imgNumber.ToString)
-                        tstop = InStr(tstart, BaseImgSet, "-->")
-                        tempStr = BaseImgSet
-                        tempStr = Mid(tempStr, 1, tstop - 1)
-                        tempStr = tempStr & Mid(BaseImgSet, tstop + "-->".Length)
-                        BaseImgSet = tempStr
+                        If tstart > 0 Then
+                            tstop = InStr(tstart, BaseImgSet, "-->")
+                            tempStr = BaseImgSet
+                            tempStr = Mid(tempStr, 1, tstop - 1)
+                            tempStr = tempStr & Mid(BaseImgSet, tstop + "-->".Length)
+                            BaseImgSet = tempStr
+                        End If
                         BaseImgSet = Replace(BaseImgSet, "<!--image_" + imgNumber.ToString, "")
                         imgNumber = imgNumber + 1
                     End If
@@ -214,7 +220,7 @@ Partial Public Class frmCreateListing
     Private Function AddTemplateItem(ByVal DescRItems() As cTemplates.DescItemsType, ByVal TemplateString As String, Optional ByVal live As Boolean = True) As String
         'add item to script
         Try
-            If DescRItems Is Nothing Then Return False
+            If DescRItems Is Nothing Then Return Nothing
             Dim mainTemplateString, RepeatedSection, tempRS As String
             Dim i As Integer
             Dim replString, ImgString, NewHtml As String
@@ -281,7 +287,7 @@ Partial Public Class frmCreateListing
     Private Function AddTemplateItem(ByVal DescRItems() As cTemplates.DescItemsType, Optional ByVal live As Boolean = True) As String
         'add item to script
         Try
-            If DescRItems Is Nothing Then Return False
+            If DescRItems Is Nothing Then Return Nothing
             Dim TempTemplate As cTemplates
             Dim i As Integer
             Dim mainTemplateString, RepeatedSection, tempRS, strString As String
@@ -305,7 +311,7 @@ Partial Public Class frmCreateListing
             ReplaceBracketed(mainTemplateString, "{MAIN_DESCRIPTION}", txtAuctionDescription.Text)
 
             GalleryIndex = CInt(GetCheckedGalleryItem())
-            ReplaceBracketed(mainTemplateString, "{MAIN_IMAGE_FILENAME}", DescItems(GalleryIndex).UploadedFilename)
+            ReplaceBracketed(mainTemplateString, "{MAIN_IMAGE_FILENAME}", DescRItems(GalleryIndex).UploadedFilename)
 
             If txtPayment.Text = "" Then
                 DeleteBit(mainTemplateString, "PAYMENT_POLICY")
@@ -460,9 +466,6 @@ Partial Public Class frmCreateListing
                 End If
                 .ShipToLocations = New StringCollection
                 .ShipToLocations = CtlShipToLocations.ReturnValuesAsCollection
-                ' This applies whatever the box's visibility, so it decides the final
-                ' BestOfferEnabled value.
-                .BestOfferEnabled = ChkEnableBestOffer.Checked
                 If chkPaypal.Checked Then
                     .PaypalEmailAddress = txtPaypalemail.Text
                 End If
@@ -590,7 +593,7 @@ Partial Public Class frmCreateListing
 
                 Dim success As Boolean
                 success = currentitem.saveListing(OverWriteListing, overwriteSku, -1, True)
-                MsgBoxA("Listing Saved")
+                If success Then MsgBoxA("Listing Saved")
             Else
                 MsgBoxA(res.ErrorString)
             End If
