@@ -82,7 +82,7 @@ Partial Public Class frmCreateListing
         End If
 
 
-        Dim PaymentInstructionsUsed As Boolean
+        Dim PaymentInstructionsUsed As Boolean = (txtPayment.Text.Length > 0)
         Dim InsertRecords As Object
         Dim ReturnsPolicy As String = txtReturns.Text
         Dim PaymentInstructions As String = txtPayment.Text
@@ -290,8 +290,9 @@ Partial Public Class frmCreateListing
         'ADD PICTURES
 
 
-        If TemplateItem = cTemplates.TemplateListingType.FreeEdit Then Exit Sub
-        If TemplateItem = cTemplates.TemplateListingType.MultipleItems Then
+        If TemplateItem = cTemplates.TemplateListingType.FreeEdit Then
+            'no template pictures for free edit listings
+        ElseIf TemplateItem = cTemplates.TemplateListingType.MultipleItems Then
 
 
             Dim ii As Integer
