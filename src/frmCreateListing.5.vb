@@ -417,6 +417,7 @@ Partial Public Class frmCreateListing
         Next i
 
         FillTemplateInfo()
+        If TxtTitle.Text = "" Then Exit Sub
 
         Dim tc As New frmTemplateChooser
         Dim oldtemplate As TemplateType
@@ -542,7 +543,7 @@ Partial Public Class frmCreateListing
         If UseAutoScroll Then Exit Sub
 
 
-        tabCtlListingType.Width = tabCtlListingType.Width + (tabCtlListingType.Width - (btnSuggestedCategoriesGo.Left))
+        tabCtlListingType.Width = tabCtlListingType.Width + (tabCtlListingType.Left - (btnSuggestedCategoriesGo.Left))
         ' The top moves up to Panel8 and the height grows by the same amount, so the bottom edge
         ' stays in place.
         tabCtlListingType.Height = tabCtlListingType.Height + (tabCtlListingType.Top - Panel8.Top)
