@@ -61,7 +61,7 @@ Partial Public Class frmCreateListing
         cboCategory2.Text = CategoryName
         CategoryID2 = CatId
         Category2 = CategoryName
-        txtCategory.Text = CategoryID2.ToString
+        txtCategory2.Text = CategoryID2.ToString
         AddToCategories(CategoryID2, Category2)
         RedoCategories()
     End Sub
@@ -150,6 +150,7 @@ Partial Public Class frmCreateListing
 
         ' Titles are refreshed before the chooser so it receives the current text.
         FillTemplateInfo()
+        If TxtTitle.Text = "" Then Exit Sub
 
         Dim frmTC As frmTemplateChooser
         frmTC = New frmTemplateChooser
