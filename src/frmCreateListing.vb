@@ -75,12 +75,13 @@ Partial Public Class frmCreateListing
     ''' Recordset is reused, so every Open must be closed before the next query.
     ''' </summary>
     Private Sub LoadPaymentInfo()
+        Dim Recordset As Recordset = Nothing
         Try
 
             Dim lngPrefId As Long = cmbPreferenceName.Items.Item(cmbPreferenceName.SelectedIndex).itemdata
 
             Dim sSQL As String
-            Dim Recordset As Recordset = New Recordset
+            Recordset = New Recordset
             Recordset.ActiveConnection = cnn
             Recordset.CursorType = CursorTypeEnum.adOpenStatic
             ' first check for paypal
@@ -148,6 +149,7 @@ Partial Public Class frmCreateListing
             Recordset.Close()
 
         Catch ex As Exception
+            If Recordset IsNot Nothing AndAlso Recordset.State = ObjectStateEnum.adStateOpen Then Recordset.Close()
             MsgBox2.MsgBox3("frmAddTemplateItem LoadPaymentInfo : " & ex.Message, MsgBox2.MsgType.ProgramError)
         End Try
 
@@ -180,7 +182,7 @@ Partial Public Class frmCreateListing
                 Dim k As Integer = GetIndexInCombo(cmbPreferenceName, PreviousPreferenceId)
                 If k > -1 Then
                     cmbPreferenceName.SelectedIndex = k
-                Else
+                ElseIf cmbPreferenceName.Items.Count > 0 Then
                     cmbPreferenceName.SelectedIndex = 0
                 End If
             Else
