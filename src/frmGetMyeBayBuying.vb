@@ -201,10 +201,11 @@ Public Class frmGetMyeBayBuying
 
     Private Sub GetAllItems()
         Try
-            ' Any exception ends the load silently. Tables already cleared or partly filled stay
-            ' as they are, with no message shown.
+            ' Any exception ends the load and shows its message. Tables already cleared or partly
+            ' filled stay as they are.
             GetMyEbayBuying()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End Try
     End Sub
