@@ -28,7 +28,7 @@ Public Class frmGetMyeBaySelling
         Me.XPSelling.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("Temp", 50, True))
         Me.XPSelling.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("Bids", 50, True))
         Me.XPSelling.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("TimeLeft", 75, True))
-        ' Fed the string "True" or "False" from BestOfferEnabled, not a Boolean.
+        ' Fed the string "True" or "False" from BestOfferEnabled; the checked state is set from the Boolean.
         Me.XPSelling.ColumnModel.Columns.Add(New XPTable.Models.CheckBoxColumn("Best Offer", 20, True))
         Me.XPSelling.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("WatchCount", 75, True))
         Me.XPSelling.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("QCount", 75, True))
@@ -91,6 +91,7 @@ Public Class frmGetMyeBaySelling
                 listparams(7) = ret.Selling.ItemArray.Item(i).WatchCount.ToString()
                 listparams(8) = ret.Selling.ItemArray.Item(i).QuestionCount.ToString()
                 Dim row As New XPTable.Models.Row(listparams)
+                row.Cells(6).Checked = ret.Selling.ItemArray.Item(i).BestOfferEnabled
 
                 Me.TableModel1.RowHeight = 20
                 Me.TableModel1.Rows.Add(row)
@@ -111,7 +112,7 @@ Public Class frmGetMyeBaySelling
                     listparams(0) = ret.Sold.OrderTransactionArray.Item(i).Transaction.Item.ItemID
                     listparams(1) = ret.Sold.OrderTransactionArray.Item(i).Transaction.Item.Title
                     If ret.Sold.OrderTransactionArray.Item(i).Transaction.TransactionPrice Is Nothing = False Then
-                        listparams(2) = mSiteInfo.CurrencyString(ret.Sold.OrderTransactionArray.Item(i).Transaction.TransactionPrice.currencyID) & Format(ret.Sold.OrderTransactionArray.Item(i).Transaction.TotalPrice.Value, "0.00")
+                        listparams(2) = mSiteInfo.CurrencyString(ret.Sold.OrderTransactionArray.Item(i).Transaction.TransactionPrice.currencyID) & Format(ret.Sold.OrderTransactionArray.Item(i).Transaction.TransactionPrice.Value, "0.00")
                     Else
                         listparams(2) = ""
                     End If
