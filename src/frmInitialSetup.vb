@@ -76,7 +76,7 @@ Public Class frmInitialSetup
         GCF.Context = Me.context
         status = GCF.getAllCategoryFeaturesItemCondition()
 
-        status = UpdateCategories()
+        status = UpdateCategories() AndAlso status
         UpdateRow(rowIndex, IIf(status = True, "Completed", "Failed"), "Updating Categories", 100)
         TotalProgress.Value = 20
         System.Windows.Forms.Application.DoEvents()
