@@ -90,6 +90,8 @@ Public Class frmListMultiple
                 rowdata(4) = "Dutch"
             ElseIf rs("nvListingType").Value = ListingTypeCodeType.StoresFixedPrice.ToString Then
                 rowdata(4) = "Stores Item"
+            Else
+                rowdata(4) = ""
             End If
 
             rowdata(5) = rs("intQuantity").Value
@@ -170,8 +172,12 @@ Public Class frmListMultiple
             dr1 = MsgBox2.MsgBoxA("Are you Sure?", MessageBoxButtons.YesNo, "Delete Saved Item")
 
             If dr1 = DialogResult.Yes Then
-                savedId = Me.TableModel1.Item(rowIndex, 0).Text
-                cnn.Execute("Delete * from SavedItems where SavedId=" & savedId.ToString)
+                savedId = Me.TableModel1.Item(rowIndex, 1).Text
+                Dim cmd As New ADODB.Command
+                cmd.ActiveConnection = cnn
+                cmd.CommandText = "Delete * from tblSavedListings where intSavedListingId=?"
+                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, savedId))
+                cmd.Execute()
                 TableModel1.Rows.RemoveAt(rowIndex)
             End If
 
