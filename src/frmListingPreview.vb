@@ -156,7 +156,7 @@ Public Class frmListingPreview
         End If
 
         If Not m_itemd.ReservePrice Is Nothing Then
-            Me.lReservePrice.Text = mSiteInfo.CurrencyString([Global].GetMeInt(m_itemd.StartPrice.currencyID)) & [Global].GetMe(m_itemd.ReservePrice.Value)
+            Me.lReservePrice.Text = mSiteInfo.CurrencyString([Global].GetMeInt(m_itemd.ReservePrice.currencyID)) & [Global].GetMe(m_itemd.ReservePrice.Value)
         End If
 
         Me.lDuration.Text = [Global].GetMe(m_itemd.ListingDuration)
@@ -237,7 +237,8 @@ Public Class frmListingPreview
         rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         rs.ActiveConnection = [Global].cnn
 
-        If m_itemd.ShipToLocations.Count = 0 Then
+        If m_itemd.ShipToLocations Is Nothing OrElse m_itemd.ShipToLocations.Count = 0 Then
+            Exit Sub
         End If
 
         For Each i As String In m_itemd.ShipToLocations
