@@ -33,6 +33,9 @@ Public Class frmListingSpecifics
         ' The conversion throws when the hidden category box does not hold a number.
         Dim catid As Long = CType(txtCategoryId.Text, Long)
         FlowPanel.Controls.Clear()
+        ControlItems = Nothing
+        NumControls = 0
+        m_catid = catid
         FillValues(catid)
     End Sub
 
@@ -184,7 +187,7 @@ Public Class frmListingSpecifics
                         .p_Message = Message
                     End With
                     test8.p_MainId = CType(MainId, Integer)
-                    test8.p_CatsAttributeId = CType(rs.Fields("CatsAttributes.AttributeID").Value, Integer)
+                    test8.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
                     ' The control index equals the array position, so the change handler can find
                     ' the field that follows.
                     test8.p_ControlIndex = NumControls
@@ -276,6 +279,8 @@ Public Class frmListingSpecifics
             ' When an error occurs, the fields added before it stay on the panel and the rest are
             ' not built.
             MsgBox2.MsgBox3(ex.Message, "frmListingSpecifics.FillValues", MsgBox2.MsgType.ProgramError)
+            If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+            If rs2.State = ObjectStateEnum.adStateOpen Then rs2.Close()
         End Try
 
     End Sub
@@ -333,8 +338,10 @@ Public Class frmListingSpecifics
         End If
         rs.Open(SQL)
         If rs.EOF = True Then
+            rs.Close()
             Return False
         Else
+            rs.Close()
             Return True
         End If
     End Function
