@@ -87,6 +87,7 @@ Public Class frmLoadPreviousItem
             Row(1) = Rst.Fields("txtSKU").Value.ToString
             Row(2) = RemoveDouble(CStr(Rst.Fields("txtItemTitle").Value))
             ' Maps the stored listing type name to the label in the Auction/BIN column.
+            Row(3) = ""
             If Rst.Fields("nvListingType").Value = ListingTypeCodeType.Chinese.ToString Then
                 Row(3) = "Auction"
             ElseIf Rst.Fields("nvListingType").Value = ListingTypeCodeType.FixedPriceItem.ToString Then
