@@ -112,9 +112,12 @@ Public Class frmMySelling
             End If
         End If
 
+        Dim xOldImage As Image = picSelectedTemplate.Image
         If System.IO.File.Exists(xPath) Then
-            ' Image.FromFile keeps the file open for as long as the Image lives.
-            picSelectedTemplate.Image = Image.FromFile(xPath)
+            ' Image.FromFile keeps the file open for as long as the Image lives, so a copy is shown.
+            Using xFileImage As Image = Image.FromFile(xPath)
+                picSelectedTemplate.Image = New Bitmap(xFileImage)
+            End Using
         Else
             Dim xImageURL = RemoteFilename
             If xImageURL = "" Then xImageURL = "http://www.templates.example/ListingTemplates/" & xFilenameOnly & "/" & Mid(xFilename, InStrRev(xFilename, "\") + 1)
@@ -130,6 +133,7 @@ Public Class frmMySelling
 
             End If
         End If
+        If xOldImage IsNot Nothing AndAlso xOldImage IsNot picSelectedTemplate.Image Then xOldImage.Dispose()
 
     End Sub
 
@@ -195,6 +199,9 @@ Public Class frmMySelling
         xCurrentNode = tvCategories.SelectedNode
 
         If xCurrentNode.Tag > 0 Then
+            Do While flpTemplates.Controls.Count > 0
+                flpTemplates.Controls(0).Dispose()
+            Loop
             flpTemplates.Controls.Clear()
             Dim xItem As New ctlTemplateItem
             Dim xTemplate As DalriRaWS.TemplateType
@@ -216,6 +223,9 @@ Public Class frmMySelling
             LoadPicSelected(xTemplate.TemplateId)
 
         ElseIf xCurrentNode.Tag = CInt(NodeType.Category).ToString Then
+            Do While flpTemplates.Controls.Count > 0
+                flpTemplates.Controls(0).Dispose()
+            Loop
             flpTemplates.Controls.Clear()
 
 
@@ -232,7 +242,7 @@ Public Class frmMySelling
                 objItem.RemoteFilename = xTemplates(i).TemplateFilename
                 objItem.TemplateFilename = xTemplates(i).PicFilename
                 objItem.TemplateId = xTemplates(i).TemplateId
-                objItem.CategoryId = CLng(xCurrentNode.Tag)
+                objItem.CategoryId = CLng(xCurrentNode.Name)
                 flpTemplates.Controls.Add(objItem)
                 AddHandler objItem.Templateitemclick2, New ctlTemplateItem.Templateitemclick2EventHandler(AddressOf ClickHandler)
             Next
