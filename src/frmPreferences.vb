@@ -128,7 +128,7 @@ Public Class frmPreferences
             cboDispatchTimeMax.Items.Add(New ComboListBox(i.ToString, i))
         Next
         ' FindStringExact returns -1 when the policy's maximum is not in 1..31, which leaves
-        ' nothing selected. The update path in SaveAll falls back to 3 days in that case.
+        ' nothing selected. SaveAll falls back to 3 days in that case.
         cboDispatchTimeMax.SelectedIndex = cboDispatchTimeMax.FindStringExact(retpol.getMaxShippingTime().ToString)
     End Function
 
@@ -202,6 +202,9 @@ Public Class frmPreferences
             End If
 
 
+            Dim MaxDispatchValue As Object = 3
+            If Not cboDispatchTimeMax.SelectedItem Is Nothing Then MaxDispatchValue = cboDispatchTimeMax.SelectedItem.itemdata
+
             ' When no refund options were loaded, the refund type, return window and return
             ' postage columns are saved as empty strings.
             If cboRefundType.Items.Count > 0 Then
@@ -218,7 +221,7 @@ Public Class frmPreferences
                       "'" & cboRefundType.SelectedItem.itemdata & "'," & _
                       "'" & cboRefundWithin.SelectedItem.itemdata & "'," & _
                       "'" & cboReturnPostageBy.SelectedItem.itemdata & "'," & _
-                      cboDispatchTimeMax.SelectedItem.itemdata & "," & _
+                      MaxDispatchValue & "," & _
                        PaypalID.ToString() & _
                       ")"
                 cnn.Execute(sql, status)
@@ -236,7 +239,7 @@ Public Class frmPreferences
                       "''," & _
                       "''," & _
                       "''," & _
-                      cboDispatchTimeMax.SelectedItem.itemdata & "," & _
+                      MaxDispatchValue & "," & _
                        PaypalID.ToString() & _
                       ")"
                 cnn.Execute(sql, status)
@@ -320,9 +323,23 @@ Public Class frmPreferences
                   " where Userid=" & CurrentUSerID.ToString & " and Preferenceid = " & CurrPreferenceId.ToString
             CurrPrefId = CurrPreferenceId
 
-            ' In this path the returns options and dispatch time are not written to the
-            ' Preferences row. They go to cReturnsPolicy below.
+            ' In this path the dispatch time is not written to the Preferences row. The returns
+            ' options are written by the command below, and they and the dispatch time also go to
+            ' cReturnsPolicy.
             cnn.Execute(sql, status)
+            Dim ReturnsValues As New List(Of String)(New String() {cboReturnsAccepted.SelectedItem.itemdata})
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = cnn
+            cmd.CommandText = "Update Preferences set ReturnsAccepted=? where Preferenceid=?"
+            If cboRefundType.Items.Count > 0 Then
+                cmd.CommandText = "Update Preferences set ReturnsAccepted=?,RefundType=?,ReturnsWithin=?,ReturnShippingPaidBy=? where Preferenceid=?"
+                ReturnsValues.AddRange(New String() {cboRefundType.SelectedItem.itemdata, cboRefundWithin.SelectedItem.itemdata, cboReturnPostageBy.SelectedItem.itemdata})
+            End If
+            For Each ReturnsValue As String In ReturnsValues
+                cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(1, ReturnsValue.Length), ReturnsValue))
+            Next
+            cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, CurrPreferenceId))
+            cmd.Execute()
 
             'save this specific user info to the returns policy table also
             ReturnsPolicy = New DalriRa.cReturnsPolicy
@@ -491,6 +508,18 @@ Public Class frmPreferences
             chkPaypal.Checked = True
             txtPayPalemail.Text = rs.Fields("EmailAddress").Value
             PaypalInfo.Paypalemail = rs.Fields("EmailAddress").Value
+        Else
+            chkPaypal.Checked = False
+        End If
+        rs.Close()
+
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = cnn
+        cmd.CommandText = "Select * from Preferences where userid=? AND preferenceid=?"
+        cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, CurrentUSerID))
+        cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, PrefId))
+        rs = cmd.Execute()
+        If Not rs.EOF Then
             Dim returnsaccepted As String
             returnsaccepted = (rs.Fields("ReturnsAccepted").Value).ToString()
             '
@@ -550,9 +579,6 @@ Public Class frmPreferences
 
             End If
 
-        Else
-            chkPaypal.Checked = False
-
         End If
         rs.Close()
 
@@ -562,6 +588,9 @@ Public Class frmPreferences
         rs.CursorType = CursorTypeEnum.adOpenStatic
         rs.Open(ssql)
         ' Every PayPal address stored for this user is offered in the email dropdown.
+        Dim PaypalEmailText As String = txtPayPalemail.Text
+        txtPayPalemail.Items.Clear()
+        txtPayPalemail.Text = PaypalEmailText
         While Not rs.EOF
             txtPayPalemail.Items.Add(rs.Fields("emailaddress").Value)
 
