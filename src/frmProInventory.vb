@@ -36,8 +36,8 @@ Public Class frmProInventory
     Private SelectedProduct As Integer = 0
 
     ''' <summary>
-    ''' Returns the position of the first item whose itemdata equals id. LoadTemplateRuleCombo puts
-    ''' "None" with id 0 first, so an id of 0 selects index 0.
+    ''' Returns the position of the first item whose itemdata equals id, or 0 (the "None" entry)
+    ''' when none does. LoadTemplateRuleCombo puts "None" with id 0 first, so an id of 0 selects index 0.
     ''' </summary>
     Private Function GetComboIndex(ByVal id As Integer, ByVal cbo As ComboBox) As Integer
         Dim x As Integer
@@ -46,6 +46,7 @@ Public Class frmProInventory
                 Exit For
             End If
         Next
+        If x = cbo.Items.Count Then x = 0
         Return x
     End Function
     ''' <summary>
@@ -290,7 +291,7 @@ Public Class frmProInventory
             cmsXPTable.Items.Add(New System.Windows.Forms.ToolStripSeparator)
 
             cmsXPTable.Items.Add("Delete Selected Items", Nothing, AddressOf tsmiDeleteSelected_Click)
-            cmsXPTable.Show()
+            cmsXPTable.Show(XPTable, e.Location)
         End If
     End Sub
 
