@@ -44,11 +44,15 @@ Public Class frmProMessageResponse
     Private Sub LoadMsg(ByVal MsgNum As Integer)
         ' Pages are 1-based, so page n reads Messages(n - 1).
         Dim Msg As GetMessages.GetMessageType = Messages(MsgNum - 1)
-        ' With an empty body the previous body and view stay on screen; only the counter and
-        ' sender change.
+        ' With an empty body the text view is shown cleared, alongside the counter and sender.
         If Msg.MessageBody <> "" Then
             'Load body accordingy
             rtbBody.Text = Msg.MessageBody
+            rtbBody.Dock = DockStyle.Fill
+            rtbBody.Visible = True
+            Web1.Visible = False
+        Else
+            rtbBody.Text = ""
             rtbBody.Dock = DockStyle.Fill
             rtbBody.Visible = True
             Web1.Visible = False
