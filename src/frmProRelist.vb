@@ -47,6 +47,7 @@ Public Class frmProRelist
         Dim Data(11) As String, nc As Single = 0, nl As Single = 0
 
         XPTable.BeginUpdate()
+        Try
         Data(0) = ""
         Data(1) = ""
         Data(2) = RS.Fields("ListingID").Value
@@ -94,7 +95,9 @@ Public Class frmProRelist
                 TableModel1.Rows.Insert(n, nr)
             End If
         End If
-        XPTable.EndUpdate()
+        Finally
+            XPTable.EndUpdate()
+        End Try
 
     End Sub
 
@@ -103,11 +106,14 @@ Public Class frmProRelist
     ''' RS must be open; this reads it to the end and then closes it.
     ''' </summary>
     Private Sub RedoTable()
-        Do Until RS.EOF
-            UpdateRow(RS)
-            RS.MoveNext()
-        Loop
-        RS.Close()
+        Try
+            Do Until RS.EOF
+                UpdateRow(RS)
+                RS.MoveNext()
+            Loop
+        Finally
+            RS.Close()
+        End Try
     End Sub
 
 
