@@ -181,7 +181,7 @@ Public Class frmProScheduleListings
         Dim sTemp(10) As String
         Dim ctr As Integer = 0
 
-        Dim sSql As String = "Select * from tblSavedListings where intUserID=" & CurrentUserID.ToString & "And bDeleted=false ORDER by intSavedListingId desc"
+        Dim sSql As String = "Select * from tblSavedListings where intUserID=" & CurrentUserID.ToString & " And bDeleted=false ORDER by intSavedListingId desc"
         XPTable.TableModel.Rows.Clear()
         XPTable.BeginUpdate()
         Dim rsTemp As New ADODB.Recordset
@@ -356,6 +356,10 @@ Public Class frmProScheduleListings
     Private Sub DeleteSavedListing(ByVal SavedItemId As Integer, ByVal RowNum As Integer)
         cnn.Execute("Delete * from ListedItems where SavedItemId=" & SavedItemId.ToString)
         cnn.Execute("Delete * from TemplateItems where SavedItemId=" & SavedItemId.ToString)
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("bDeleted", True)
+        db.UpdateOrCreateWrite("tblSavedListings", "intSavedListingId=" & SavedItemId.ToString)
         TableModel1.Rows.RemoveAt(RowNum)
     End Sub
 
