@@ -159,17 +159,7 @@ Public Class frmProSelling
             NotifyIcon1.Visible = True
             Me.Hide()
         Else
-            Try
-                ' Kill raises an error when no file matches, so Dir checks first. Any remaining
-                ' error is ignored so that exiting still goes on.
-                If Dir("c:\DalriRa\UploadImages\*.bmp") <> "" Then
-                    Kill("c:\DalriRa\UploadImages\*.bmp")
-                End If
-            Catch ex As Exception
-
-            End Try
-
-            ' The .bmp files are already deleted by the time this prompt appears, even if the user
+            ' The .bmp files are deleted only after this prompt, so they stay if the user
             ' answers No and stays.
             If g_UploadInProgress = True Then
                 Dim a As DialogResult
@@ -183,6 +173,16 @@ Public Class frmProSelling
                     Exit Sub
                 End If
             End If
+            Try
+                ' Kill raises an error when no file matches, so Dir checks first. Any remaining
+                ' error is ignored so that exiting still goes on.
+                If Dir("c:\DalriRa\UploadImages\*.bmp") <> "" Then
+                    Kill("c:\DalriRa\UploadImages\*.bmp")
+                End If
+            Catch ex As Exception
+
+            End Try
+
             ' The icon is hidden before Dispose so it does not stay in the tray after exit.
             NotifyIcon1.Visible = False
             NotifyIcon1.Dispose()
@@ -697,7 +697,7 @@ Public Class frmProSelling
             Dim sSQL As String = "Select * from WatchList,Items where items.itemid=watchlist.itemid and removed=false and WatchList.userid=" & [Global].CurrentUserID.ToString
             ' Endtime is compared with UTC now. The #...# literal is Jet date syntax and needs
             ' month/day order whatever the locale, hence the fixed format with a 24-hour clock.
-            sSQL &= " AND (Endtime > #" & VB.Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+            sSQL &= " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
             sSQL &= " Order by Endtime"
 
             oRs.Open(sSQL)
@@ -719,6 +719,7 @@ Public Class frmProSelling
                         oRs.MoveNext()
                         i = i + 1
                     Loop
+                    If i <= 10 And (oRs.EOF = False Or i <= WatchItems.Count) Then bFound = False
                     oRs.MoveFirst()
                     If bFound = True Then
                         oRs.Close()
@@ -777,6 +778,7 @@ Public Class frmProSelling
 
                 oRs.MoveNext()
             Loop
+            oRs.Close()
 
         Catch ex As Exception
 
@@ -797,7 +799,7 @@ Public Class frmProSelling
         oRs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
 
         Dim sSQL As String = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & [Global].CurrentUserID.ToString
-        sSQL &= " AND (Endtime > #" & VB.Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        sSQL &= " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sSQL &= " Order by Endtime"
 
 
@@ -818,6 +820,7 @@ Public Class frmProSelling
                     oRs.MoveNext()
                     i = i + 1
                 Loop
+                If i <= 10 And (oRs.EOF = False Or i <= BiddingItems.Count) Then bFound = False
                 oRs.MoveFirst()
                 If bFound = True Then
                     oRs.Close()
@@ -867,6 +870,7 @@ Public Class frmProSelling
 
             oRs.MoveNext()
         Loop
+        oRs.Close()
 
     End Sub
 
@@ -886,7 +890,7 @@ Public Class frmProSelling
             Dim sSQL As String
 
             sSQL = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & [Global].CurrentUserID.ToString
-            sSQL &= " AND (Endtime > #" & VB.Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+            sSQL &= " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
             ' The user name is embedded in the SQL with single quotes doubled, so a name
             ' containing an apostrophe still gives valid SQL.
             sSQL &= " AND (HighBidderUserId <> '" & Replace([Global].CurrentUserName, "'", "''") & "') "
@@ -900,7 +904,8 @@ Public Class frmProSelling
                 If OutbidItems.Count > 0 Then
                     ' Collection indexes are 1-based, so with i = 0 this reads the first stored
                     ' id. RecordCount is meaningful here only because the cursor is static.
-                    If OutbidItems.Item(i + 1) = oRs.Fields("bidList.ItemId").Value And OutbidItems.Count = oRs.RecordCount Then
+                    If OutbidItems.Item(i + 1) = oRs.Fields("bidList.ItemId").Value And OutbidItems.Count = Math.Min(oRs.RecordCount, 10) Then
+                        oRs.Close()
                         Exit Sub
                     End If
                 End If
@@ -948,6 +953,7 @@ Public Class frmProSelling
                 oRs.MoveNext()
 
             Loop
+            oRs.Close()
 
         Catch ex As Exception
 
