@@ -87,7 +87,7 @@ Public Class frmProSetup
         cCS = New cGetCategoryFeatures
         cCS.Context = context
         b = cCS.getAllCategoryFeaturesItemCondition
-        b = UpdateCategories()
+        b = UpdateCategories() And b
         UpdateRow(i, IIf(b, "Completed", "Failed"), "Updating Categories", 100)
         TotalProgress.Value = 20
         ' DoEvents lets the table and progress bar repaint between the blocking calls.
