@@ -83,7 +83,7 @@ Public Class frmProStats
         cboSoldPeriod.Items.Add(New ComboListBox("Last 30 days", 30))
         cboSoldPeriod.Items.Add(New ComboListBox("Last 60 days", 60))
         cboSoldPeriod.Items.Add(New ComboListBox("Last 90 days", 90))
-        cboSoldPeriod.Items.Add(New ComboListBox("All Time", 365))
+        cboSoldPeriod.Items.Add(New ComboListBox("All Time", 0))
         cboSoldPeriod.SelectedIndex = 0
     End Sub
 
@@ -173,10 +173,11 @@ Public Class frmProStats
             strSQL = "Select * from SplashTrackerStats where userid=" & CurrentUserID & " and ItemTitle LIKE '%" & txtSearch.Text.Replace("'", "''") & "%'"
         ElseIf radSoldItems.Checked Then
             ' The period combo's itemdata is a day count, so 30 gives LogTime later than now minus
-            ' 30 days. "All Time" carries 365, so it looks back one year.
-            strSQL = "Select * from Winners,SplashTrackerStats where Winners.ListingId=SplashTrackerStats.ItemId AND SplashTrackerStats.UserID=" & CurrentUserID.ToString & " AND (SplashTrackerStats.LogTime > #" & DateToDB(DateAdd(DateInterval.Day, -1 * CInt(cboSoldPeriod.SelectedItem.itemdata), Now)) & "#) "
+            ' 30 days. "All Time" carries 0, so no date limit is applied.
+            strSQL = "Select * from Winners,SplashTrackerStats where Winners.ListingId=SplashTrackerStats.ItemId AND SplashTrackerStats.UserID=" & CurrentUserID.ToString & " "
+            If CInt(cboSoldPeriod.SelectedItem.itemdata) > 0 Then strSQL = strSQL & "AND (SplashTrackerStats.LogTime > #" & DateToDB(DateAdd(DateInterval.Day, -1 * CInt(cboSoldPeriod.SelectedItem.itemdata), Now)) & "#) "
         ElseIf radByCategory.Checked = True Then
-            strSQL = "Select * from listings,SplashTrackerStats where listings.ListingId=SplashTrackerStats.ItemId AND SplashTrackerStats.UserID=" & CurrentUserID.ToString & " And (QuantitySold < Quantity) and (listings.EndTime < GetDate() order by ListingTime DESC"
+            strSQL = "Select * from listings,SplashTrackerStats where listings.ListingId=SplashTrackerStats.ItemId AND SplashTrackerStats.UserID=" & CurrentUserID.ToString & " And (QuantitySold < Quantity) and (listings.EndTime < #" & DateToDB(Now) & "#) "
         ElseIf radByItem.Checked = True Then
             Dim ss As String = cboItem.SelectedItem.itemdata
             ' "0" is the itemdata of the "All Items" entry added first in LoadItemsCombo, and it
@@ -269,7 +270,7 @@ Public Class frmProStats
         myPane.YAxis.Title.Text = "Viewings"
 
         ' Slots 0 to 23 hold the visit count for each hour.
-        Dim arys(24) As Double
+        Dim arys(23) As Double
         Dim i As Integer
 
 
@@ -357,7 +358,7 @@ Public Class frmProStats
         myPane.YAxis.Title.Text = "Viewings"
 
         Dim myList As New ZedGraph.PointPairList
-        Dim arys(7) As Double
+        Dim arys(6) As Double
         Dim i As Integer
 
         For i = 0 To 6
@@ -369,6 +370,7 @@ Public Class frmProStats
             Dim dow As Date
 
             ' Converting to a short date string and back drops the time part.
+            If rs("LogTime").Value IsNot DBNull.Value Then
             logtime = rs("LogTime").Value
             lt = logtime.ToShortDateString
             dow = CDate(lt)
@@ -378,6 +380,7 @@ Public Class frmProStats
             ' The DayOfWeek value starts at Sunday = 0, so it indexes arys directly and matches
             ' the label order below.
             arys(logDay) += 1
+            End If
             rs.MoveNext()
 
 
@@ -484,6 +487,7 @@ Public Class frmProStats
             .TopMost = True 'Not TopMost start problem 10-25-07
             ' The progress form stays up through the download, the combo reload and the redraw,
             ' and is closed at the end of this block.
+            Try
             ShowThreadForm(frm)
 
             GetStatsFromServer()
@@ -499,8 +503,10 @@ Public Class frmProStats
             Else
                 ShowGraph(False)
             End If
+            Finally
             .CloseProgress() 'End the thread
             .Dispose()
+            End Try
         End With
     End Sub
 
