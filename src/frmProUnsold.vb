@@ -244,7 +244,7 @@ Public Class frmProUnsold
         End If
         CtlProStatusSelling1.Context = cContext.Context
         Me.CtlProStatusSelling1.RefreshStatus()
-        Bind()
+        If GetNumSelected() = 0 Then Bind()
     End Sub
 
 
