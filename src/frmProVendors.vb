@@ -51,20 +51,21 @@ Public Class frmProVendors
 
         Dim rstemp As New ADODB.Recordset
         rstemp = cVendors.GetVendors
+        Try
         Do While rstemp.EOF = False
 
             sData(ColDefs.cSelect) = ""
             sData(ColDefs.cImg) = ""
-            ' Each column is assigned into a String, so a NULL value read from these fields will
-            ' not convert and stops the fill.
-            sData(ColDefs.cVendorId) = rstemp.Fields.Item("VendorId").Value
-            sData(ColDefs.cAddress1) = rstemp.Fields.Item("Address1").Value
-            sData(ColDefs.cCity) = rstemp.Fields.Item("City").Value
-            sData(ColDefs.cCompanyName) = rstemp.Fields.Item("CompanyName").Value
-            sData(ColDefs.cContact) = rstemp.Fields.Item("ContactName").Value
-            sData(ColDefs.cEmail) = rstemp.Fields.Item("Email").Value
-            sData(ColDefs.cTelephone) = rstemp.Fields.Item("Telephone").Value
-            sData(ColDefs.cZipCode) = rstemp.Fields.Item("ZipCode").Value
+            ' Each column is concatenated with "" before it is stored as a String, so a NULL value
+            ' read from these fields becomes an empty string.
+            sData(ColDefs.cVendorId) = rstemp.Fields.Item("VendorId").Value & ""
+            sData(ColDefs.cAddress1) = rstemp.Fields.Item("Address1").Value & ""
+            sData(ColDefs.cCity) = rstemp.Fields.Item("City").Value & ""
+            sData(ColDefs.cCompanyName) = rstemp.Fields.Item("CompanyName").Value & ""
+            sData(ColDefs.cContact) = rstemp.Fields.Item("ContactName").Value & ""
+            sData(ColDefs.cEmail) = rstemp.Fields.Item("Email").Value & ""
+            sData(ColDefs.cTelephone) = rstemp.Fields.Item("Telephone").Value & ""
+            sData(ColDefs.cZipCode) = rstemp.Fields.Item("ZipCode").Value & ""
 
             Dim newRow As New XPTable.Models.Row(sData)
             Me.TableModel1.RowHeight = 20
@@ -74,8 +75,10 @@ Public Class frmProVendors
             rstemp.MoveNext()
         Loop
 
+        Finally
         rstemp.Close()
         Me.XPTable.EndUpdate()
+        End Try
 
 
     End Sub
