@@ -65,6 +65,19 @@ Public Class frmProgress
         Timer1.Enabled = True
     End Sub
 
+    Private Sub frmProgress_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' Stop drawing and release the drawing objects
+        Timer1.Enabled = False
+        If g IsNot Nothing Then
+            g.Dispose()
+            g = Nothing
+        End If
+        If myPen IsNot Nothing Then
+            myPen.Dispose()
+            myPen = Nothing
+        End If
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim CircleYPos As Integer = 160
         ' Erases the previous circle by redrawing it in the form's back colour, so this colour
