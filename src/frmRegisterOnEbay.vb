@@ -56,7 +56,7 @@ Public Class frmRegisterOnEbay
                         Exit For
                     End If
                 Next
-                If sAffilateLink = "" Then
+                If sAffilateLink = "" AndAlso aAffiliateLinks.Length > 0 Then
                     ' When no entry matches the chosen site, the first returned link is used
                     ' instead.
                     sAffilateLink = aAffiliateLinks(0).AffiliateSignupLink
