@@ -65,7 +65,7 @@ Public Class frmWatch
         ' Ended items are filtered out only when both boxes are unchecked. Showing removed items
         ' also shows ended ones. End times are compared against UTC now.
         If chkShowEnded.Checked = False And chkShowRemoved.Checked = False Then
-            ws = ws & " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+            ws = ws & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
             ' Live items are listed soonest-ending first. Otherwise the most recent end times come
             ' first.
             ws = ws & " Order by Endtime asc"
@@ -155,7 +155,7 @@ Public Class frmWatch
         rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
 
         Dim ws As String = "Select * from WatchList,Items where items.itemid=watchlist.itemid and WatchList.userid=" & CurrentUserID.ToString
-        ws = ws & " AND (Endtime < #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        ws = ws & " AND (Endtime < #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         ws = ws & " AND Removed=false"
 
         rs.Open(ws)
