@@ -154,7 +154,7 @@ Public Class frmSearch
 
         ' Access-style #date# literal in month/day order, using UTC so it compares with end times
         ' stored in UTC. It keeps only listings that have not yet ended.
-        SQLAdd = " AND (Endtime > #" & Format(Now.ToUniversalTime, "MM/dd/yyyy HH:mm:ss") & "#) "
+        SQLAdd = " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
 
         LoadPreviousSearchCombo()
 
@@ -1151,7 +1151,7 @@ Public Class frmSearch
         If chkShowEnded.Checked Then
             SQLAdd = ""
         Else
-            SQLAdd = " AND (Endtime > #" & Format(Now, "MM/dd/yyyy HH:mm:ss") & "#) "
+            SQLAdd = " AND (Endtime > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         End If
 
         FillSearchGrid(CInt(cmbPreviousSearches.Text))
