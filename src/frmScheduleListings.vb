@@ -100,7 +100,7 @@ Public Class frmScheduleListings
         Dim RowToDelete As Integer
         Dim cntr As Integer = 0
 
-        Dim SQLStr As String = "Select * from SavedItems,tblSavedListings where tblSavedListings.intSavedListingId=SavedItems.SavedId AND UserID=" & CurrentUserID.ToString & " AND ListingType <> null ORDER by UpdateTime desc, SavedItemId desc"
+        Dim SQLStr As String = "Select * from SavedItems,tblSavedListings where tblSavedListings.intSavedListingId=SavedItems.SavedId AND UserID=" & CurrentUserID.ToString & " AND ListingType IS NOT NULL ORDER by UpdateTime desc, SavedItemId desc"
         XPTable.TableModel.Rows.Clear()
         XPTable.BeginUpdate()
 
