@@ -745,7 +745,7 @@ Public Class frmProSold
         End If
         CtlProStatusSelling1.Context = cContext.Context
         CtlProStatusSelling1.RefreshStatus()
-        Bind()
+        If GetNumSelected() = 0 Then Bind()
     End Sub
 
     Private Sub tsbPrintLabels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPrintLabels.Click
