@@ -21,7 +21,7 @@ Partial Public Class FrmAddTemplateItem
         Dim returns As String = txtReturns.Text
         Dim paymentinstructions As String = txtPayment.Text
 
-        Dim paymentinstructionsused As Boolean
+        Dim paymentinstructionsused As Boolean = (txtPayment.Text.Length > 0)
         Dim ctrcount As Object
         Dim strsql As Integer
         objDB.UpdateInit()
@@ -240,14 +240,11 @@ Partial Public Class FrmAddTemplateItem
 
         End If
 
-        If TemplateItem = cTemplates.TemplateListingType.FreeEdit Then
-            'nothing else to save
-            Exit Sub
-        End If
-
         Dim i As Integer
 
-        If TemplateItem = cTemplates.TemplateListingType.MultipleItems Then
+        If TemplateItem = cTemplates.TemplateListingType.FreeEdit Then
+            'no template pictures for free edit listings
+        ElseIf TemplateItem = cTemplates.TemplateListingType.MultipleItems Then
             For i = 0 To UBound(DescItems) - 1
 
                 Dim Values As String
