@@ -57,12 +57,12 @@ Public Class ProcessFiles
 
         Dim resize As Boolean = False
 
-        ' Landscape images are checked against ResizeSizeX and the others against ResizeSizeY.
-        ' Images within the limit are only rotated.
+        ' Landscape images are checked by width and the others by height, against ResizeSizeX, the
+        ' size each is resized to. Images within the limit are only rotated.
         If tmpimage.Width > tmpimage.Height Then
             If tmpimage.Width > ResizeSizeX Then resize = True
         Else
-            If tmpimage.Width > ResizeSizeY Then resize = True
+            If tmpimage.Height > ResizeSizeX Then resize = True
         End If
 
         If resize Then
@@ -128,7 +128,7 @@ Public Class ProcessFiles
         If tmpimage.Width > tmpimage.Height Then
             If tmpimage.Width > 800 Then resize = True
         Else
-            If tmpimage.Width > 600 Then resize = True
+            If tmpimage.Width > 600 Or tmpimage.Height > 800 Then resize = True
         End If
 
         If resize Then
