@@ -31,4 +31,23 @@ Public Class AutomationTests
         Assert.Equal(3, CInt(rules(2).ItemData))
     End Sub
 
+    <Fact>
+    Public Sub TheInventoryTemplateListHoldsTheCurrentUsersSavedItems()
+        NewDataFolder("automation")
+        ' ListedItems rows as a stored listing leaves them; the one without a listing type is no saved item.
+        Dim db As New cDatabase
+        For Each r In {New With {.User = 1, .Title = "Tin whistle", .Type = "Chinese"}, New With {.User = 2, .Title = "Other user", .Type = "Chinese"}, New With {.User = 1, .Title = "No type", .Type = CStr(Nothing)}}
+            db.UpdateInit()
+            db.UpdateAdd("UserID", r.User)
+            db.UpdateAdd("ItemTitle", r.Title)
+            If r.Type IsNot Nothing Then db.UpdateAdd("ListingType", r.Type)
+            db.CreateWrite("ListedItems", "")
+        Next
+
+        ' As frmProInventory fills its template list.
+        Dim items As Collection = cSavedItems.GetSavedItems
+        Assert.Equal(1, items.Count)
+        Assert.Equal("Tin whistle", items(1).Name)
+    End Sub
+
 End Class

@@ -129,6 +129,26 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub AListingThatCannotBeVerifiedLeavesNoProgressWindowOpen()
+        NewDataFolder("listing")
+        Dim frm As frmCreateListing = OpenCreateListing()
+        Dim answers As Timer = AnswerDialogs()
+        Try
+            ' A listing without pictures: the verify step fails before anything is listed.
+            FillListing(frm)
+            Run(frm, "BtnAddItem_Click")
+            Assert.Equal("", frm.TxtItemId.Text)
+            Assert.Empty(Application.OpenForms.OfType(Of frmProgress))
+        Finally
+            For Each p As frmProgress In Application.OpenForms.OfType(Of frmProgress).ToList
+                p.CloseProgress()
+            Next
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AListedItemIsFoundWithItsFirstPictureAsGalleryPictureAndItsShippingCost()
         NewDataFolder("listing")
         Dim frm As frmCreateListing = OpenCreateListing()
@@ -178,6 +198,22 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub AnItemSpecificAfterATextFieldKeepsItsOwnValues()
+        NewDataFolder("listing")
+        ' A set whose text field comes with an empty value list, ahead of a drop-down, as the site sends it.
+        Dim extra As XElement = XElement.Parse("<CharacteristicsSet id='9004' order='4'><DomainName><![CDATA[Stamps]]></DomainName><PresentationInstruction><Row><Widget id='401' row='1'><Input type='textfield'></Input></Widget><Widget id='402' row='1'><Input type='dropdown'></Input></Widget></Row></PresentationInstruction><CharacteristicsList><Attribute id='401' labelvisible='1'><Type><![CDATA[2]]></Type><Label><![CDATA[Year]]></Label><ValueList count='0'></ValueList></Attribute><Attribute id='402' labelvisible='1'><Type><![CDATA[1]]></Type><Label><![CDATA[Grade]]></Label><ValueList count='2'><Value id='4021'><Name><![CDATA[Mint]]></Name></Value><Value id='4022'><Name><![CDATA[Used]]></Name></Value></ValueList></Attribute></CharacteristicsList></CharacteristicsSet>")
+        StandIn.SiteData.Element("CharacteristicSets").Element("Characteristics").Add(extra)
+        Try
+            Assert.True(New cGetAttributeCS With {.Context = Seller()}.GetAttributeCSWriteDB())
+        Finally
+            extra.Remove()
+        End Try
+        Dim grade As Object = cDatabase.GetScalar("Select ID from CatsAttributes where AttributeId=402")
+        Assert.NotNull(grade)
+        Assert.Equal(2, CInt(cDatabase.GetScalar("Select count(*) from CatsAttributeValues where ID=" & grade.ToString)))
+    End Sub
+
+    <Fact>
     Public Sub AReopenedListingKeepsItsShipToLocationsAndCondition()
         NewDataFolder("listing")
         ' The ship-to choices come from the web service's list when the screen opens.
@@ -198,6 +234,28 @@ Public Class ListingTests
             Assert.Equal(condition, frm.ddlItemCondition.Text)
         Finally
             answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UntickingOneShipToLocationKeepsTheOtherChoices()
+        NewDataFolder("listing")
+        Dim frm As frmCreateListing = OpenCreateListing()
+        Try
+            With frm.CtlShipToLocations
+                .chkWorldwide.Checked = True
+                ' One item of the first group is taken out; the rest of the world stays chosen.
+                .chkGroup1Item1.Checked = False
+                Assert.False(.chkWorldwide.Checked)
+                Assert.False(.chkGroup1.Checked)
+                Assert.True(.chkGroup1Item2.Checked)
+                Assert.True(.chkGroup2.Checked)
+                Assert.True(.chkGroup3Item4.Checked)
+                ' Boxes the site does not use were ticked with their group, and send no code.
+                Assert.DoesNotContain("1111", .ReturnValuesAsString.Split(","c))
+            End With
+        Finally
             frm.Close()
         End Try
     End Sub
@@ -236,6 +294,22 @@ Public Class ListingTests
         ' As frmSelectPictures' OK prepares each chosen picture; the listing uploads that copy.
         Dim prepared As String = New ProcessFiles().ProcessFileToEbay(f)
         Assert.Equal("c:\DalriRa\UploadImages\coin_resized.jpg", prepared)
+        Assert.True(IO.File.Exists(prepared))
+    End Sub
+
+    <Fact>
+    Public Sub APhotoTakenUpsideDownIsPreparedToo()
+        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
+        Dim ms As New IO.MemoryStream
+        Using b As New Drawing.Bitmap(64, 48)
+            b.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' The camera's EXIF block after the JPEG's start marker: orientation 3, turned half round.
+        Dim jpg As New List(Of Byte)(ms.ToArray())
+        jpg.InsertRange(2, New Byte() {&HFF, &HE1, 0, 34, &H45, &H78, &H69, &H66, 0, 0, &H49, &H49, &H2A, 0, 8, 0, 0, 0,
+                                       1, 0, &H12, 1, 3, 0, 1, 0, 0, 0, 3, 0, 0, 0, 0, 0, 0, 0})
+        IO.File.WriteAllBytes(f, jpg.ToArray())
+        Dim prepared As String = New ProcessFiles().ProcessFileToEbay(f)
         Assert.True(IO.File.Exists(prepared))
     End Sub
 

@@ -3,7 +3,7 @@ Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
 
 ' Screens built on the grid and the chart: the Selling view's rows, a saved listing's description from the
-' editor, the Delete cell of Load Previous Item, and the stats chart.
+' editor, the Delete cell of Load Previous Item, the Schedule screen's Delete Selected, and the stats chart.
 Public Class ScreensTests
 
     ' Answers the next message box the program shows, as the user would.
@@ -115,6 +115,63 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
+    Public Sub ListMultiplesDeleteCellRemovesTheSavedListing()
+        NewSeller("screens", SiteCodeType.US)
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("intUserID", [Global].CurrentUserID)
+        db.UpdateAdd("txtItemTitle", "Brass button")
+        db.UpdateAdd("txtSKU", "")
+        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
+        db.UpdateAdd("nvListingDuration", "Days_7")
+        db.UpdateAdd("intQuantity", 1)
+        db.UpdateAdd("decStartPrice", 2)
+        db.CreateWrite("tblSavedListings", "")
+
+        Dim frm As New frmListMultiple
+        frm.Show()
+        Application.DoEvents()
+        Try
+            Assert.Equal(1, frm.XPTable.RowCount)
+            frm.XPTable.FocusedCell = New XPTable.Models.CellPos(0, 9)
+            AnswerNextMessageBox(DialogResult.Yes)
+            GetType(frmListMultiple).GetMethod("XPTable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.XPTable, EventArgs.Empty})
+            Assert.Equal(0, frm.XPTable.RowCount)
+            Assert.Equal(0, CInt(cDatabase.GetScalar("Select count(*) from tblSavedListings")))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SavedItemsDeletedFromTheScheduleScreenStayDeleted()
+        NewSeller("screens", SiteCodeType.US)
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("intUserID", [Global].CurrentUserID)
+        db.UpdateAdd("txtItemTitle", "Tin whistle")
+        db.UpdateAdd("intQuantity", 1)
+        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
+        db.UpdateAdd("nvListingDuration", "Days_7")
+        db.UpdateAdd("decStartPrice", 3)
+        db.UpdateAdd("bDeleted", False)
+        db.CreateWrite("tblSavedListings", "")
+
+        Using frm As New frmProScheduleListings
+            frm.Show()
+            Assert.Equal(1, frm.XPTable.RowCount)
+            frm.TableModel1(0, 0).Checked = True
+            AnswerNextMessageBox(DialogResult.Yes)
+            frm.tsbDeleteSelectedSavedItems.PerformClick()
+            Assert.Equal(0, frm.XPTable.RowCount)
+        End Using
+        Using frm As New frmProScheduleListings
+            frm.Show()
+            Assert.Equal(0, frm.XPTable.RowCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheStatsChartCountsVisitsToListingsStillSelling()
         Dim ctx As ApiContext = NewSeller("screens", SiteCodeType.US)
         Dim id As String = ListAndFetch(ctx, "Copper farthing")
@@ -140,6 +197,55 @@ Public Class ScreensTests
         Finally
             frm.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub SoldItemsAllTimeListsVisitsOlderThanAYear()
+        Dim ctx As ApiContext = NewSeller("screens", SiteCodeType.US)
+        Dim id As String = ListAndFetch(ctx, "Copper farthing")
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("ID", 1)
+        db.UpdateAdd("UserId", [Global].CurrentUserID)
+        db.UpdateAdd("ItemId", id)
+        db.UpdateAdd("ItemTitle", "Copper farthing")
+        db.UpdateAdd("IPAddress", "127.0.0.1")
+        db.UpdateAdd("LogTime", Now.AddYears(-2).ToString)
+        db.CreateWrite("SplashTrackerStats", "")
+        ' The listing has since sold.
+        db.UpdateInit()
+        db.UpdateAdd("UserID", [Global].CurrentUserID)
+        db.UpdateAdd("ListingID", id)
+        db.CreateWrite("Winners", "")
+
+        ' Stats, as the main window opens it: Sold Items over All Time, then Data.
+        Dim frm As New frmProStats
+        frm.Show()
+        Try
+            frm.Text = "Initialize"
+            frm.radSoldItems.Checked = True
+            frm.cboSoldPeriod.SelectedIndex = frm.cboSoldPeriod.FindStringExact("All Time")
+            frm.tsbData.PerformClick()
+            Assert.Equal(1, frm.XPTable.TableModel.Rows.Count)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheStatsCountryIsFoundForTheFirstAndLastAddressOfARange()
+        NewSeller("screens", SiteCodeType.US)
+        ' 10.0.0.0 to 10.0.0.255, as cIPtoCountry.DownloadIntoDB stores a range.
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("FromIP", 167772160.0)
+        db.UpdateAdd("ToIP", 167772415.0)
+        db.UpdateAdd("CCC", "GBR")
+        db.CreateWrite("IPtoCountry", "")
+
+        Dim cip As New cIPtoCountry
+        Assert.Equal("GBR", cip.GetCountryNameForIP("10.0.0.0"))
+        Assert.Equal("GBR", cip.GetCountryNameForIP("10.0.0.255"))
     End Sub
 
 End Class

@@ -65,6 +65,35 @@ Public Class SearchTests
         Assert.Equal(camera, buying.WatchListReturn.ItemArray(0).ItemID)
     End Sub
 
+    ' A watch the site refuses (an item number it does not know) is not kept as watched.
+    <Fact>
+    Public Sub AWatchTheSiteRefusesIsNotKeptAsWatched()
+        NewDataFolder("search")
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "buyer1"
+        cWatchList.AddItemToWatchList("999")
+        Call New cProThreads With {.context = ctx}.t_ProcessWatchList(Nothing)
+        Assert.False(cWatchList.IsInWatchList("999"))
+    End Sub
+
+    ' The item window of a watched Buy It Now item: its price, shown once with the currency sign.
+    <Fact>
+    Public Sub AWatchedBuyItNowItemShowsItsPriceInTheItemWindow()
+        NewDataFolder("search")
+        Dim gold As String = Listing("Gold proof coin", "1001", 50, ListingTypeCodeType.FixedPriceItem)
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "buyer1"
+        cContext.Context = ctx
+        cWatchList.AddItemToWatchList(gold)
+        Dim th As New cProThreads
+        th.context = ctx
+        th.t_ProcessWatchList(Nothing)
+        th.t_GetBuying(Nothing)
+        Dim details As cGetItemDetails.ItemDetailsType = cGetItemDetails.GetItemDetails(gold)
+        Assert.Equal(details.CurrentPrice, details.BuyItNowPrice)
+        Assert.EndsWith("50.00", details.BuyItNowPrice)
+    End Sub
+
     ' The tiles' countdown: each unit keeps only what is left after the larger ones.
     <Fact>
     Public Sub TimeLeftSplitsIntoDaysHoursMinutesAndSeconds()

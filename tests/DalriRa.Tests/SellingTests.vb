@@ -83,6 +83,19 @@ Public Class SellingTests
         rs.Close()
     End Sub
 
+    ' The status panel's count of items for sale, on a machine whose dates are written with dots (German).
+    <Fact>
+    Public Sub TheCountOfItemsForSaleHoldsWhereDatesAreWrittenWithDots()
+        ListedAndPolled(NewSeller("selling", SiteCodeType.UK))
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal(1, New GetSellerTransactions().GetNumberSelling())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AnItemThatEndsUnsoldShowsAtTheUnsoldViewsRefresh()
         Dim ctx As ApiContext = NewSeller("selling", SiteCodeType.UK)
@@ -108,6 +121,27 @@ Public Class SellingTests
         Assert.Equal("ERROR:A title is required.", out.ErrorString)
         Assert.Null(out.ItemID)
         Assert.Equal(0, CInt(cDatabase.GetScalar("Select count(*) from ListingFees")))
+    End Sub
+
+    <Fact>
+    Public Sub ASavedListingLoadsBackAsTheScheduleRunLoadsIt()
+        Dim ctx As ApiContext = NewSeller("selling", SiteCodeType.UK)
+        Dim add As cAddItem = NewListing(ctx, "Bronze medal")
+        ' The rest that Save Item fills.
+        With add.addItem.Item
+            .PaymentMethods = New BuyerPaymentMethodCodeTypeCollection
+            .SubTitle = ""
+            .Location = "Leeds"
+            .RegionID = "0"
+            .PayPalEmailAddress = "seller1@example.com"
+            .SKU = ""
+        End With
+        add.saveListing(True, True)
+        Dim saved As Integer = CInt(cDatabase.GetScalar("Select max(intSavedListingId) from tblSavedListings"))
+        ' cScheduledListings lists a due saved listing only when this load succeeds.
+        Dim load As New cAddItem With {.Context = ctx}
+        Assert.True(load.loadListingAS(saved, True))
+        Assert.Equal("Bronze medal", load.addItem.Item.Title)
     End Sub
 
 End Class

@@ -109,6 +109,31 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ReturnsChosenForTheDefaultPreferenceSetAreShownWhenItIsOpenedAgain()
+        NewDataFolder("preferences")
+        cContext.Context = New ApiContext
+        Assert.True(New frmNewUser With {.Context = cContext.Context, .SiteId = SiteCodeType.UK, .eBayUserName = "seller1"}.LinkAccount())
+        ' Admin > Preferences on the account's "Default" set, which takes no PayPal: returns accepted
+        ' within 60 days, Save and Exit, then opened again.
+        For opened As Integer = 1 To 2
+            Dim prefs As New frmPreferences With {.Context = cContext.Context}
+            prefs.Show()
+            Try
+                If opened = 1 Then
+                    prefs.cboReturnsAccepted.SelectedIndex = prefs.cboReturnsAccepted.FindStringExact("Returns Accepted")
+                    prefs.cboRefundWithin.SelectedIndex = prefs.cboRefundWithin.FindStringExact("60 Days")
+                    prefs.btnOK.PerformClick()
+                Else
+                    Assert.Equal("Returns Accepted", prefs.cboReturnsAccepted.Text)
+                    Assert.Equal("60 Days", prefs.cboRefundWithin.Text)
+                End If
+            Finally
+                prefs.Close()
+            End Try
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TheWatchListShowsACardWithItsPictureForAnAuctionAndABuyItNowItem()
         NewDataFolder("watch")
         Dim ids As New List(Of String)
