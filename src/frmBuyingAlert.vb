@@ -591,11 +591,6 @@ Public Class frmBuyingAlert
             Exit Sub
         End If
         count = 1
-        If BiddingItems.Count = 0 Then
-            rsWatchingItems.Close()
-            ReloadBuyingItems()
-            Exit Sub
-        End If
         Do While Not rsWatchingItems.EOF And count <= BiddingItems.Count And count < 10
             If BiddingItems(count) <> rsWatchingItems.Fields("bidList.ItemId").Value Then
                 rsWatchingItems.Close()
