@@ -33,6 +33,28 @@ Public Class ScreensTests
         Return id
     End Function
 
+    ' A saved listing, as Save Item leaves it in tblSavedListings.
+    Private Shared Sub AddSavedListing(ByVal title As String)
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("intUserID", [Global].CurrentUserID)
+        db.UpdateAdd("txtItemTitle", title)
+        db.UpdateAdd("txtSKU", "")
+        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
+        db.UpdateAdd("nvListingDuration", "Days_7")
+        db.UpdateAdd("intQuantity", 1)
+        db.UpdateAdd("decStartPrice", 2)
+        db.UpdateAdd("bDeleted", False)
+        db.CreateWrite("tblSavedListings", "")
+    End Sub
+
+    ' Clicks a cell of the first row of a screen's grid, as the user does: the grid's Click handler reads the
+    ' focused cell.
+    Private Shared Sub ClickCell(ByVal frm As Form, ByVal grid As XPTable.Models.Table, ByVal column As Integer)
+        grid.FocusedCell = New XPTable.Models.CellPos(0, column)
+        frm.GetType.GetMethod("XPTable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {grid, EventArgs.Empty})
+    End Sub
+
     <Fact>
     Public Sub TheSellingViewShowsAFetchedListingWithItsTimeLeft()
         Dim ctx As ApiContext = NewSeller("screens", SiteCodeType.US)
@@ -87,26 +109,15 @@ Public Class ScreensTests
     <Fact>
     Public Sub TheDeleteCellMarksTheSavedListingDeleted()
         NewSeller("screens", SiteCodeType.US)
-        ' A saved listing, as Save Item leaves it in tblSavedListings.
-        Dim db As New cDatabase
-        db.UpdateInit()
-        db.UpdateAdd("intUserID", [Global].CurrentUserID)
-        db.UpdateAdd("txtItemTitle", "Brass button")
-        db.UpdateAdd("txtSKU", "")
-        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
-        db.UpdateAdd("nvListingDuration", "Days_7")
-        db.UpdateAdd("decStartPrice", 2)
-        db.UpdateAdd("bDeleted", False)
-        db.CreateWrite("tblSavedListings", "")
+        AddSavedListing("Brass button")
 
         Dim frm As New frmLoadPreviousItem
         frm.Show()
         Application.DoEvents()
         Try
             Assert.Equal(1, frm.XPTable.RowCount)
-            frm.XPTable.FocusedCell = New XPTable.Models.CellPos(0, 8)
             AnswerNextMessageBox(DialogResult.Yes)
-            GetType(frmLoadPreviousItem).GetMethod("XPTable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.XPTable, EventArgs.Empty})
+            ClickCell(frm, frm.XPTable, 8)
             Assert.Equal(0, frm.XPTable.RowCount)
             Assert.True(CBool(cDatabase.GetScalar("Select bDeleted from tblSavedListings")))
         Finally
@@ -117,25 +128,15 @@ Public Class ScreensTests
     <Fact>
     Public Sub ListMultiplesDeleteCellRemovesTheSavedListing()
         NewSeller("screens", SiteCodeType.US)
-        Dim db As New cDatabase
-        db.UpdateInit()
-        db.UpdateAdd("intUserID", [Global].CurrentUserID)
-        db.UpdateAdd("txtItemTitle", "Brass button")
-        db.UpdateAdd("txtSKU", "")
-        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
-        db.UpdateAdd("nvListingDuration", "Days_7")
-        db.UpdateAdd("intQuantity", 1)
-        db.UpdateAdd("decStartPrice", 2)
-        db.CreateWrite("tblSavedListings", "")
+        AddSavedListing("Brass button")
 
         Dim frm As New frmListMultiple
         frm.Show()
         Application.DoEvents()
         Try
             Assert.Equal(1, frm.XPTable.RowCount)
-            frm.XPTable.FocusedCell = New XPTable.Models.CellPos(0, 9)
             AnswerNextMessageBox(DialogResult.Yes)
-            GetType(frmListMultiple).GetMethod("XPTable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.XPTable, EventArgs.Empty})
+            ClickCell(frm, frm.XPTable, 9)
             Assert.Equal(0, frm.XPTable.RowCount)
             Assert.Equal(0, CInt(cDatabase.GetScalar("Select count(*) from tblSavedListings")))
         Finally
@@ -146,16 +147,7 @@ Public Class ScreensTests
     <Fact>
     Public Sub SavedItemsDeletedFromTheScheduleScreenStayDeleted()
         NewSeller("screens", SiteCodeType.US)
-        Dim db As New cDatabase
-        db.UpdateInit()
-        db.UpdateAdd("intUserID", [Global].CurrentUserID)
-        db.UpdateAdd("txtItemTitle", "Tin whistle")
-        db.UpdateAdd("intQuantity", 1)
-        db.UpdateAdd("nvListingType", ListingTypeCodeType.Chinese.ToString)
-        db.UpdateAdd("nvListingDuration", "Days_7")
-        db.UpdateAdd("decStartPrice", 3)
-        db.UpdateAdd("bDeleted", False)
-        db.CreateWrite("tblSavedListings", "")
+        AddSavedListing("Tin whistle")
 
         Using frm As New frmProScheduleListings
             frm.Show()
