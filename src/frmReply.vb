@@ -13,6 +13,7 @@ Public Class frmReply
     ''' </summary>
     Dim stButtons(5) As ToolStripButton
     Dim MessageSent As Boolean = False
+    Dim SendFailed As Boolean = False
 
     Private Sub frmReply_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         rtbMessage.Focus()
@@ -113,14 +114,20 @@ Public Class frmReply
 
         If (Me.MailContext.MessageType <> MessageTypeCodeType.AskSellerQuestion.ToString) And (Me.MailContext.MessageType <> MessageTypeCodeType.ContactTransactionPartner.ToString) And (Me.MailContext.MessageType <> MessageTypeCodeType.ResponseToASQQuestion.ToString) Then
             radSendeBayMsgs.Enabled = False
+            radSendBoth.Enabled = False
+            If radSendeBayMsgs.Checked Or radSendBoth.Checked Then
+                radSendeBayMsgs.Checked = False
+                radSendSMTP.Checked = radSendSMTP.Enabled
+            End If
         End If
 
-        ' With no parent message, SMTP is the only option left enabled.
+        ' With no parent message, only SMTP can stay enabled, and only when there is an email address.
         If Me.MailContext.ParentMessageId = "" Then
             radSendBoth.Enabled = False
-            radSendSMTP.Enabled = True
-            radSendSMTP.Checked = True
+            radSendSMTP.Enabled = (MailContext.SenderEmailAddress <> "")
+            radSendSMTP.Checked = radSendSMTP.Enabled
 
+            radSendeBayMsgs.Checked = False
             radSendeBayMsgs.Enabled = False
         End If
 
@@ -128,6 +135,8 @@ Public Class frmReply
         If radSendeBayMsgs.Enabled Then
             radSendeBayMsgs.Checked = True
         End If
+        ' With no way left to send, Send stays off.
+        tsbSend.Enabled = radSendeBayMsgs.Checked Or radSendSMTP.Checked Or radSendBoth.Checked
 
         Me.txtBodyText.Text = Me.MailContext.BodyText
         Me.rtbMessage.Text = ""
@@ -201,18 +210,24 @@ Public Class frmReply
     Private Sub tsbSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSend.Click
         ' The same timestamp is used for both sends when "Both" is chosen.
         Dim timestamp As Date = Now()
+        SendFailed = False
 
         If radSendeBayMsgs.Checked Then
             SendMessage(timestamp)
+            If SendFailed Then Exit Sub
             MarkAsRead(Me.MailContext.MessageId)
         ElseIf radSendSMTP.Checked Then
             SendSMTP(timestamp)
+            If SendFailed Then Exit Sub
             MarkSMTPAsRead(Me.MailContext.MessageId)
         ElseIf radSendBoth.Checked Then
             SendMessage(timestamp)
+            If SendFailed Then Exit Sub
             ' MarkAsRead already updates the local row. MarkSMTPAsRead then sets IsRead again.
             MarkAsRead(Me.MailContext.MessageId)
+            MessageSent = True
             SendSMTP(timestamp)
+            If SendFailed Then Exit Sub
             MarkSMTPAsRead(Me.MailContext.MessageId)
         End If
 
@@ -259,6 +274,7 @@ Public Class frmReply
         If s = AckCodeType.Success.ToString Then
         Else
             MsgBox("SMTP Message NOT SENT - Error " & s)
+            SendFailed = True
         End If
 
     End Sub
@@ -284,6 +300,7 @@ Public Class frmReply
         If s = AckCodeType.Success.ToString Then
         Else
             MsgBox("Message NOT SENT")
+            SendFailed = True
         End If
 
     End Sub
