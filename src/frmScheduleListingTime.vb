@@ -7,12 +7,11 @@ Public Class frmScheduleListingTime
         ScheduledListing.ScheduleListing = radScheduled.Checked
 
         'Convert the time to a date and then store it
-        Dim DateTime As String = DatePicker.SelectionStart.ToString.Substring(0, InStr(DatePicker.SelectionStart.ToString, " "))
-        ' Joins the date text up to its first space with the time text after its first space. This
-        ' relies on the culture's ToString putting a space between date and time, and the result
-        ' is parsed back using that same culture.
-        DateTime &= " " & CType(TimePicker.Value.ToString, String).Substring(InStr(TimePicker.Value.ToString, " "))
-        ScheduledListing.ScheduleListingTime = CType(DateTime, Date)
+        Dim DateTime As Date = DatePicker.SelectionStart.Date
+        ' Joins the calendar date from the date picker with the time of day (to the second) from
+        ' the time picker, without going through culture-formatted text.
+        DateTime = DateTime.Add(New TimeSpan(TimePicker.Value.Hour, TimePicker.Value.Minute, TimePicker.Value.Second))
+        ScheduledListing.ScheduleListingTime = DateTime
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
