@@ -26,6 +26,7 @@ Public Class frmSearch
     ''' the start of each fill.
     ''' </summary>
     Dim bCancel As Boolean = False
+    Private FillGeneration As Integer = 0
     Dim frmResizer As New ControlResizer
     Private BuyItNowSelected As Boolean = False
     Private GetItFastSelected As Boolean = False
@@ -124,7 +125,7 @@ Public Class frmSearch
                 rs.MoveNext()
             End While
         End If
-        If Not rs.EOF Then
+        If cmbPreviousSearches.Items.Count > 0 Then
             cmbPreviousSearches.SelectedIndex = 0
         End If
 
@@ -263,7 +264,7 @@ Public Class frmSearch
         ' spaces.
         MakeSearchString()
 
-        SQLStr = "Select * from Searches, SearchResults, Items where items.itemid=searchresults.itemid and Searches.SearchID=" & SearchID.ToString & " AND Searches.Searchid=SearchResults.Searchid " & " and searches.userid =" & CurrentUserID.ToString & SearchExtras & "order by EndTime"
+        SQLStr = "Select * from Searches, SearchResults, Items where items.itemid=searchresults.itemid and Searches.SearchID=" & SearchID.ToString & " AND Searches.Searchid=SearchResults.Searchid " & " and searches.userid =" & CurrentUserID.ToString & SearchExtras & " order by EndTime"
 
 
         rs.Open(SQLStr)
@@ -279,7 +280,7 @@ Public Class frmSearch
             Dim row As XPTable.Models.Row
             ' Stops early when bCancel is True.
             While Not rs.EOF And Not bCancel
-                ' Six cells: title text in 1, price text in 2, time left in 4. The picture goes on
+                ' Six cells: title text in 1, price text in 3, time left in 4. The picture goes on
                 ' cell 0 below.
                 Dim stringArr(5) As String
                 stringArr(0) = ""
@@ -290,10 +291,10 @@ Public Class frmSearch
                 buyitnow = False
                 ' A positive Buy It Now price is shown in place of the current price.
                 If (rs.Fields("BuyItNowPrice").Value) > 0 Then
-                    stringArr(2) = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(rs.Fields("buyitnowPrice").Value, "0.00")
+                    stringArr(3) = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(rs.Fields("buyitnowPrice").Value, "0.00")
                     buyitnow = True
                 Else
-                    stringArr(2) = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(rs.Fields("CurrentPrice").Value, "0.00")
+                    stringArr(3) = mSiteInfo.CurrencyString(rs.Fields("CurrencyId").Value) & Format(rs.Fields("CurrentPrice").Value, "0.00")
                 End If
                 stringArr(4) = mTimingFunctions.GetTimeDiff(rs.Fields("EndTime").Value)
 
@@ -317,16 +318,16 @@ Public Class frmSearch
                 If buyitnow Then
                     imgfile = ImagePath & "\images\bin_15x54.gif"
                     Try
-                        TableModel1(idx, 3).Image = New Bitmap(imgfile)
-                        TableModel1(idx, 3).Text = ""
+                        TableModel1(idx, 2).Image = New Bitmap(imgfile)
+                        TableModel1(idx, 2).Text = ""
 
                     Catch ex As Exception
                     End Try
                 Else
                     imgfile = ImagePath & "\images\blank.jpg"
                     Try
-                        TableModel1(idx, 3).Image = New Bitmap(imgfile)
-                        TableModel1(idx, 3).Text = rs.Fields("BidCount").Value
+                        TableModel1(idx, 2).Image = New Bitmap(imgfile)
+                        TableModel1(idx, 2).Text = rs.Fields("BidCount").Value
                     Catch ex As Exception
 
                     End Try
@@ -508,7 +509,7 @@ Public Class frmSearch
                  ",AutoPay=" & lp(6) & "" & _
                  ",BuyItNowPrice=" & lp(7) & "" & _
                  ",Country=" & "'" & lp(8) & "'" & _
-                 ",[Currency]=" & "'" & lp(9) & "'" & _
+                 ",[CurrencyId]=" & "'" & lp(9) & "'" & _
                  ",Duration=" & Mid(lp(10), 6) & "" & _
                  ",ItemURL=" & "'" & lp(11) & "'" & _
                  ",PaymentMethods=" & "'" & lp(12) & "'" & _
@@ -548,6 +549,7 @@ Public Class frmSearch
 
         If Not rs.EOF Then
             initialsearchtime = rs.Fields("LastSearchTime").Value
+            id = rs.Fields("SearchID").Value
             rs.Close()
 
             ' The stored LastSearchTime is replaced by a fixed window starting 30 days before now.
@@ -581,9 +583,10 @@ Public Class frmSearch
                     lp(5) = Item.SellingStatus.BidCount
                     lp(6) = Item.AutoPay
                     lp(7) = Item.BuyItNowPrice.Value
-                    If Not Item.Country = eBay.Service.Core.Soap.CountryCodeType.AF Then lp(8) = Item.Country.ToString
+                    If Not Item.Country = eBay.Service.Core.Soap.CountryCodeType.AF Then lp(8) = Item.Country.ToString Else lp(8) = ""
                     lp(9) = Item.SellingStatus.CurrentPrice.currencyID.ToString
-                    If Not Item.ListingDuration Is Nothing Then lp(10) = Item.ListingDuration.ToString
+                    ' With no duration, Mid(lp(10), 6) in AddSearchResult leaves NULL.
+                    If Not Item.ListingDuration Is Nothing Then lp(10) = Item.ListingDuration.ToString Else lp(10) = "Days_NULL"
                     lp(11) = Item.ListingDetails.ViewItemURL
                     If Item.PaymentMethods IsNot Nothing Then
                         If Item.PaymentMethods.Count > 0 Then
@@ -670,6 +673,8 @@ Public Class frmSearch
         ' Clears the rows and repaints before loading so the old page is not left on screen during
         ' a slow fill.
         XPTable.TableModel.Rows.Clear()
+        FillGeneration += 1
+        Dim myFill As Integer = FillGeneration
         Application.DoEvents()
 
         Dim i As Integer
@@ -702,7 +707,7 @@ Public Class frmSearch
             Dim row_idx As Integer = 0
             i = 0
             bCancel = False
-            While (i < res.NoResults) And (bCancel = False)
+            While (i < res.NoResults) And (bCancel = False) And (myFill = FillGeneration)
 
                 Dim Item As eBay.Service.Core.Soap.ItemType = res.Items(i).Item
                 Try
@@ -814,14 +819,15 @@ Public Class frmSearch
 
                         TableModel1(row_idx, 6).Image = New Bitmap(ImagePath & "\images\bidnow.gif")
 
-                        If IsInWatchList(stringArr(7)) Then
-                            TableModel1(row_idx, 8).Image = New Bitmap(ImagePath & "\images\watchnowsel.gif")
-                        Else
-                            TableModel1(row_idx, 8).Image = New Bitmap(ImagePath & "\images\watchnow.gif")
-                        End If
                         ' Tag is the watch toggle state read by XPTable_Click: 0 means the next
                         ' click adds the item, 1 means it removes it.
-                        TableModel1(row_idx, 8).Tag = 0
+                        If IsInWatchList(stringArr(7)) Then
+                            TableModel1(row_idx, 8).Image = New Bitmap(ImagePath & "\images\watchnowsel.gif")
+                            TableModel1(row_idx, 8).Tag = 1
+                        Else
+                            TableModel1(row_idx, 8).Image = New Bitmap(ImagePath & "\images\watchnow.gif")
+                            TableModel1(row_idx, 8).Tag = 0
+                        End If
                         row_idx += 1
                         ' Ending the update and pumping messages after each row makes rows appear
                         ' one by one. It also lets handlers that set bCancel run and stop this
@@ -855,8 +861,8 @@ Public Class frmSearch
         FlowPanel.Visible = False
 
 
-        For Each ctl As Control In FlowPanel.Controls
-            ctl.Dispose()
+        For ctlIdx As Integer = FlowPanel.Controls.Count - 1 To 0 Step -1
+            FlowPanel.Controls(ctlIdx).Dispose()
         Next
 
 
@@ -909,7 +915,7 @@ Public Class frmSearch
                     ItemView.p_BinItem = True
                 End If
                 If Not Item.BuyItNowPrice Is Nothing Then
-                    If ItemView.p_Bids > 0 And (ItemView.p_BinPrice) > 0 Then  'Could this be a reserve not met auction?
+                    If Item.SellingStatus.BidCount > 0 And (Item.BuyItNowPrice.Value) > 0 Then  'Could this be a reserve not met auction?
                         ItemView.p_BinPrice = 0
                     Else
                         ItemView.p_BinPrice = Item.BuyItNowPrice.Value
@@ -1106,7 +1112,7 @@ Public Class frmSearch
         btnRefresh.Enabled = False
 
         GetModSearchResults(cmbPreviousSearches.Text)
-        FillSearchGrid(CInt(cmbPreviousSearches.Text))
+        FillSearchGrid(CheckSearchStringExists(cmbPreviousSearches.Text))
 
         ShowProgressLabel("Updates downloaded, modified listings shown")
 
@@ -1154,7 +1160,7 @@ Public Class frmSearch
             SQLAdd = " AND (Endtime > #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         End If
 
-        FillSearchGrid(CInt(cmbPreviousSearches.Text))
+        FillSearchGrid(CheckSearchStringExists(cmbPreviousSearches.Text))
 
 
     End Sub
@@ -1211,11 +1217,11 @@ Public Class frmSearch
     ''' </summary>
     Private Sub btnNextPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextPage.Click
 
-        bCancel = True
-        TableModel1.Rows.Clear()
         Dim NumPages = TotalNumResults \ CInt(cmbNumEntries.Text) + 1
         If TotalNumResults Mod CInt(cmbNumEntries.Text) = 0 Then NumPages = NumPages - 1
         If CurrentPageNum < NumPages Then
+            bCancel = True
+            TableModel1.Rows.Clear()
 
 
             CurrentPageNum = CurrentPageNum + 1
@@ -1233,9 +1239,9 @@ Public Class frmSearch
     ''' </summary>
     Private Sub btnPreviousPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreviousPage.Click
 
-        bCancel = True
-        TableModel1.Rows.Clear()
         If CurrentPageNum > 1 Then
+            bCancel = True
+            TableModel1.Rows.Clear()
             CurrentPageNum = CurrentPageNum - 1
             Dim res As cGetSearchResults.ResultsType = GetSearchResults(cmbPreviousSearches.Text)
 
