@@ -64,7 +64,7 @@ Public Class frmSelectCategory
                 End If
                 .MoveNext()
             Loop
-            cmbCats(1).SelectedItem = 0
+            cmbCats(1).SelectedIndex = 0
             cmbCats(1).DroppedDown = True
             .Close()
             Updating = False
@@ -125,9 +125,9 @@ Public Class frmSelectCategory
         Dim catname As String = cat.catname
 
         DalriRa.Category = CatString
+        Dim rs As New ADODB.Recordset
         Try
 
-            Dim rs As New ADODB.Recordset
             With rs
                 ' Set up and execute the query to get data.
                 .ActiveConnection = DalriRa.cnn
@@ -167,6 +167,7 @@ Public Class frmSelectCategory
                 .Close()
             End With
         Catch ex As Exception
+            If (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
         End Try
         Return catname
     End Function
@@ -228,7 +229,7 @@ Public Class frmSelectCategory
             PreviousCat = True
             ' The count is the number of separators, e.g. "A>B>C" gives 2.
             PreviousCatCount = UBound(Cats)
-            If PreviousCatCount > 0 Then
+            If PreviousCatCount >= 0 Then
                 Dim i As Int32 = cmbCats(1).FindStringExact(Cats(0))
                 If i > -1 Then
                     cmbCats(1).SelectedIndex = i
