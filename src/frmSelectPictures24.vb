@@ -332,23 +332,9 @@ Public Class frmSelectPictures24
         End If
     End Sub
     Private Sub picimage_DoubleClick(ByVal index As Integer)
-        Dim ctr As Integer
-        Dim avail_slot As Integer = -1
         CurrentIndex = index
-        ' Find an empty slot to put image
-        For ctr = 1 To numPics
-            If picimages(ctr).p_Filename.Length = 0 Then
-                avail_slot = ctr
-                Exit For
-            End If
-        Next
-        If avail_slot > -1 Then
-            PictureSelected = PageNumber * NumThumbs + index
-            picimages(avail_slot).p_Image = PicArray(PictureSelected)
-            picimages(avail_slot).p_Filename = FileArray(PictureSelected).Filename
-            picimages(avail_slot).Visible = True
-            picimages(avail_slot).p_BackColor = Color.FromArgb(33, 77, 250)
-        End If
+        ' The click that starts a double-click has already put the picture in the next free slot.
+        PictureSelected = PageNumber * NumThumbs + index
     End Sub
     Private Function GetIndex(ByVal sender As Object) As Integer
         Dim sName As String = CType(sender.name, String)
@@ -447,6 +433,7 @@ Public Class frmSelectPictures24
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim process As New ProcessFiles
         If OneSelect Then
+            If PictureSelected < 0 Then Exit Sub
             SelectedPic(0) = process.ProcessFileToEbay(PictureSelected, 0)
             LocalFilename = FileArray(PictureSelected).Filename
         Else
@@ -480,7 +467,7 @@ Public Class frmSelectPictures24
     Private Sub btnPreviousPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreviousPage.Click
         PageNumber = PageNumber - 1
         ' Going back from the first page wraps to the last.
-        If PageNumber < 0 Then PageNumber = NumPages - 1
+        If PageNumber < 0 Then PageNumber = Math.Max(NumPages - 1, 0)
         ' PreviousIndex is a position on the old page, so it is cleared so SetThumb won't recolour
         ' a thumbnail on the new page.
         PreviousIndex = -1
