@@ -139,6 +139,8 @@ Public Class frmSellingItems
             If isMatch = False Then
                 TableModel1.Rows.Add(newrow)
                 x = TableModel1.Rows.Count - 1
+            Else
+                x = i
             End If
             If values(TableEnum.e_TimeLeft) = "Ended" And ShowEnded = False Then
                 TableModel1.Rows.RemoveAt(i)
