@@ -50,7 +50,7 @@ Public Class frmSendEmail
         rs.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
         Dim SQL As String = "Select * from SetText where AccountId=" & AccountId.ToString
         rs.Open(SQL)
-        Do While rs.EOF = False
+        Do While rs.EOF = False AndAlso i <= 5
             stButtons(i).Text = rs.Fields("SetTextName").Value
             ' The Tag keeps the SetTextId that InsertSetText later queries by.
             stButtons(i).Tag = rs.Fields("SetTextId").Value
