@@ -147,6 +147,10 @@ Public Class frmSetText
         Dim rTaff As cDatabase.ResultType
         Dim nok As Integer
 
+        If cboSetTextName.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
+
         mDb.UpdateInit()
         mDb.UpdateAdd("SetText", rtbSetText.Text)
         rTaff = mDb.UpdateWrite("SetText", "SetTextId=" & cboSetTextName.SelectedItem.itemdata.ToString)
