@@ -103,6 +103,13 @@ Public Class frmSoldItems
     Private Function SqlEscape(ByVal value As String) As String
         Return Replace(value, "'", "''")
     End Function
+    Private IconCache As New Dictionary(Of String, Bitmap)
+    Private Function GetIcon(ByVal path As String) As Bitmap
+        If Not IconCache.ContainsKey(path) Then
+            IconCache(path) = New Bitmap(path)
+        End If
+        Return IconCache(path)
+    End Function
     Private Sub UpdateRow(ByVal RS As ADODB.Recordset)
         ' this sub adds a row to the XPTable
         '
@@ -200,7 +207,7 @@ Public Class frmSoldItems
                     If RS.Fields("CheckOutStatus").Value = CheckoutStatusCodeType.CheckoutComplete.ToString Then
 
                         i = Application.StartupPath & "\images\" & IconCheckoutBlue
-                        TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Image = GetIcon(i)
                         ' Each status cell's Tag holds 1 or 0 for the state its icon shows.
                         ' XPable_Click flips the state from this Tag, not from the database.
                         TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Tag = 1
@@ -208,11 +215,11 @@ Public Class frmSoldItems
                     ElseIf RS.Fields("CheckoutStatus").Value = CheckoutStatusCodeType.BuyerRequestsTotal.ToString Then
 
                         i = Application.StartupPath & "\images\" & IconCheckoutReqTotal
-                        TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Tag = 0
                     Else
                         i = Application.StartupPath & "\images\" & IconCheckoutGrey
-                        TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgCheckoutStatus).Tag = 0
                     End If
 
@@ -221,66 +228,66 @@ Public Class frmSoldItems
                     ' payment shows the waiting icon only while no paid time is set.
                     If RS.Fields("Winners.PaidTimeSpecified").Value Then
                         i = Application.StartupPath & "\images\" & IconPaidBlue
-                        TableModel1(RowIndex, ColDefs.cImgPaidStatus).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgPaidStatus).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgPaidStatus).Tag = 1
                     Else
                         If RS.Fields("PaymentStatus").Value = PaymentStatusCodeType.PayPalPaymentInProcess.ToString Then
                             i = Application.StartupPath & "\images\" & IconPaidWaiting
-                            TableModel1(RowIndex, ColDefs.cImgPaidStatus).Image = New Bitmap(i)
+                            TableModel1(RowIndex, ColDefs.cImgPaidStatus).Image = GetIcon(i)
                             TableModel1(RowIndex, ColDefs.cImgPaidStatus).Tag = 0
                         Else
                             i = Application.StartupPath & "\images\" & IconPaidGrey
-                            TableModel1(RowIndex, ColDefs.cImgPaidStatus).Image = New Bitmap(i)
+                            TableModel1(RowIndex, ColDefs.cImgPaidStatus).Image = GetIcon(i)
                             TableModel1(RowIndex, ColDefs.cImgPaidStatus).Tag = 0
                         End If
                     End If
                     If RS.Fields("Shipped").Value Then
                         i = Application.StartupPath & "\images\" & IconShipBlue
-                        TableModel1(RowIndex, ColDefs.cImgShipped).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgShipped).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgShipped).Tag = 1
                     Else
                         i = Application.StartupPath & "\images\" & IconShipGrey
-                        TableModel1(RowIndex, ColDefs.cImgShipped).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgShipped).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgShipped).Tag = 0
                     End If
 
                     If RS.Fields("FeedbackLeft").Value Then
                         i = Application.StartupPath & "\images\" & IconFdbkBlue
-                        TableModel1(RowIndex, ColDefs.cImgFeedbackLeft).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgFeedbackLeft).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgFeedbackLeft).Tag = 1
                     Else
                         i = Application.StartupPath & "\images\" & IconFdbkGrey
-                        TableModel1(RowIndex, ColDefs.cImgFeedbackLeft).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgFeedbackLeft).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgFeedbackLeft).Tag = 0
                     End If
 
                     If RS.Fields("FeedbackReceived").Value Then
                         i = Application.StartupPath & "\images\" & IconFdbkNtrBlue
-                        TableModel1(RowIndex, ColDefs.cImgFeedbackReceived).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgFeedbackReceived).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgFeedbackReceived).Tag = 1
                     Else
                         i = Application.StartupPath & "\images\" & IconFdbkNtrGrey
-                        TableModel1(RowIndex, ColDefs.cImgFeedbackReceived).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgFeedbackReceived).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgFeedbackReceived).Tag = 0
                     End If
 
                     If RS.Fields("Printed").Value Then
                         i = Application.StartupPath & "\images\" & IconPrintedBlue
-                        TableModel1(RowIndex, ColDefs.cImgPrinted).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgPrinted).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgPrinted).Tag = 1
                     Else
                         i = Application.StartupPath & "\images\" & IconPrintedGrey
-                        TableModel1(RowIndex, ColDefs.cImgPrinted).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgPrinted).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgPrinted).Tag = 0
                     End If
 
                     If RS.Fields("Archived").Value Then
                         i = Application.StartupPath & "\images\" & IconArchivedRed
-                        TableModel1(RowIndex, ColDefs.cImgArchived).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgArchived).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgArchived).Tag = 1
                     Else
                         i = Application.StartupPath & "\images\" & IconArchived
-                        TableModel1(RowIndex, ColDefs.cImgArchived).Image = New Bitmap(i)
+                        TableModel1(RowIndex, ColDefs.cImgArchived).Image = GetIcon(i)
                         TableModel1(RowIndex, ColDefs.cImgArchived).Tag = 0
                     End If
 
@@ -354,7 +361,6 @@ Public Class frmSoldItems
 
             If TableModel1.Rows(i).Cells(ColDefs.cSelect).Checked Then
 
-                count = count + 1
 
                 qry = "Select * from ebayusers,Winners where " & _
                         "ebayusers.ebayuserid='" & SqlEscape(TableModel1.Rows(i).Cells(ColDefs.cBuyer).Text) & "' and " & _
@@ -367,8 +373,10 @@ Public Class frmSoldItems
                 mRS.Open(qry)
 
                 If mRS.EOF = False Then
+                    count = count + 1
                     ' count includes only rows with an address found, so labels(count - 1) keeps
-                    ' the labels in table order with no gaps.
+                    ' the labels in table order with no gaps. The spare last slot stays empty, since
+                    ' LabelPrint prints up to UBound - 1.
                     ReDim Preserve labels(count)
                     With labels(count - 1)
                         .Address1 = mRS.Fields("Street").Value
@@ -414,10 +422,11 @@ Public Class frmSoldItems
 
             If rs2 = System.Windows.Forms.DialogResult.Yes Then
                 'we've decided yes, so update all selected items to be sent as posted.
+                Dim pfrm As frmProgress = Nothing
                 Try
                     Dim cs As New CompleteSale
                     Dim SIR As CompleteSale.UpdateStatusType
-                    Dim PFS As Boolean
+                    Dim PFS As Boolean = True
 
                     cs.Context = Me.context
                     ' Every checked row is reported to the marketplace as both paid and shipped,
@@ -425,7 +434,7 @@ Public Class frmSoldItems
                     SIR.Paid = True
                     SIR.Shipped = True
 
-                    Dim pfrm As New frmProgress
+                    pfrm = New frmProgress
                     pfrm.MainText = "Communicating with eBay" & vbLf & vbLf & "Updating Shipped Status"
                     pfrm.TitleText = "Complete Sale"
                     pfrm.TopMost = True
@@ -437,7 +446,7 @@ Public Class frmSoldItems
 
                         If TableModel1.Rows(i).Cells(ColDefs.cSelect).Checked Then
 
-                            PFS = cs.CompleteSale(TableModel1.Rows(i).Cells(ColDefs.cItemId).Text, TableModel1.Rows(i).Cells(ColDefs.cTransactionId).Text, SIR)
+                            PFS = cs.CompleteSale(TableModel1.Rows(i).Cells(ColDefs.cItemId).Text, TableModel1.Rows(i).Cells(ColDefs.cTransactionId).Text, SIR) And PFS
                             qry = "update Winners set Shipped=true where UserID=" & CurrentUserID.ToString & _
                                     " and listingid='" & SqlEscape(TableModel1.Rows(i).Cells(ColDefs.cItemId).Text) & _
                                     "' and transactionid='" & SqlEscape(TableModel1.Rows(i).Cells(ColDefs.cTransactionId).Text) & "'"
@@ -446,11 +455,17 @@ Public Class frmSoldItems
                     Next
                     pfrm.CloseProgress()
                     pfrm.Dispose()
+                    pfrm = Nothing
+                    If Not PFS Then MsgBox2.MsgBoxA("Some selected items may not have been marked as dispatched.", MessageBoxButtons.OK, "Mark as Dispatched?")
                     ' Passing False keeps the rows, so the Printed and Shipped changes show in
                     ' place.
                     RedoTable(False)
                 Catch ex As Exception
-
+                    If pfrm IsNot Nothing Then
+                        pfrm.CloseProgress()
+                        pfrm.Dispose()
+                    End If
+                    MsgBox2.MsgBoxA("Some selected items may not have been marked as dispatched." & vbLf & ex.Message, MessageBoxButtons.OK, "Mark as Dispatched?")
                 End Try
 
 
@@ -500,7 +515,7 @@ Public Class frmSoldItems
             End If
 
             ' tell the db
-            cnn.Execute("Update Winners set CheckoutStatus='" & ecs.ToString & "' where " & _
+            cnn.Execute("Update Winners set CheckoutStatus='" & If(checkoutstatus, CheckoutStatusCodeType.CheckoutComplete, CheckoutStatusCodeType.CheckoutIncomplete).ToString & "' where " & _
                         "listingid='" & SqlEscape(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text) & "' and " & _
                        "transactionid='" & SqlEscape(TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text) & "'", RS2)
 
@@ -553,6 +568,9 @@ Public Class frmSoldItems
                   "' and transactionid='" & SqlEscape(TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text) & "'"
             cnn.Execute(qry, tmp)
 
+            cs.Context = Me.context
+            cs.CompleteSale(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, SIR)
+
 
         End If
 
@@ -600,7 +618,7 @@ Public Class frmSoldItems
         XPTable.EndUpdate()
 
         ' update DB
-        If col = ColDefs.cImgPaidStatus Or col = ColDefs.cImgCheckoutStatus Then
+        If col = ColDefs.cImgPaidStatus Then
             Dim tmp As Object
             If SIR.Paid Then
 
