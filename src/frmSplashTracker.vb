@@ -99,7 +99,7 @@ Public Class frmSplashTracker
         Text(0) = (Me.XPTable.RowCount + 1).ToString
         Text(1) = cSplashTracker.GetItemId(stats.ItemTitle)
         Text(2) = stats.LogTime.ToShortDateString
-        Text(3) = stats.LogTime.ToShortTimeString
+        Text(3) = stats.LogTime.ToString("HH:mm", System.Globalization.CultureInfo.InvariantCulture)
         Text(4) = ctry.GetCountryNameForIP(stats.IPAddress)
         Text(5) = stats.ItemTitle
         Text(6) = cSplashTracker.GetReferrer(stats.ReferringURL)
@@ -225,7 +225,7 @@ Public Class frmSplashTracker
         myPane.YAxis.Title.Text = "Viewings"
         Dim y1list As New PointPairList()
 
-        Dim iArray(7) As Double
+        Dim iArray(6) As Double
         For x As Integer = 0 To 6
             iArray(x) = CDbl(0)
         Next
