@@ -110,11 +110,16 @@ Public Class frmTemplateChooser
                 End If
             End If
 
-            ' Image.FromFile keeps the file locked until the image is disposed, so a later Kill of
-            ' the shown thumbnail fails quietly.
+            ' Image.FromFile keeps the file locked until the image is disposed, so the shown
+            ' thumbnail is a copy and the loaded file is released at once.
+            Dim previousImage As Image = picSelectedTemplate.Image
+            picSelectedTemplate.Image = Nothing
+            If previousImage IsNot Nothing Then previousImage.Dispose()
             If IO.File.Exists(filename) = True Then
                 'load from local HD
-                picSelectedTemplate.Image = Image.FromFile(filename)
+                Using loadedImage As Image = Image.FromFile(filename)
+                    picSelectedTemplate.Image = New Bitmap(loadedImage)
+                End Using
             Else
                 'download from web
                 Dim picpath As String
@@ -133,7 +138,7 @@ Public Class frmTemplateChooser
                 End If
             End If
         Catch ex
-
+            lblSelectedTemplate.Text = ex.Message
         End Try
     End Sub
     ''' <summary>
@@ -223,7 +228,7 @@ Public Class frmTemplateChooser
                 tvctl.RemoteFilename = templist(i).TemplateFilename
                 tvctl.TemplateFilename = templist(i).PicFilename
                 tvctl.TemplateId = templist(i).TemplateId
-                tvctl.CategoryId = selNode.Tag
+                tvctl.CategoryId = CLng(selNode.Name)
                 flpTemplates.Controls.Add(tvctl)
                 AddHandler tvctl.Templateitemclick2, AddressOf ClickHandler
             Next
