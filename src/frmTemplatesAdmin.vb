@@ -41,6 +41,10 @@ Public Class frmTemplatesAdmin
 
         If Filename <> "" Then
             If System.IO.File.Exists(Filename) Then
+                pnlStep3.Enabled = False
+                Dim oldThumb As Drawing.Image = PictureBox1.Image
+                PictureBox1.Image = Nothing
+                If oldThumb IsNot Nothing Then oldThumb.Dispose()
                 ReadInFile(Filename)
 
                 ''''' Save the directory that the file was opened app for user's convenience
@@ -259,7 +263,9 @@ Public Class frmTemplatesAdmin
         Dim bmnew As Drawing.Image = rsi.LoadThumbImagesBMInput(newbm, 400, 1172)
 
         ' Clone so the PictureBox keeps its own copy, because bmnew is disposed two lines down.
+        Dim oldImage As Drawing.Image = PictureBox1.Image
         PictureBox1.Image = bmnew.Clone()
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         newbm.Dispose()
         bmnew.Dispose()
