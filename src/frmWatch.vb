@@ -15,6 +15,11 @@ Public Class frmWatch
     ''' </summary>
     Private FormIsClosing As Boolean = False
     Private ItemList As Collection
+    ''' <summary>
+    ''' Set while the loading loop runs; a reload asked for meanwhile is run once the loop ends.
+    ''' </summary>
+    Private IsLoading As Boolean = False
+    Private ReloadPending As Boolean = False
 
 #End Region
 
@@ -42,10 +47,19 @@ Public Class frmWatch
     End Sub
 
     Private Sub LoadWatchItems()
+        If IsLoading Then
+            ReloadPending = True
+            Exit Sub
+        End If
 
         Dim XX As Integer
         Dim rs As ADODB.Recordset = New ADODB.Recordset
+        Dim oldctls(FlowPanel.Controls.Count - 1) As Control
+        FlowPanel.Controls.CopyTo(oldctls, 0)
         FlowPanel.Controls.Clear()
+        For Each oldctl As Control In oldctls
+            oldctl.Dispose()
+        Next
 
         rs.ActiveConnection = cnn
         rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
@@ -94,8 +108,9 @@ Public Class frmWatch
         Next
 
         XX = 0
+        IsLoading = True
         Try
-            Do While rs.EOF = False And FormIsClosing = False
+            Do While rs.EOF = False And FormIsClosing = False And ReloadPending = False
                 Dim FillItemView As New cFillItemView
                 FillItemView.FillItem(rs, lvc(XX), XX, False)
                 Dim kontroller As DelegateAddToFlowPanel = AddressOf AddToFlowPanel
@@ -110,7 +125,15 @@ Public Class frmWatch
                 Application.DoEvents()
             Loop
         Catch ex As Exception
+            MsgBox("Could not load all watch list items: " & ex.Message)
+        Finally
+            rs.Close()
+            IsLoading = False
         End Try
+        If ReloadPending Then
+            ReloadPending = False
+            If FormIsClosing = False Then LoadWatchItems()
+        End If
     End Sub
 
     Private Sub ItemClicked(ByVal itemid As Long, ByVal viewitemURL As String)
