@@ -138,7 +138,7 @@ Public Class frmWebWindow
 
     Private Sub btnMaxMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMaxMin.Click
         If Not (Minned) Then
-            Me.Height = Web1.Top + Me.Top
+            Me.Height = SplitContainer1.Panel2.Top + Web1.Top + (Me.Height - Me.ClientSize.Height)
             Me.Width = m_width
             btnMaxMin.Image = My.Resources.folder_out
         Else
