@@ -76,6 +76,7 @@ Public Class frmeMailEditor
         TimeDelay = CInt(rs.Fields("TimeDelay").Value)
         EmailOnFailure = CBool(rs.Fields("emailonfailure").Value)
         UserId = CInt(rs.Fields("UserId").Value)
+        If UserId <> CInt(CurrentUserID) Then UserId = 0
         TemplateType = CInt(rs.Fields("TemplateType").Value)
         rs.Close()
 
@@ -141,6 +142,7 @@ Public Class frmeMailEditor
             db.UpdateAdd("userid", CurrentUserID)
 
             ra = db.CreateWrite("emailTemplates", "").RecordsAffected
+            UserId = CInt(CurrentUserID)
         End If
     End Sub
 End Class
