@@ -140,7 +140,7 @@ Module modInitialize
         End Try
 
 
-        Return bRet
+        Return True
 
 
     End Function
@@ -171,6 +171,7 @@ Module modInitialize
 
         Catch ex As Exception
             iCount = 0
+            If RS.State = ObjectStateEnum.adStateOpen Then RS.Close()
         End Try
         Return iCount
     End Function
@@ -1282,6 +1283,7 @@ Cont7a:
                 strSQL = strSQL & ")"
                 Try
                     cnn.Execute(strSQL)
+                    bColExists = True
                 Catch ex As Exception
                     bOK = False
                 End Try
