@@ -77,7 +77,7 @@ Public Class cSetText
     End Sub
     Function GetSetText(ByVal index As Integer) As String
         Dim db As New cDatabase
-        Dim SaveText As String = db.GetDBValue("SetText", "SetTextId", index.ToString)
+        Dim SaveText As String = db.GetDBValue("SetText", "SetText", "SetTextId=" & index.ToString)
         Return SaveText
     End Function
     Dim ContactInfo As ContactInfoType
