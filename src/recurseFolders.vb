@@ -32,7 +32,7 @@ Module recurseFolders
         Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(strPath & "\")
         Dim Directories() As String
 
-        i = 0
+        Dim i As Integer = 0
         For Each DirectoryInfo_Renamed In di.GetDirectories
             ' The array is grown one past the last name, so the result ends with an empty slot.
             ' With no subfolders it stays Nothing.
