@@ -12,8 +12,8 @@ Public Class sfrmEmailSetText
             txtSetTextSubject.ReadOnly = False
             btnAddNewCancel.Text = "Cancel"
         Else
-            btnEditSave.Text = "Edit"
             If txtSetTextName.Text <> "" Then
+                btnEditSave.Text = "Edit"
                 SaveSetTexts()
                 btnAddNewCancel.Visible = True
                 btnAddNewCancel.Text = "Add New"
@@ -153,8 +153,8 @@ lbl_CloseRs:
 
     Private Sub InitializeContextMenu()
         Dim st As New cSetText
-        ' Runs to UBound - 1, so the array's last element gets no menu entry.
-        For i As Integer = 0 To UBound(st.SetTextArray) - 1
+        ' Runs to UBound, so every element of the array gets a menu entry.
+        For i As Integer = 0 To UBound(st.SetTextArray)
 
             Dim s As String = ""
             s = Replace(st.SetTextArray(i), "{", "")
