@@ -11,8 +11,8 @@ Public Class sfrmInvoices
     Private PersonalMessage(6) As TextBox
 
     Private Sub UseLogo(ByVal state As Boolean)
-        ' Every radio toggle reloads the stored path, so a browsed but unsaved filename is lost.
-        txtLogoFilename.Text = InvoiceInfo.LogoPath
+        ' The stored path is loaded only while the box is empty, so a browsed but unsaved filename is kept.
+        If txtLogoFilename.Text = "" Then txtLogoFilename.Text = InvoiceInfo.LogoPath
         txtLogoFilename.Enabled = state
         Me.btnLogoBrowse.Enabled = state
     End Sub
