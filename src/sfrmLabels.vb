@@ -19,14 +19,14 @@ Public Class sfrmLabels
             cboLabelNames.Items.Add(d)
         Next
 
+        cboPaperSize.SelectedIndex = 0
+
         If lstLabels.Count > 0 Then
             ' Setting SelectedIndex raises SelectedIndexChanged, which calls Bind, so the first
             ' layout's values fill the inputs. With no saved layouts the inputs keep their current
             ' contents.
             cboLabelNames.SelectedIndex = 0
         End If
-
-        cboPaperSize.SelectedIndex = 0
 
         HideSaveButtons(True)
         EnableInputs(False)
@@ -83,10 +83,15 @@ Public Class sfrmLabels
         l.p_pagesize = cboPaperSize.Text
 
         ' The layout is saved under whatever the combo shows, which in add mode is the typed name.
-        l.WriteLabelInfo(cboLabelNames.Text)
+        Dim sName As String = cboLabelNames.Text
+        l.WriteLabelInfo(sName)
+        If Not cboLabelNames.Items.Contains(sName) Then
+            cboLabelNames.Items.Add(sName)
+        End If
         HideSaveButtons(True)
         EnableInputs(False)
         cboLabelNames.DropDownStyle = ComboBoxStyle.DropDownList
+        cboLabelNames.SelectedItem = sName
     End Sub
 
     Private Sub HideSaveButtons(ByVal state As Boolean)
