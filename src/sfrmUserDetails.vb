@@ -21,6 +21,11 @@ Public Class sfrmUserDetails
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
         EnableInputs(False)
+        ' With no stored row LoadValues leaves the boxes as they are, so the typed text goes first.
+        For Each ctl As Control In New ControlsCollection(Me).Controls
+            If TypeOf ctl Is TextBox Then ctl.Text = ""
+        Next
+        LoadValues()
         btnEditSave.Text = "Edit"
         btnCancel.Visible = False
     End Sub
