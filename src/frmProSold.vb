@@ -104,6 +104,13 @@ Public Class frmProSold
     End Sub
 
 
+    Private IconCache As New Dictionary(Of String, System.Drawing.Bitmap)
+    Private Function GetIcon(ByVal path As String) As System.Drawing.Bitmap
+        If Not IconCache.ContainsKey(path) Then
+            IconCache(path) = New System.Drawing.Bitmap(path)
+        End If
+        Return IconCache(path)
+    End Function
     ''' <summary>
     ''' Adds one recordset row to the grid, or overwrites the grid row with the same ItemId and
     ''' TransactionId, so a rebind refreshes in place.
@@ -185,73 +192,73 @@ Public Class frmProSold
             Value = DisplayString(RS.Fields("CheckOutStatus").Value)
             If Value = CheckoutStatusCodeType.CheckoutComplete.ToString Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconCheckoutBlue
-                TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Tag = 1
             ElseIf DisplayString(RS.Fields("CheckoutStatus").Value) = CheckoutStatusCodeType.BuyerRequestsTotal.ToString Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconCheckoutReqTotal
-                TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Tag = 0
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconCheckoutGrey
-                TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgCheckoutStatus).Tag = 0
             End If
             If RS.Fields("Winners.PaidTimeSpecified").Value Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconPaidBlue
-                TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Tag = 1
             ElseIf DisplayString(RS.Fields("PaymentStatus").Value) = "PayPalPaymentInProcess" Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconPaidWaiting
-                TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Tag = 0
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconPaidGrey
-                TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgPaidStatus).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPaidStatus).Tag = 0
             End If
             If RS.Fields("Shipped").Value Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconShipBlue
-                TableModel1.Item(row, ColDefs.cImgShipped).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgShipped).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgShipped).Tag = 1
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconShipGrey
-                TableModel1.Item(row, ColDefs.cImgShipped).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgShipped).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgShipped).Tag = 0
             End If
             If RS.Fields("FeedbackLeft").Value Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkBlue
-                TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Tag = 1
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkGrey
-                TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackLeft).Tag = 0
             End If
             If RS.Fields("FeedbackReceived").Value Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkNtrBlue
-                TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Tag = 1
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconFdbkNtrGrey
-                TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgFeedbackReceived).Tag = 0
             End If
             If RS.Fields("Printed").Value Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconPrintedBlue
-                TableModel1.Item(row, ColDefs.cImgPrinted).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgPrinted).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPrinted).Tag = 1
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconPrintedGrey
-                TableModel1.Item(row, ColDefs.cImgPrinted).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgPrinted).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgPrinted).Tag = 0
             End If
             If RS.Fields("Archived").Value Then
                 PrintedIconFile = Application.StartupPath & "/images/" & IconArchivedRed
-                TableModel1.Item(row, ColDefs.cImgArchived).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgArchived).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgArchived).Tag = 1
             Else
                 PrintedIconFile = Application.StartupPath & "/images/" & IconArchived
-                TableModel1.Item(row, ColDefs.cImgArchived).Image = New System.Drawing.Bitmap(PrintedIconFile)
+                TableModel1.Item(row, ColDefs.cImgArchived).Image = GetIcon(PrintedIconFile)
                 TableModel1.Item(row, ColDefs.cImgArchived).Tag = 0
             End If
 
@@ -277,8 +284,8 @@ Public Class frmProSold
 
 
     ''' <summary>
-    ''' Toggles the status icon in the clicked cell and writes the change to Winners. For checkout
-    ''' and paid it also updates the marketplace, then rebinds.
+    ''' Toggles the status icon in the clicked cell and writes the change to Winners. For checkout,
+    ''' paid and shipped it also updates the marketplace, then rebinds.
     ''' </summary>
     Private Sub XPable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles XPTable.Click
         Dim row, Col, CurrentPosition As Integer
@@ -359,11 +366,13 @@ Public Class frmProSold
                 TableModel1.Item(CurrentPosition, Col).Image = New System.Drawing.Bitmap(IconFile)
                 TableModel1.Item(CurrentPosition, Col).Tag = 0
             End If
-            ' Shipped, printed and archived toggles change only the local Winners row. The
-            ' marketplace call below runs for the paid and checkout columns only.
+            ' Printed and archived toggles change only the local Winners row; the shipped toggle
+            ' is also sent to the marketplace, with the paid mark unchanged.
             strSql = "update Winners set Shipped=" & StatusType.Shipped.ToString & " where UserID=" & CurrentUserID.ToString & " and " & _
             "listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'"
             cnn.Execute(strSql, Null, CInt(-1))
+            CompleteSale.Context = cContext.Context
+            CompleteSale.CompleteSale(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, StatusType)
         End If
 
         If Col = ColDefs.cImgPrinted Then
@@ -605,11 +614,11 @@ Public Class frmProSold
         rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         For t = 0 To Me.TableModel1.Rows.Count - 1
             If Me.TableModel1.Rows(t).Cells(ColDefs.cSelect).Checked = True Then
-                ' n counts every checked row, including those whose lookup returns no record.
-                n = n + 1
                 strSQL = "Select * from ebayusers,Winners where ebayusers.ebayuserid='" & SqlText(TableModel1.Rows(t).Cells(5).Text) & "' and winners.listingid='" & SqlText(TableModel1.Rows(t).Cells(2).Text) & "' and winners.transactionid='" & SqlText(TableModel1.Rows(t).Cells(15).Text) & "'"
                 rs.Open(strSQL)
                 If Not rs.EOF Then
+                    ' n counts only rows whose lookup returns a record, so the labels have no gaps.
+                    n = n + 1
                     ' VB upper bounds are inclusive, so this keeps indices 0 to n and fills n - 1.
                     ReDim Preserve lines(n)
                     lines(n - 1).Address1 = rs.Fields("Street").Value
@@ -654,13 +663,14 @@ Public Class frmProSold
         ResponseMsg = MsgBox2.MsgBoxA("Do you wish to mark all selected items as dispatched?", MessageBoxButtons.YesNo, "Mark as Dispatched?")
         If ResponseMsg = System.Windows.Forms.DialogResult.Yes Then
             ' An exception from any call ends the loop, so later rows are neither sent nor marked.
-            ' The Catch shows nothing and Bind is skipped.
+            ' The Catch closes the progress window, tells the user, and Bind is skipped.
+            Dim ShowProgress As frmProgress = Nothing
             Try
-                Dim ret As Boolean
+                Dim ret As Boolean = True
                 Dim CompleteSale As New CompleteSale
                 CompleteSale.Context = cContext.Context
                 Dim StatusType As CompleteSale.UpdateStatusType
-                Dim ShowProgress As New frmProgress
+                ShowProgress = New frmProgress
                 StatusType.Paid = True
                 StatusType.Shipped = True
                 ShowProgress.MainText = "Communicating with eBay" & vbLf & vbLf & "Updating Shipped Status"
@@ -669,7 +679,7 @@ Public Class frmProSold
                 ShowThreadForm(ShowProgress)
                 For t = 0 To Me.TableModel1.Rows.Count - 1
                     If Me.TableModel1.Rows(t).Cells(ColDefs.cSelect).Checked = True Then
-                        ret = CompleteSale.CompleteSale(TableModel1.Rows(t).Cells(ColDefs.cItemId).Text, TableModel1.Rows(t).Cells(ColDefs.cTransactionId).Text, StatusType)
+                        ret = CompleteSale.CompleteSale(TableModel1.Rows(t).Cells(ColDefs.cItemId).Text, TableModel1.Rows(t).Cells(ColDefs.cTransactionId).Text, StatusType) And ret
                         'UPDATE SHIPPED BIT IN WINNERS TABLE
                         'BE AWARE THAT USER ID MAY CHANGE IF MULTIPLE LOGIN.
                         strSQL = "update Winners set Shipped=true where UserID=" & CurrentUserID.ToString & " and " & _
@@ -679,8 +689,15 @@ Public Class frmProSold
                 Next
                 ShowProgress.CloseProgress()
                 ShowProgress.Dispose()
+                ShowProgress = Nothing
+                If Not ret Then MsgBox2.MsgBoxA("Some selected items may not have been marked as dispatched.", MessageBoxButtons.OK, "Mark as Dispatched?")
                 Bind()
             Catch ex As Exception
+                If ShowProgress IsNot Nothing Then
+                    ShowProgress.CloseProgress()
+                    ShowProgress.Dispose()
+                End If
+                MsgBox2.MsgBoxA("Some selected items may not have been marked as dispatched." & vbLf & ex.Message, MessageBoxButtons.OK, "Mark as Dispatched?")
             End Try
         End If
 
