@@ -85,7 +85,7 @@ Public Class frmSendEmail
 
         ' Braces are stripped so the menu text, prefixed with "s_", parses back to the SetTextType
         ' name in cmnuSetText_ItemClicked. For example, "{Name}" shows as "Name".
-        For i = 0 To UBound(st.SetTextArray) - 1
+        For i = 0 To UBound(st.SetTextArray)
             s = ""
             s = Replace(st.SetTextArray(i), "{", "")
             s = Replace(s, "}", "")
