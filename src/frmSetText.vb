@@ -59,7 +59,7 @@ Public Class frmSetText
         Dim cst As New cSetText
         Dim ctr As Integer
         Dim sText As String
-        For ctr = 0 To UBound(cst.SetTextArray) - 1
+        For ctr = 0 To UBound(cst.SetTextArray)
             sText = ""
             ' Braces are stripped for the menu caption only; ItemClicked looks the full token up
             ' again by enum name.
