@@ -587,12 +587,3 @@ CREATE TABLE [TemplateInfo] (
     [MultiPicsIndex] MEMO,
     [nvGallery24] MEMO
 );
-
--- Upgrade step 15 creates ShippingServices when it is missing, but then stops that start's upgrade,
--- so the installed database had it already.
-CREATE TABLE [ShippingServices] (
-    [SiteId] LONG,
-    [ShippingServiceId] LONG,
-    [ShippingServiceName] TEXT(255),
-    [International] YESNO
-);
