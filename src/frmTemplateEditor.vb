@@ -296,7 +296,9 @@ Public Class frmTemplateEditor
         thumbnail = lrie.LoadThumbImagesBMInput(b, 400, 1172)
 
         ' The clone lets the thumbnail be disposed while PictureBox1 keeps a live image.
+        Dim oldImage As Image = PictureBox1.Image
         PictureBox1.Image = thumbnail.Clone
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         b.Dispose()
         thumbnail.Dispose()
     End Sub
