@@ -286,6 +286,51 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub ATemplateTakenFromItsCategoryIsShownAgainWhenTheChooserReopens()
+        NewDataFolder("listing")
+        Dim db As New cDatabase
+        For Each c As String() In {New String() {"1", "Seasonal", "11", "Winter"}, New String() {"2", "Plain", "21", "Boxes"}}
+            db.UpdateInit()
+            db.UpdateAdd("CatId", CInt(c(0)))
+            db.UpdateAdd("CategoryName", c(1))
+            db.CreateWrite("TemplateCategories", "")
+            db.UpdateInit()
+            db.UpdateAdd("TemplateId", CInt(c(2)))
+            db.UpdateAdd("CatId", CInt(c(0)))
+            db.UpdateAdd("PicFilename", "/" & c(1) & "/" & c(3) & ".jpg")
+            For Each count As String In {"Downloads", "Rating", "Version"}
+                db.UpdateAdd(count, 0)
+            Next
+            db.CreateWrite("Templates", "")
+        Next
+        ' The Winter thumbnail, as an earlier download left it in the templates folder.
+        MkDir([Global].TemplatesDir & "\Seasonal")
+        Using b As New Drawing.Bitmap(40, 60)
+            b.Save([Global].TemplatesDir & "\Seasonal\Winter.jpg", Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        [Global].LastTemplate.TemplateCategoryId = 0
+
+        ' Choose Template: the Seasonal category (Plain, first by name, opens selected), then its Winter picture.
+        Dim frm As New frmTemplateChooser
+        frm.Show()
+        Try
+            frm.tvCategories.SelectedNode = frm.tvCategories.Nodes(1)
+            Dim item As ctlTemplateItem = frm.flpTemplates.Controls.OfType(Of ctlTemplateItem).Single
+            GetType(ctlTemplateItem).GetMethod("picTemplate_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, {item, EventArgs.Empty})
+        Finally
+            frm.Close()
+        End Try
+        Dim again As New frmTemplateChooser
+        again.Show()
+        Try
+            Assert.Equal("Winter", again.lblSelectedTemplate.Text)
+            Assert.NotNull(again.picSelectedTemplate.Image)
+        Finally
+            again.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub APictureChosenForTheListingIsPreparedInTheUploadFolderUnderItsOwnName()
         Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
         Using b As New Drawing.Bitmap(64, 48)

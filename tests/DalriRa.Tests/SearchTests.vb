@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
 
@@ -92,6 +93,67 @@ Public Class SearchTests
         Dim details As cGetItemDetails.ItemDetailsType = cGetItemDetails.GetItemDetails(gold)
         Assert.Equal(details.CurrentPrice, details.BuyItNowPrice)
         Assert.EndsWith("50.00", details.BuyItNowPrice)
+    End Sub
+
+    ' The Search screen as Buying > Search opens it for buyer1 after the first start's category download, in its
+    ' Grid view, with the search text typed in.
+    Private Shared Function OpenSearchGrid(ByVal text As String) As frmSearch
+        Dim ctx As New ApiContext
+        ctx.ApiCredential.eBayAccount.UserName = "buyer1"
+        cContext.Context = ctx
+        Assert.True(New cUpdateCategories With {.Context = ctx}.UpdateCategories())
+        Dim frm As New frmSearch With {.Context = ctx}
+        frm.Show()
+        frm.radGrid.Checked = True
+        frm.cmbPreviousSearches.Text = text
+        Return frm
+    End Function
+
+    Private Shared Sub Click(ByVal frm As frmSearch, ByVal handler As String)
+        GetType(frmSearch).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ' Previous on the first page and Next on the last page leave the page shown.
+    <Fact>
+    Public Sub PagingPastTheFirstOrLastPageKeepsTheResultsShown()
+        NewDataFolder("search")
+        Listing("Silver penny coin", "1001", 5, ListingTypeCodeType.Chinese)
+        Listing("Gold proof coin", "1001", 50, ListingTypeCodeType.FixedPriceItem)
+        Dim frm As frmSearch = OpenSearchGrid("coin")
+        Try
+            Click(frm, "SearchButton_Click")
+            Assert.Equal(2, frm.TableModel1.Rows.Count)
+            Click(frm, "btnPreviousPage_Click")
+            Assert.Equal(2, frm.TableModel1.Rows.Count)
+            Click(frm, "btnNextPage_Click")
+            Assert.Equal(2, frm.TableModel1.Rows.Count)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    ' A new search clicked while the grid is still filling (the fill lets clicks through) shows only its own results.
+    <Fact>
+    Public Sub ASearchStartedWhileTheGridFillsShowsOnlyItsOwnResults()
+        NewDataFolder("search")
+        Listing("Silver penny coin", "1001", 5, ListingTypeCodeType.Chinese)
+        Listing("Gold proof coin", "1001", 50, ListingTypeCodeType.FixedPriceItem)
+        Dim camera As String = Listing("Digital camera with lens", "2002", 30, ListingTypeCodeType.FixedPriceItem)
+        Dim frm As frmSearch = OpenSearchGrid("coin")
+        Dim t As New Timer With {.Interval = 1}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               frm.cmbPreviousSearches.Text = "camera"
+                               Click(frm, "SearchButton_Click")
+                           End Sub
+        Try
+            t.Start()
+            Click(frm, "SearchButton_Click")
+            Assert.False(t.Enabled)
+            Assert.Equal({camera}, Enumerable.Range(0, frm.TableModel1.Rows.Count).Select(Function(r) frm.TableModel1(r, 7).Text))
+        Finally
+            frm.Close()
+        End Try
     End Sub
 
     ' The tiles' countdown: each unit keeps only what is left after the larger ones.

@@ -82,6 +82,33 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ASetTextNamedAfterSaveAskedForItsNameIsSavedWithTheNextClick()
+        NewDataFolder("settext")
+        Dim admin As New frmAdminControl
+        admin.Show()
+        ' Saving without a name asks for one; the message box is answered OK.
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms
+                                        If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then answer.Stop() : f.DialogResult = DialogResult.OK : Exit For
+                                    Next
+                                End Sub
+        Try
+            Dim page As sfrmEmailSetText = OpenPage(admin, "Set Text")
+            page.btnAddNewCancel.PerformClick()
+            page.rtbSetText.Text = "Thank you, {TO}."
+            answer.Start()
+            page.btnEditSave.PerformClick()
+            page.txtSetTextName.Text = "Thanks"
+            page.btnEditSave.PerformClick()
+            Assert.Equal("Thank you, {TO}.", CStr(SellingTests.Scalar("Select SetText from SetText where SetTextName=?", "Thanks")))
+        Finally
+            answer.Stop()
+            admin.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub APreferenceSetMadeWithAddNewIsSavedTwiceWithItsBankTransfer()
         NewDataFolder("preferences")
         cContext.Context = New ApiContext

@@ -56,6 +56,21 @@ Public Class SoldTests
     End Sub
 
     <Fact>
+    Public Sub TheShippedIconMarksTheSaleShippedOnTheSite()
+        Dim sale As String() = SaleFetched()
+        ' The main window's Sold view, its sale's Shipped icon clicked as the user does.
+        CurrentSellingEntity = cEntities.SellingEntityType.SoldItems
+        Using frm As New frmProSold
+            frm.Show()
+            Assert.Equal(sale(1), frm.TableModel1(0, 15).Text)
+            frm.XPTable.FocusedCell = New XPTable.Models.CellPos(0, 12)
+            GetType(frmProSold).GetMethod("XPable_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.XPTable, EventArgs.Empty})
+        End Using
+        Assert.True(CBool(SellingTests.Scalar("Select Shipped from Winners where ListingId=? and TransactionId=?", sale(0), sale(1))))
+        Assert.True(SiteSale().ShippedTimeSpecified)
+    End Sub
+
+    <Fact>
     Public Sub AnInvoicePrintsForAnAccountWithoutInvoiceSettings()
         Dim sale As String() = SaleFetched()
         Assert.Equal(0, CInt(cDatabase.GetScalar("Select count(*) from Invoices")))
@@ -81,6 +96,27 @@ Public Class SoldTests
             frm.rtbMessage.Text = "Dear {TO}, thank you for buying {ITEMTITLE}."
             frm.Show()
             Assert.Equal("Dear buyer1@example.invalid, thank you for buying Victorian crown coin.", frm.rtbPreview.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmailOpensForSixSetTextsWithEveryMergeField()
+        Dim sale As String() = SaleFetched()
+        ' Six set texts, saved as Options > Set Text saves them; the e-mail screen has buttons for five.
+        For n As Integer = 1 To 6
+            Dim db As New cDatabase
+            db.UpdateInit()
+            db.UpdateAdd("SetText", "Thank you, {TO}.")
+            db.UpdateAdd("AccountId", 0)
+            db.UpdateAdd("SetTextName", "Text " & n)
+            db.UpdateOrCreateWrite("SetText", "SetTextId=0")
+        Next
+        Using frm As New frmSendEmail
+            frm.AddRecipient("buyer1@example.invalid", sale(0), False)
+            frm.Show()
+            Assert.Equal("Text 5", frm.tsbSetText5.Text)
+            ' The last merge field is offered too.
+            Assert.Contains("COMPANYNAME", frm.cmnuSetText.Items.Cast(Of ToolStripItem).Select(Function(x) x.Text))
         End Using
     End Sub
 
