@@ -645,6 +645,15 @@ Module [Global]
     Public IconArchived As String = "iconArchived_20x20.gif"
     Public IconArchivedRed As String = "iconArchivedRed_20x20.gif"
 
+    ' The sold views' status cells share one bitmap per icon file, read from disk once.
+    Private IconCache As New Dictionary(Of String, Bitmap)
+    Public Function GetIcon(ByVal path As String) As Bitmap
+        If Not IconCache.ContainsKey(path) Then
+            IconCache(path) = New Bitmap(path)
+        End If
+        Return IconCache(path)
+    End Function
+
 #End Region
     Public PreviousListedCategory As Long = 0
     Public PreviousListedCategoryString As String = ""

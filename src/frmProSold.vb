@@ -104,13 +104,6 @@ Public Class frmProSold
     End Sub
 
 
-    Private IconCache As New Dictionary(Of String, System.Drawing.Bitmap)
-    Private Function GetIcon(ByVal path As String) As System.Drawing.Bitmap
-        If Not IconCache.ContainsKey(path) Then
-            IconCache(path) = New System.Drawing.Bitmap(path)
-        End If
-        Return IconCache(path)
-    End Function
     ''' <summary>
     ''' Adds one recordset row to the grid, or overwrites the grid row with the same ItemId and
     ''' TransactionId, so a rebind refreshes in place.

@@ -103,13 +103,6 @@ Public Class frmSoldItems
     Private Function SqlEscape(ByVal value As String) As String
         Return Replace(value, "'", "''")
     End Function
-    Private IconCache As New Dictionary(Of String, Bitmap)
-    Private Function GetIcon(ByVal path As String) As Bitmap
-        If Not IconCache.ContainsKey(path) Then
-            IconCache(path) = New Bitmap(path)
-        End If
-        Return IconCache(path)
-    End Function
     Private Sub UpdateRow(ByVal RS As ADODB.Recordset)
         ' this sub adds a row to the XPTable
         '
