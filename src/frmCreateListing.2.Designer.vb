@@ -1,4 +1,0 @@
-Partial Class frmCreateListing
-    Inherits System.Windows.Forms.Form
-
-End Class
