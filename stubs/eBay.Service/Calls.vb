@@ -1309,7 +1309,7 @@ End Namespace
 
 Namespace eBay.Service.EPS
 
-    ''' <summary>Picture upload: the stand-in keeps each file under the working folder and answers a file: URL for it.</summary>
+    ''' <summary>Picture upload: the stand-in keeps each file in eBayStandInPictures beside its state file and answers the http URL it serves it at.</summary>
     Public Class eBayPictureService
         Public Property ApiContext As ApiContext
         Public Sub New(ByVal ApiContext As ApiContext)
