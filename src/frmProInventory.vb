@@ -31,7 +31,7 @@ Public Class frmProInventory
         eProduct
         eAutomation
     End Enum
-    Private CurrentEntity As EntityType = 0
+    Private CurrentEntity As EntityType = EntityType.eProduct
 
     Private SelectedProduct As Integer = 0
 
