@@ -322,7 +322,7 @@ Public Class frmProSold
             End If
             ' The local Winners row is written before the marketplace call, so a failing call
             ' leaves the local change in place.
-            cnn.Execute("Update Winners set CheckoutStatus='" & If(blnCheckoutStatus, CheckoutStatusCodeType.CheckoutComplete, CheckoutStatusCodeType.CheckoutIncomplete).ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, CInt(-1))
+            cnn.Execute("Update Winners set CheckoutStatus='" & If(blnCheckoutStatus, CheckoutStatusCodeType.CheckoutComplete, CheckoutStatusCodeType.CheckoutIncomplete).ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, -1)
             rcs.Context = cContext.Context
             rcs.shipped(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, CheckoutStatus, PaymentMethod)
             ' The sale keeps its paid and shipped marks.
@@ -363,7 +363,7 @@ Public Class frmProSold
             ' is also sent to the marketplace, with the paid mark unchanged.
             strSql = "update Winners set Shipped=" & StatusType.Shipped.ToString & " where UserID=" & CurrentUserID.ToString & " and " & _
             "listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'"
-            cnn.Execute(strSql, Null, CInt(-1))
+            cnn.Execute(strSql, Null, -1)
             CompleteSale.Context = cContext.Context
             CompleteSale.CompleteSale(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, StatusType)
         End If
@@ -381,7 +381,7 @@ Public Class frmProSold
             End If
             strSql = "update Winners set Printed=" & blnChecked.ToString & " where UserID=" & CurrentUserID.ToString & " and " & _
             "listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'"
-            cnn.Execute(strSql, Null, CInt(-1))
+            cnn.Execute(strSql, Null, -1)
         End If
 
         If Col = ColDefs.cImgArchived Then
@@ -397,7 +397,7 @@ Public Class frmProSold
             End If
             strSql = "update Winners set Archived=" & blnChecked.ToString & " where UserID=" & CurrentUserID.ToString & " and " & _
             "listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'"
-            cnn.Execute(strSql, Null, CInt(-1))
+            cnn.Execute(strSql, Null, -1)
         End If
 
         Me.XPTable.EndUpdate()
@@ -406,9 +406,9 @@ Public Class frmProSold
             If StatusType.Paid Then
                 ' Marking paid stores the current local time as PaidTime. Unmarking clears the
                 ' payment status and the specified flag but leaves PaidTime as it was.
-                cnn.Execute("Update Winners set PaymentStatus='NoPaymentFailure',PaidTimeSpecified=true, PaidTime='" & Now.ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, CInt(-1))
+                cnn.Execute("Update Winners set PaymentStatus='NoPaymentFailure',PaidTimeSpecified=true, PaidTime='" & Now.ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, -1)
             Else
-                cnn.Execute("Update Winners set PaymentStatus='',PaidTimeSpecified=false where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, CInt(-1))
+                cnn.Execute("Update Winners set PaymentStatus='',PaidTimeSpecified=false where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, -1)
             End If
 
             CompleteSale.Context = cContext.Context
@@ -631,7 +631,7 @@ Public Class frmProSold
                     ' PrintLabel runs.
                     strSQL = "update Winners set Printed=true where UserID=" & CurrentUserID.ToString & " and " & _
                     "listingid='" & SqlText(TableModel1.Rows(t).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(t).Cells(15).Text) & "'"
-                    cnn.Execute(strSQL, Null, CInt(-1))
+                    cnn.Execute(strSQL, Null, -1)
                     PrintedIconFile = Application.StartupPath & "/images/" & IconPrintedBlue
                     TableModel1.Item(t, ColDefs.cImgPrinted).Image = New System.Drawing.Bitmap(PrintedIconFile)
                     TableModel1.Item(t, ColDefs.cImgPrinted).Tag = 1
@@ -677,7 +677,7 @@ Public Class frmProSold
                         'BE AWARE THAT USER ID MAY CHANGE IF MULTIPLE LOGIN.
                         strSQL = "update Winners set Shipped=true where UserID=" & CurrentUserID.ToString & " and " & _
                         "listingid='" & SqlText(TableModel1.Rows(t).Cells(ColDefs.cItemId).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(t).Cells(ColDefs.cTransactionId).Text) & "'"
-                        cnn.Execute(strSQL, Null, CInt(-1))
+                        cnn.Execute(strSQL, Null, -1)
                     End If
                 Next
                 ShowProgress.CloseProgress()
