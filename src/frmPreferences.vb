@@ -525,7 +525,7 @@ Public Class frmPreferences
             '
             'refunds accepted
             '
-            For i = 0 To CInt(cboReturnsAccepted.Items.Count - 1)
+            For i = 0 To cboReturnsAccepted.Items.Count - 1
                 Dim item As ComboListBox = CType(cboReturnsAccepted.Items(i), ComboListBox)
 
                 ' The loop does not stop at a match, so the last matching item wins. With no
@@ -542,7 +542,7 @@ Public Class frmPreferences
                 'refund type
                 '
                 RefundType = (rs.Fields("RefundType").Value).ToString()
-                For i = 0 To CInt(cboRefundType.Items.Count - 1)
+                For i = 0 To cboRefundType.Items.Count - 1
                     Dim item2 As ComboListBox = CType(cboRefundType.Items(i), ComboListBox)
 
                     If item2.ItemData = RefundType Then
@@ -555,7 +555,7 @@ Public Class frmPreferences
                 '
                 returnswithin = (rs.Fields("ReturnsWithin").Value).ToString()
 
-                For i = 0 To CInt(cboRefundWithin.Items.Count - 1)
+                For i = 0 To cboRefundWithin.Items.Count - 1
                     Dim item3 As ComboListBox = CType(cboRefundWithin.Items(i), ComboListBox)
 
                     If item3.ItemData = returnswithin Then
@@ -568,7 +568,7 @@ Public Class frmPreferences
                 '
                 ReturnPostageBy = (rs.Fields("ReturnShippingPaidBy").Value).ToString()
 
-                For i = 0 To CInt(cboReturnPostageBy.Items.Count - 1)
+                For i = 0 To cboReturnPostageBy.Items.Count - 1
                     Dim item4 As ComboListBox = CType(cboReturnPostageBy.Items(i), ComboListBox)
 
                     If item4.ItemData = ReturnPostageBy Then
