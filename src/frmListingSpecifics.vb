@@ -540,7 +540,7 @@ Public Class frmListingSpecifics
                                 ' without regard to case, or -1. For example, "Bl" selects "Blue"
                                 ' if it comes before "Black", and an unknown value gives -1, which
                                 ' clears the selection.
-                                findex = CType(ControlItems(i).cmbItem.FindString(LocalName), Integer)
+                                findex = ControlItems(i).cmbItem.FindString(LocalName)
                                 ControlItems(i).cmbItem.SelectedIndex = findex
                                 Exit For
                             End If
