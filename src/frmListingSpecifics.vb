@@ -173,43 +173,43 @@ Public Class frmListingSpecifics
                 ' A type 3 row with ValueCount 0 also meets this test, so it gets a text field
                 ' here as well as a checkbox group below.
                 If LocalAttributeCount = 0 And intAttributeType > 0 Then
-                    Dim test8 As New ctlItemSpecifics2
-                    test8.p_Name = Replace(LocalName, " ", "")
-                    test8.p_FullName = LocalName
-                    test8.p_Type = 1 'intAttributeType
-                    With test8.p_Text
+                    Dim TextField As New ctlItemSpecifics2
+                    TextField.p_Name = Replace(LocalName, " ", "")
+                    TextField.p_FullName = LocalName
+                    TextField.p_Type = 1 'intAttributeType
+                    With TextField.p_Text
                         .ItemData = MainId
                         ' An empty Name is what btnOK_Click treats as an unfilled text field.
                         .Name = ""
                     End With
-                    With test8
+                    With TextField
                         .p_Required = IsRequired
                         .p_Message = Message
                     End With
-                    test8.p_MainId = CType(MainId, Integer)
-                    test8.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
+                    TextField.p_MainId = CType(MainId, Integer)
+                    TextField.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
                     ' The control index equals the array position, so the change handler can find
                     ' the field that follows.
-                    test8.p_ControlIndex = NumControls
+                    TextField.p_ControlIndex = NumControls
 
-                    FlowPanel.Controls.Add(test8)
+                    FlowPanel.Controls.Add(TextField)
                     ReDim Preserve ControlItems(NumControls + 1)
-                    ControlItems(NumControls) = test8
+                    ControlItems(NumControls) = TextField
                     NumControls = NumControls + 1
 
                 End If
                 If LocalAttributeCount > 0 And (intAttributeType = 1 Or intAttributeType = 2) Then
-                    Dim test As New ctlItemSpecifics2
-                    test.p_Name = Replace(LocalName, " ", "")
-                    test.p_FullName = LocalName
-                    test.p_Type = intAttributeType
-                    With test
+                    Dim ComboField As New ctlItemSpecifics2
+                    ComboField.p_Name = Replace(LocalName, " ", "")
+                    ComboField.p_FullName = LocalName
+                    ComboField.p_Type = intAttributeType
+                    With ComboField
                         .p_Required = IsRequired
                         .p_Message = Message
                     End With
-                    test.p_MainId = CType(MainId, Integer)
-                    test.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
-                    AddHandler test.e_ItemComboChange, AddressOf ComboItemChanged
+                    ComboField.p_MainId = CType(MainId, Integer)
+                    ComboField.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
+                    AddHandler ComboField.e_ItemComboChange, AddressOf ComboItemChanged
 
                     ' The check is made only against the field added just before this one. A
                     ' drop-down whose parent is not directly ahead in AttOrder is never marked as
@@ -218,41 +218,41 @@ Public Class frmListingSpecifics
                     If IsAChild = True And intAttributeType = 2 Then
                         Dim ParentName As String = GetParentName(CType(rs.Fields("AttributeID").Value, Long))
                         ' A child starts disabled until its parent has a value chosen.
-                        test.Enabled = False
-                        test.p_ParentId = GetParentId(CType(rs.Fields("AttributeID").Value, Long))
+                        ComboField.Enabled = False
+                        ComboField.p_ParentId = GetParentId(CType(rs.Fields("AttributeID").Value, Long))
                     End If
                     ' IsAChild is reused here to mean that this attribute has a dependent.
                     IsAChild = CheckHasAChild(MainId)
                     If IsAChild = True And intAttributeType = 2 Then
                         Dim ChildAttrId As Long = GetChildId(MainId)
-                        test.p_ChildId = ChildAttrId
+                        ComboField.p_ChildId = ChildAttrId
                     End If
 
                     ' rs2 is shared by all rows, so it must be closed before it is opened again.
                     SQL = "Select * from CatsAttributeValues where ID=" & MainId.ToString
                     rs2.Open(SQL)
                     Do Until rs2.EOF = True
-                        test.p_Text = New ComboListBox(CType(rs2.Fields("FieldAttribute").Value, String), rs2.Fields("FieldAttributeID").Value)
+                        ComboField.p_Text = New ComboListBox(CType(rs2.Fields("FieldAttribute").Value, String), rs2.Fields("FieldAttributeID").Value)
                         rs2.MoveNext()
                     Loop
                     rs2.Close()
-                    test.p_ControlIndex = NumControls
-                    FlowPanel.Controls.Add(test)
+                    ComboField.p_ControlIndex = NumControls
+                    FlowPanel.Controls.Add(ComboField)
                     ReDim Preserve ControlItems(NumControls + 1)
-                    ControlItems(NumControls) = test
+                    ControlItems(NumControls) = ComboField
                     NumControls = NumControls + 1
                 End If
                 If intAttributeType = 3 Then
-                    Dim test As New ctlItemSpecifics2
-                    test.p_Name = Replace(LocalName, " ", "")
-                    test.p_FullName = LocalName
-                    test.p_Type = intAttributeType
-                    With test
+                    Dim CheckboxField As New ctlItemSpecifics2
+                    CheckboxField.p_Name = Replace(LocalName, " ", "")
+                    CheckboxField.p_FullName = LocalName
+                    CheckboxField.p_Type = intAttributeType
+                    With CheckboxField
                         .p_Required = IsRequired
                         .p_Message = Message
                     End With
-                    test.p_MainId = CType(MainId, Integer)
-                    test.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
+                    CheckboxField.p_MainId = CType(MainId, Integer)
+                    CheckboxField.p_CatsAttributeId = CType(rs.Fields("AttributeID").Value, Integer)
 
                     SQL = "Select * from CatsAttributeValues where ID=" & MainId.ToString
                     rs2.Open(SQL)
@@ -261,15 +261,15 @@ Public Class frmListingSpecifics
                         Dim MyChk As New cItemSpecifc
                         MyChk.attributeId = CType(rs2.Fields("FieldAttributeID").Value, Int32)
                         MyChk.attributeText = CType(rs2.Fields("FieldAttribute").Value, String)
-                        test.addCheckboxItem(MyChk)
+                        CheckboxField.addCheckboxItem(MyChk)
                         rs2.MoveNext()
                     Loop
                     rs2.Close()
 
-                    test.p_ControlIndex = NumControls
-                    FlowPanel.Controls.Add(test)
+                    CheckboxField.p_ControlIndex = NumControls
+                    FlowPanel.Controls.Add(CheckboxField)
                     ReDim Preserve ControlItems(NumControls + 1)
-                    ControlItems(NumControls) = test
+                    ControlItems(NumControls) = CheckboxField
                     NumControls = NumControls + 1
                 End If
                 rs.MoveNext()
