@@ -732,15 +732,15 @@ Partial Public Class frmCreateListing
                 End If
             End If
 
-            Dim currencsymba As String = System.Globalization.RegionInfo.CurrentRegion.CurrencySymbol
+            Dim currencySymbol As String = System.Globalization.RegionInfo.CurrentRegion.CurrencySymbol
 
-            If Not IsNumeric(TxtStartPrice.Text) Or InStr(TxtStartPrice.Text, currencsymba) > 0 Then
+            If Not IsNumeric(TxtStartPrice.Text) Or InStr(TxtStartPrice.Text, currencySymbol) > 0 Then
                 MsgBox2.MsgBoxA("Numeric values only (no currency symbol required)")
                 ' The currency symbol is stripped from all later price boxes before returning, so
                 ' a second click can pass.
-                TxtStartPrice.Text = Replace(TxtStartPrice.Text, currencsymba, "")
-                TxtBuyItNowPrice.Text = Replace(TxtBuyItNowPrice.Text, currencsymba, "")
-                TxtReservePrice.Text = Replace(TxtReservePrice.Text, currencsymba, "")
+                TxtStartPrice.Text = Replace(TxtStartPrice.Text, currencySymbol, "")
+                TxtBuyItNowPrice.Text = Replace(TxtBuyItNowPrice.Text, currencySymbol, "")
+                TxtReservePrice.Text = Replace(TxtReservePrice.Text, currencySymbol, "")
                 TxtStartPrice.Focus()
                 Return False
             End If
@@ -748,18 +748,18 @@ Partial Public Class frmCreateListing
             ' required.
             If TxtBuyItNowPrice.Text.Length = 0 Then
                 TxtBuyItNowPrice.Text = "0.00"
-            ElseIf Not IsNumeric(TxtBuyItNowPrice.Text) Or InStr(TxtBuyItNowPrice.Text, currencsymba) > 0 Then
+            ElseIf Not IsNumeric(TxtBuyItNowPrice.Text) Or InStr(TxtBuyItNowPrice.Text, currencySymbol) > 0 Then
                 MsgBox2.MsgBoxA("Numeric values only (no currency symbol required)")
-                TxtBuyItNowPrice.Text = Replace(TxtBuyItNowPrice.Text, currencsymba, "")
-                TxtReservePrice.Text = Replace(TxtReservePrice.Text, currencsymba, "")
+                TxtBuyItNowPrice.Text = Replace(TxtBuyItNowPrice.Text, currencySymbol, "")
+                TxtReservePrice.Text = Replace(TxtReservePrice.Text, currencySymbol, "")
                 TxtBuyItNowPrice.Focus()
                 Return False
             End If
             If TxtReservePrice.Text.Length = 0 Then
                 TxtReservePrice.Text = "0.00"
-            ElseIf Not IsNumeric(TxtReservePrice.Text) Or InStr(TxtReservePrice.Text, currencsymba) > 0 Then
+            ElseIf Not IsNumeric(TxtReservePrice.Text) Or InStr(TxtReservePrice.Text, currencySymbol) > 0 Then
                 MsgBox2.MsgBoxA("Numeric values only (no currency symbol required)")
-                TxtReservePrice.Text = Replace(TxtReservePrice.Text, currencsymba, "")
+                TxtReservePrice.Text = Replace(TxtReservePrice.Text, currencySymbol, "")
                 TxtReservePrice.Focus()
                 Return False
             End If
