@@ -268,7 +268,7 @@ Partial Public Class frmCreateListing
         Dim sArray() As String = sPics.Split("|")
         Dim cntPics As Integer = sArray.Length - 1
 
-        Dim derp() As String
+        Dim PicFields() As String
         ' Room for 24 pictures, slots 0 to 23.
         SelectedPics = New cAddItem.MultiPicsType(23) {}
         Dim x, tempx As Integer
@@ -276,13 +276,13 @@ Partial Public Class frmCreateListing
         ' x only advances for files that exist, so missing pictures are dropped and later ones
         ' close the gap. ImageIndex is x plus one, so it starts at 1.
         For tempx = 0 To cntPics - 1
-            derp = sArray(tempx).Split(",")
-            If System.IO.File.Exists(derp(1)) Then
-                SelectedPics(x).Filename = derp(1)
+            PicFields = sArray(tempx).Split(",")
+            If System.IO.File.Exists(PicFields(1)) Then
+                SelectedPics(x).Filename = PicFields(1)
                 SelectedPics(x).ImageIndex = x + 1
-                SelectedPics(x).LocalFilename = derp(0)
-                SelectedPics(x).RemoteFilename = derp(2)
-                SelectedPics(x).Rotate = derp(5)
+                SelectedPics(x).LocalFilename = PicFields(0)
+                SelectedPics(x).RemoteFilename = PicFields(2)
+                SelectedPics(x).Rotate = PicFields(5)
 
                 Dim ltat As New LoadThumbsAndRotate
                 Dim bmp As Bitmap
@@ -720,12 +720,12 @@ Partial Public Class frmCreateListing
                 Dim i As Integer
                 For i = 0 To cats.Count - 1
                     Dim j As Integer
-                    Dim derp() As String
+                    Dim KeywordList() As String
                     ' Each category's keywords come as one ";"-separated string, and each keyword
                     ' becomes one list entry.
-                    derp = cats.Item(i).Keywords.Split(";")
-                    For j = 0 To UBound(derp)
-                        lstPopularKeywords.Items.Add(derp(j))
+                    KeywordList = cats.Item(i).Keywords.Split(";")
+                    For j = 0 To UBound(KeywordList)
+                        lstPopularKeywords.Items.Add(KeywordList(j))
                     Next
                 Next
                 ' Only the first category's string decides the message. An empty string also adds
