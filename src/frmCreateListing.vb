@@ -333,8 +333,7 @@ Partial Public Class frmCreateListing
             ' when nothing matches. CLng needs txtCategory to hold a number.
             If CategoryID1 > 0 Then
                 cboCategory1.SelectedIndex = cboCategory1.FindString(Category1)
-                Dim y As Boolean = CheckItemSpecifics(CLng(txtCategory.Text))
-                If y Then
+                If CheckItemSpecifics(CLng(txtCategory.Text)) Then
                     btnItemSpecificsVisible(True, SpecificsType.NoneSpecified)
                 Else
                     btnItemSpecificsVisible(False, SpecificsType.NoneSpecified)
@@ -454,8 +453,7 @@ Partial Public Class frmCreateListing
             Me.RedoCategories()
             CtlShipToLocations.Initialize()
             ' An empty collection starts the ship-to control with no locations chosen.
-            Dim k As New StringCollection
-            CtlShipToLocations.FillInitialValues(k)
+            CtlShipToLocations.FillInitialValues(New StringCollection)
             temp1Resizer.InitResizer(pnlTemplateItem, 0, 0)
             temp2Resizer.InitResizer(pnlMultiPics, 0, 0)
             temp3Resizer.InitResizer(pnlHTMLEdit, 0, 0)
