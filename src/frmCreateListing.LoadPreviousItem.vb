@@ -483,9 +483,7 @@ Partial Public Class frmCreateListing
         frmPreferences.ShowDialog()
 
         If frmPreferences.DialogResult = Windows.Forms.DialogResult.OK Then
-            Dim itemid As Integer
-            itemid = frmPreferences.p_PreferenceId
-            LoadPreferences(itemid)
+            LoadPreferences(frmPreferences.p_PreferenceId)
         End If
         frmPreferences.Dispose()
         GiveBackFocus()
@@ -704,15 +702,13 @@ Partial Public Class frmCreateListing
             Dim PopularKeywordsClass As New cGetPopularKeywords
             Dim CategoryIdArray As eBay.Service.Core.Soap.StringCollection
             Dim cats As eBay.Service.Core.Soap.CategoryTypeCollection
-            Dim temp_id As String
 
             PopularKeywordsClass.Context = Context
 
             CategoryIdArray = New eBay.Service.Core.Soap.StringCollection
             cats = New eBay.Service.Core.Soap.CategoryTypeCollection
 
-            temp_id = CategoryID1.ToString
-            CategoryIdArray.Add(temp_id)
+            CategoryIdArray.Add(CategoryID1.ToString)
 
             cats = PopularKeywordsClass.GetPopularKeywords(CategoryIdArray, False, 10)
 
