@@ -1,5 +1,5 @@
 ''' <summary>
-''' eBay's clock. Context is set on the class before c() is called.
+''' eBay's clock. Context is set on the class before GetOfficialTime() is called.
 ''' </summary>
 Public Class GetOfficalTime
     Public Shared Context As eBay.Service.Core.Sdk.ApiContext
@@ -8,7 +8,7 @@ Public Class GetOfficalTime
     ''' eBay's time as local time; when eBay cannot be reached this machine's clock is used, so the
     ''' offset comes out 0.
     ''' </summary>
-    Public Function c() As Date
+    Public Function GetOfficialTime() As Date
         Try
             Dim call1 As New eBay.Service.Call.GeteBayOfficialTimeCall(Context)
             Return call1.GeteBayOfficialTime().ToLocalTime

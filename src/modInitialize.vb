@@ -283,14 +283,14 @@ Module modInitialize
         Dim cGOTime As New GetOfficalTime
 
 
-        ' The context is assigned on the type, not on cGOTime, and must be set before c() is
+        ' The context is assigned on the type, not on cGOTime, and must be set before GetOfficialTime() is
         ' called.
         GetOfficalTime.Context = Context
 
         Dim dtEbayTime As Date
 
 
-        dtEbayTime = cGOTime.c()
+        dtEbayTime = cGOTime.GetOfficialTime()
         ' DateDiff returns the second date minus the first, in seconds. Server time 12:00:00 UTC
         ' with a local clock reading 12:00:05 UTC gives 5. A positive value means the local clock
         ' is ahead.
