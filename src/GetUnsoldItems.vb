@@ -26,7 +26,7 @@ Public Class GetUnsoldItems
     ''' Fetches the unsold listings of the last 14 days and passes each id to AddToDB. An
     ''' exception is passed on to the caller once the remaining items have been processed.
     ''' </summary>
-    Public Sub l()
+    Public Sub GetUnsoldItemsWriteDB()
         Try
             Dim lAPI As New GetMyeBaySellingCall(Context)
 
