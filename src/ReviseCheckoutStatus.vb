@@ -9,7 +9,7 @@ Public Class ReviseCheckoutStatus
     ''' Errors from the call are caught and not reported, so callers cannot tell whether the status
     ''' changed.
     ''' </summary>
-    Public Sub shipped(ByVal itemid As String, ByVal TransactionID As String, ByVal CheckoutStatus As CompleteStatusCodeType, ByVal PaymentMethod As BuyerPaymentMethodCodeType)
+    Public Sub ReviseCheckoutStatus(ByVal itemid As String, ByVal TransactionID As String, ByVal CheckoutStatus As CompleteStatusCodeType, ByVal PaymentMethod As BuyerPaymentMethodCodeType)
         Dim apicall As New ReviseCheckoutStatusCall(Context)
         Try
             apicall.PaymentMethodUsed = PaymentMethod

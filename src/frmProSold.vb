@@ -324,7 +324,7 @@ Public Class frmProSold
             ' leaves the local change in place.
             cnn.Execute("Update Winners set CheckoutStatus='" & If(blnCheckoutStatus, CheckoutStatusCodeType.CheckoutComplete, CheckoutStatusCodeType.CheckoutIncomplete).ToString & "' where listingid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(2).Text) & "' and transactionid='" & SqlText(TableModel1.Rows(CurrentPosition).Cells(15).Text) & "'", Null, -1)
             rcs.Context = cContext.Context
-            rcs.shipped(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, CheckoutStatus, PaymentMethod)
+            rcs.ReviseCheckoutStatus(TableModel1.Rows(CurrentPosition).Cells(2).Text, TableModel1.Rows(CurrentPosition).Cells(15).Text, CheckoutStatus, PaymentMethod)
             ' The sale keeps its paid and shipped marks.
             StatusType.Paid = TableModel1.Rows(CurrentPosition).Cells(ColDefs.cImgPaidStatus).Tag
             StatusType.Shipped = TableModel1.Rows(CurrentPosition).Cells(ColDefs.cImgShipped).Tag

@@ -515,7 +515,7 @@ Public Class frmSoldItems
             ' tell ebay
 
             RCS.Context = context
-            RCS.shipped(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, ecs, PaymentMethod)
+            RCS.ReviseCheckoutStatus(TableModel1.Rows(row).Cells(ColDefs.cItemId).Text, TableModel1.Rows(row).Cells(ColDefs.cTransactionId).Text, ecs, PaymentMethod)
         End If
 
         Dim SIR As CompleteSale.UpdateStatusType
