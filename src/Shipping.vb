@@ -23,7 +23,7 @@ Public Class Shipping
 
     Public Structure ShippingType
 
-        Public p As String
+        Public ShippingName As String
         Public ShippingID As Long
 
     End Structure
@@ -286,7 +286,7 @@ Public Class Shipping
         While rs.EOF = False
 
             arr(loopcount).ShippingID = rs.Fields("PostageTypeID").Value
-            arr(loopcount).p = rs.Fields("PostageTypeName").Value
+            arr(loopcount).ShippingName = rs.Fields("PostageTypeName").Value
 
             rs.MoveNext()
             loopcount = loopcount + 1
