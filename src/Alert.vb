@@ -119,7 +119,7 @@ Public Class Alert
     Private Shared ReadOnly IdLock As New Object
 
     ''' <summary>
-    ''' The row ID is the current time in ticks, as text, moved past the last ID when needed; RemoveAlert finds the row by it. Each row
+    ''' The row ID is the current time in ticks, as text, moved past the last ID when needed; MarkNotified finds the row by it. Each row
     ''' counts as one item, and rows start with Notified = False. Selling alerts keep the default
     ''' TransactionId "0".
     ''' </summary>
@@ -293,7 +293,7 @@ Public Class Alert
             Priority = CInt(Rst.Fields("Priority").Value)
             ' The row is kept, not deleted. CheckAlreadyLogged still finds it after notification,
             ' so sold and paid alerts are not logged twice.
-            RemoveAlert(CStr(Rst.Fields("ID").Value))
+            MarkNotified(CStr(Rst.Fields("ID").Value))
             i = i + 1
             Rst.MoveNext()
         Loop
@@ -307,7 +307,7 @@ Public Class Alert
 
     End Function
 
-    Private Shared Sub RemoveAlert(ByVal ID As String)
+    Private Shared Sub MarkNotified(ByVal ID As String)
         'change notified to true so alert won't come up again
         Dim db As New cDatabase
 
