@@ -80,8 +80,7 @@ Public Class AddVerifyItem
     Dim Item As New ItemType
     Public Function GetItem(ByVal ItemDetails As AddItemType) As ItemType
         FillItem(ItemDetails)
-        Dim tempItem As ItemType = GetItemCall(ItemDetails)
-        Return tempItem
+        Return GetItemCall(ItemDetails)
     End Function
     Private Function GetItemCall(ByVal Itemdetails As AddItemType) As ItemType
         Dim ReturnItem As New ItemType
@@ -176,16 +175,14 @@ Public Class AddVerifyItem
         ' ShippingPackage name, is thrown to the caller instead of coming back in ErrorString.
         FillItem(ItemDetails)
 
-        Dim temp As AddItemOut = AddItemCall(ItemDetails)
-        Return temp
+        Return AddItemCall(ItemDetails)
     End Function
 
     Public Function VerifyItem(ByVal ItemDetails As AddItemType) As AddItemOut
         ' As in AddItem, a failure inside FillItem is thrown rather than reported in ErrorString.
         FillItem(ItemDetails)
 
-        Dim temp As AddItemOut = VerifyItemCall(ItemDetails)
-        Return temp
+        Return VerifyItemCall(ItemDetails)
     End Function
 
     ''' <summary>
