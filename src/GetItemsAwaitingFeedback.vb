@@ -49,9 +49,7 @@ Public Class GetItemsAwaitingFeedback
     End Function
     Public Event NewFeedback(ByVal itemid As String, ByVal transactionid As String, ByVal targetuserid As String, ByVal CommentType As eBay.Service.Core.Soap.CommentTypeCodeType)
     Function GetFeedback(ByVal UserID As String, ByVal WriteToDB As Boolean, ByVal PageNum As Integer) As FeedbackType
-        Dim tmpfeedback As FeedbackType
-        tmpfeedback = GetFeedbackInt(UserID, WriteToDB, PageNum)
-        Return tmpfeedback
+        Return GetFeedbackInt(UserID, WriteToDB, PageNum)
     End Function
     Private Function WriteToDatabase(ByVal intfeedback As FeedbackType) As Boolean
         Dim i As Integer
