@@ -55,7 +55,7 @@ Public Class GetItemsAwaitingFeedback
         Dim i As Integer
         Dim rs As New ADODB.Recordset
         rs.ActiveConnection = cnn
-        rs.CursorType = 3
+        rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         Dim ReachedExistingFB As Boolean = False
         Dim UpperFB As Integer = UBound(intfeedback.FeedbackComments) - 1
         Try
