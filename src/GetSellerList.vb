@@ -436,7 +436,7 @@ Public Class GetSellerList
                                         SQLStr = SQLStr & SQLValues
                                         ' Order is MessageID, ItemID, SenderID, status, type,
                                         ' body, matching the column list.
-                                        ExecuteWithText(SQLStr, msgs(j).Messageid, msgs(j).Itemid, msgs(j).Senderid, CStr(msgs(j).MessageStatus), CStr(msgs(j).QuestionType), removebadchars(msgs(j).MessageBody))
+                                        ExecuteWithText(SQLStr, msgs(j).Messageid, msgs(j).Itemid, msgs(j).Senderid, msgs(j).MessageStatus, msgs(j).QuestionType, removebadchars(msgs(j).MessageBody))
                                     End If
                                     rs.Close()
                                 Next j
