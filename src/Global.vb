@@ -857,9 +857,7 @@ Module [Global]
     ''' </summary>
     Function DateToDBShort(ByVal TheDate As Date) As String
 
-        Dim outstring As String
-        outstring = String.Concat(New String() {TheDate.Year.ToString.PadLeft(2, Convert.ToChar("0")), "-", TheDate.Month.ToString.PadLeft(2, Convert.ToChar("0")), "-", TheDate.Day.ToString.PadLeft(2, Convert.ToChar("0")), " ", TheDate.Hour.ToString.PadLeft(2, Convert.ToChar("0")), ":", TheDate.Minute.ToString.PadLeft(2, Convert.ToChar("0")), ":", TheDate.Second.ToString.PadLeft(2, Convert.ToChar("0"))})
-        Return outstring
+        Return String.Concat(New String() {TheDate.Year.ToString.PadLeft(2, Convert.ToChar("0")), "-", TheDate.Month.ToString.PadLeft(2, Convert.ToChar("0")), "-", TheDate.Day.ToString.PadLeft(2, Convert.ToChar("0")), " ", TheDate.Hour.ToString.PadLeft(2, Convert.ToChar("0")), ":", TheDate.Minute.ToString.PadLeft(2, Convert.ToChar("0")), ":", TheDate.Second.ToString.PadLeft(2, Convert.ToChar("0"))})
 
     End Function
 
@@ -868,8 +866,7 @@ Module [Global]
     ''' </summary>
     Function RemoveDouble(ByVal instring As String) As String
 
-        Dim outstring As String = Replace(instring, "''", "'")
-        Return outstring
+        Return Replace(instring, "''", "'")
     End Function
 
 
@@ -1399,7 +1396,6 @@ Module [Global]
     Function ImageDownload(ByVal remoteURL As String) As Image
 
         Try
-            Dim blah As System.Drawing.Image
             Dim request As Net.HttpWebRequest
             request = Net.HttpWebRequest.Create(remoteURL)
             request.Timeout = 2000
@@ -1410,8 +1406,7 @@ Module [Global]
             response.GetResponseStream().CopyTo(picture)
             response.Close()
             picture.Position = 0
-            blah = System.Drawing.Bitmap.FromStream(picture)
-            Return (blah)
+            Return System.Drawing.Bitmap.FromStream(picture)
         Catch ex As Exception
 
         End Try
