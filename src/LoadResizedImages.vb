@@ -78,17 +78,13 @@ Public Class LoadResizedImages
    ''' </summary>
    Public Function LoadThumbImagesBMInputFixedSize(ByVal ImageBitmap As Bitmap, ByVal pWidth As Short, ByVal pHeight As Short) As Image
       Dim Image As Image = ImageBitmap
-      Dim ImageScaled As Image
 
-      ImageScaled = FixedSize(Image, pWidth, pHeight)
-      Return ImageScaled
+      Return FixedSize(Image, pWidth, pHeight)
    End Function
    Public Function LoadThumbImagesBMInputCrop(ByVal ImageBitmap As Bitmap, ByVal pWidth As Short, ByVal pHeight As Short) As Image
       Dim Image As Image = ImageBitmap
-      Dim ImageScaled As Image
 
-      ImageScaled = Crop(Image, pWidth, pHeight, AnchorPosition.Center)
-      Return ImageScaled
+      Return Crop(Image, pWidth, pHeight, AnchorPosition.Center)
    End Function
     ''' <summary>
     ''' Fills the whole target and ignores the aspect ratio.
