@@ -54,7 +54,7 @@ Public Class frmProAllSelling
         TableModel1.Table.ForeColor = Color.Black
         TableModel1.RowHeight = 25
 
-        Me.XPTable.EditStartAction = CType(3, XPTable.Editors.EditStartAction)
+        Me.XPTable.EditStartAction = Global.XPTable.Editors.EditStartAction.CustomKey
         Me.XPTable.EndInit()
     End Sub
 
