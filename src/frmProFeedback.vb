@@ -259,7 +259,7 @@ Public Class frmProFeedback
 
         TableModel1.Table.Font = New Font("Tahoma", 7, FontStyle.Regular)
         TableModel1.RowHeight = 25
-        XPPurchased.EditStartAction = CType(3, XPTable.Editors.EditStartAction)
+        XPPurchased.EditStartAction = XPTable.Editors.EditStartAction.CustomKey
         TableModel1.Table.BackColor = Color.Azure
         TableModel1.Table.AlternatingRowColor = Color.LightCyan
         TableModel1.Table.ForeColor = Color.Black
@@ -280,7 +280,7 @@ Public Class frmProFeedback
         TableModel2.Table.ForeColor = Color.Black
         TableModel2.Table.Font = New Font("Tahoma", 7, FontStyle.Regular)
         TableModel2.RowHeight = 25
-        XPSold.EditStartAction = CType(3, XPTable.Editors.EditStartAction)
+        XPSold.EditStartAction = XPTable.Editors.EditStartAction.CustomKey
         XPSold.EndInit()
     End Sub
 
