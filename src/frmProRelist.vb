@@ -26,7 +26,7 @@ Public Class frmProRelist
         TableModel1.Table.AlternatingRowColor = Color.LightCyan
         TableModel1.Table.ForeColor = Color.Black
         TableModel1.RowHeight = 25
-        XPTable.EditStartAction = CType(3, Global.XPTable.Editors.EditStartAction)
+        XPTable.EditStartAction = Global.XPTable.Editors.EditStartAction.CustomKey
         XPTable.EndInit()
     End Sub
 
