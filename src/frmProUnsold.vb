@@ -62,7 +62,7 @@ Public Class frmProUnsold
         Items(ColDefs.cBids) = RS.Fields("BidCount").Value
 
         Items(ColDefs.cNumWatchers) = RS.Fields("WatchCount").Value
-        Items(ColDefs.cEndDate) = CStr("")
+        Items(ColDefs.cEndDate) = ""
         ' This is the currency string followed by the price with two decimals, for example 12.5
         ' shown as "12.50".
         Items(ColDefs.cHighBid) = mSiteInfo.CurrencyString(RS.Fields("CurrencyId").Value) & Format((RS.Fields("CurrentPrice").Value), "0.00")
