@@ -32,7 +32,7 @@ Public Class frmProUnsold
         Me.XPTable.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("Bids", 60, True))
         Me.XPTable.ColumnModel.Columns.Add(New XPTable.Models.TextColumn("Watchers", 60, True))
 
-        Me.ColumnModel1.Columns(4).Format = String.Format("dd-MMM yy")
+        Me.ColumnModel1.Columns(ColDefs.cEndDate).Format = String.Format("dd-MMM yy")
         Me.ColumnModel1.Columns(ColDefs.cEndDate).Editable = False
         Me.TableModel1.Table.BackColor = Color.Azure
         Me.TableModel1.Table.AlternatingRowColor = Color.LightCyan
@@ -117,8 +117,8 @@ Public Class frmProUnsold
         Dim col As Integer = Me.XPTable.FocusedCell.Column
         ItemId = ""
         ' Column 2 is ColDefs.cItemId. A row of -1 means no cell has focus.
-        If row > -1 And col = 2 Then
-            ItemId = Me.TableModel1(row, 2).Text
+        If row > -1 And col = ColDefs.cItemId Then
+            ItemId = Me.TableModel1(row, ColDefs.cItemId).Text
             frmWebWindow = New frmWebWindow
             frmWebWindow.SetItemId = ItemId
             frmWebWindow.SetViewItemURL = MakeURL(ItemId)
