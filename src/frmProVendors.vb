@@ -190,7 +190,7 @@ Public Class frmProVendors
 
         ' Column 2 is ColDefs.cVendorId; the hidden label holds the key that LoadAll and SaveAll
         ' query by.
-        Me.txtVendorId.Text = Me.XPTable.TableModel(iRow, 2).Text
+        Me.txtVendorId.Text = Me.XPTable.TableModel(iRow, ColDefs.cVendorId).Text
         LoadAll()
         Me.btnEditSave.Enabled = True
 
@@ -221,7 +221,7 @@ Public Class frmProVendors
 
         For iRows = 0 To Me.XPTable.TableModel.Rows.Count - 1
             ' Column 0 is the checkbox column.
-            If Me.XPTable.TableModel(iRows, 0).Checked Then
+            If Me.XPTable.TableModel(iRows, ColDefs.cSelect).Checked Then
                 sNumSel = sNumSel + 1
             End If
         Next
