@@ -176,7 +176,7 @@ Public Class frmSellingItems
         XPTable.EndUpdate()
         ' Column 12 is TimeLeftSecs, so the list runs from the soonest-ending item down; this
         ' index must follow TableEnum.
-        XPTable.Sort(12, SortOrder.Ascending)
+        XPTable.Sort(TableEnum.e_TimeLeftSecs, SortOrder.Ascending)
         lblTotalSales.Text = mSiteInfo.CurrencyCodeString & Format(t, "0.00")
         lblWillSell.Text = mSiteInfo.CurrencyCodeString & Format(wt, "0.00")
 
@@ -249,7 +249,7 @@ Public Class frmSellingItems
         ' A row index of -1 means no row has focus, so nothing opens.
         If x > -1 Then
             ' Column 2 is the ItemId column in TableEnum.
-            itemid = TableModel1(x, 2).Text
+            itemid = TableModel1(x, TableEnum.e_ItemId).Text
             frmW = New frmWebWindow
             frmW.SetItemId = itemid
             frmW.SetViewItemURL = MakeURL(itemid)
