@@ -100,13 +100,13 @@ Public Class frmSellingItems
             Dim i As Integer
             ' Thirteen slots, one per TableEnum column.
             Dim values(12) As String
-            Dim tmpaddr As Date
+            Dim lastUpdate As Date
 
             If Not (rstTransactions.Fields("UpdateTime").Value Is System.DBNull.Value) Then
-                tmpaddr = rstTransactions.Fields("UpdateTime").Value
-                tmpaddr = tmpaddr.ToUniversalTime()
+                lastUpdate = rstTransactions.Fields("UpdateTime").Value
+                lastUpdate = lastUpdate.ToUniversalTime()
             Else
-                tmpaddr = Now.ToUniversalTime
+                lastUpdate = Now.ToUniversalTime
             End If
             values(TableEnum.e_Check) = ""
             values(TableEnum.e_Image) = ""
@@ -164,7 +164,7 @@ Public Class frmSellingItems
                     ' UpdateTime and Now are both compared in UTC; a price updated within the last
                     ' three hours is shown in red. A missing UpdateTime was set to now, so it
                     ' always counts as recent.
-                    If tmpaddr > DateAdd(DateInterval.Hour, -3, Now.ToUniversalTime) Then
+                    If lastUpdate > DateAdd(DateInterval.Hour, -3, Now.ToUniversalTime) Then
                         TableModel1(x, TableEnum.e_Price).ForeColor = Color.Red
                     End If
                     x = x + 1
