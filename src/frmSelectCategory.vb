@@ -191,7 +191,7 @@ Public Class frmSelectCategory
 
     End Sub
     Private Sub DoCats(ByVal ThisCmb As Int32)
-        If ThisCmb = 6 Then
+        If ThisCmb = NUMCATS Then
             PreviousCat = False
             Exit Sub
         End If
