@@ -1290,7 +1290,7 @@ Public Class frmSearch
 
     Private Sub cmbPreviousSearches_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbPreviousSearches.KeyDown
         ' Key code 13 is Enter. It searches from page 1, like the Search button.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
 
             CurrentPageNum = 1
             DoSearch()
