@@ -694,7 +694,7 @@ Public Class frmSearch
             ' Integer division plus one, minus one when the total divides evenly. For 120 results
             ' at 50 per page: 120 \ 50 = 2, plus 1 gives 3 pages. For 100 results: 100 \ 50 + 1 =
             ' 3, and 100 Mod 50 = 0, so 2 pages.
-            NumPages = CInt(TotalNumResults \ NumEntries) + 1
+            NumPages = TotalNumResults \ NumEntries + 1
             If TotalNumResults Mod NumEntries = 0 Then
                 NumPages = NumPages - 1
             End If
@@ -879,7 +879,7 @@ Public Class frmSearch
 
         ' Same page count as the grid, but with no results guard here. A total of 0 gives 0 \ n +
         ' 1 = 1 and then 0 Mod n = 0, so the label reads "1 / 0".
-        NumPages = CInt(TotalNumResults \ NumEntries) + 1
+        NumPages = TotalNumResults \ NumEntries + 1
         If TotalNumResults Mod NumEntries = 0 Then
             NumPages = NumPages - 1
 
