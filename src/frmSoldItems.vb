@@ -92,7 +92,7 @@ Public Class frmSoldItems
         TableModel1.Table.ForeColor = Color.Black
         TableModel1.RowHeight = 25
 
-        XPTable.EditStartAction = CType(3, XPTable.Editors.EditStartAction)
+        XPTable.EditStartAction = Global.XPTable.Editors.EditStartAction.CustomKey
         XPTable.EndInit()
 
     End Sub
