@@ -340,12 +340,12 @@ Public Class frmSelectPictures24
         Dim sName As String = CType(sender.name, String)
         ' This reads a trailing index from the control name: "x12" gives 12. For "x7" the last two
         ' characters are not numeric, so only the last one is used, giving 7.
-        Dim [cStr] As String = Mid(sName, Len(sName) - 1)
-        If IsNumeric([cStr]) Then
-            GetIndex = [cStr]
+        Dim strIndex As String = Mid(sName, Len(sName) - 1)
+        If IsNumeric(strIndex) Then
+            GetIndex = strIndex
         Else
-            [cStr] = Mid(sName, Len(sName))
-            GetIndex = [cStr]
+            strIndex = Mid(sName, Len(sName))
+            GetIndex = strIndex
         End If
     End Function
 
