@@ -208,7 +208,7 @@ Public Class frmSelectPictures24
     Private Sub pics_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
         Dim picIndex As Integer = sender.picnum
         picIndex = picIndex - 1
-        Dim curname As String = CType(sender.name, String)
+        Dim curname As String = sender.name
 
         pics(sender.picnum).setActualImage(PicArray(PageNumber * NumThumbs + CurrentIndex))
         SelectedPics(picIndex).Filename = FileArray(PageNumber * NumThumbs + CurrentIndex).Filename
@@ -337,7 +337,7 @@ Public Class frmSelectPictures24
         PictureSelected = PageNumber * NumThumbs + index
     End Sub
     Private Function GetIndex(ByVal sender As Object) As Integer
-        Dim sName As String = CType(sender.name, String)
+        Dim sName As String = sender.name
         ' This reads a trailing index from the control name: "x12" gives 12. For "x7" the last two
         ' characters are not numeric, so only the last one is used, giving 7.
         Dim strIndex As String = Mid(sName, Len(sName) - 1)
