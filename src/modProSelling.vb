@@ -111,7 +111,7 @@ Module modProSelling
     End Function
 
     Public Function GetIndex(ByVal sender As Object) As Integer
-        Dim strName As String = CStr(sender.name)
+        Dim strName As String = sender.name
         GetIndex = -1
         If InStr(strName, ".") > 0 Then
             strName = Mid(strName, 1, InStr(strName, ".") - 1)
