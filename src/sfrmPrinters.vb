@@ -53,7 +53,7 @@ Public Class sfrmPrinters
         ' With nothing selected, Text is empty and an empty name is saved.
         mydatabase.UpdateAdd("InvoicePrinterName", cboInvoicePrinter.Text)
         mydatabase.UpdateAdd("LabelPrinterName", cboLabelPrinter.Text)
-        Dim foo As Integer = mydatabase.UpdateOrCreateWrite("SiteInfo", "").RecordsAffected
+        Dim iRecordsAffected As Integer = mydatabase.UpdateOrCreateWrite("SiteInfo", "").RecordsAffected
 
 
     End Sub
