@@ -189,8 +189,8 @@ Public Class frmReply
         rs.ActiveConnection = cnn
         rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         ' The button index passed in must be between 1 and 5.
-        Dim msg As String = "Select SetText from SetText where SetTextId=" & stButtons(index).Tag
-        rs.Open(msg)
+        Dim sql As String = "Select SetText from SetText where SetTextId=" & stButtons(index).Tag
+        rs.Open(sql)
 
         ' If no template row is found, an empty string goes to ReplaceSetText.
         If Not rs.EOF Then
