@@ -2,7 +2,7 @@ Imports ADODB
 
 Public Class sfrmAutomatedEmails
 
-    Private Sub sfrmEmail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub sfrmAutomatedEmails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadSetTexts()
     End Sub
 
