@@ -41,7 +41,7 @@ Public Class sfrmEmailSetText
         Dim iRecordsAffected As Integer = db.UpdateOrCreateWrite("SetText", "SetTextId=" & lblSetTextId.Text.ToString).RecordsAffected
     End Sub
 
-    Private Sub sfrmEmail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub sfrmEmailSetText_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         InitializeContextMenu()
         LoadSetTexts()
         btnAddNewCancel.Visible = True
