@@ -20,7 +20,7 @@ Public Class sfrmTurboLister
         aLabel = Nothing
     End Sub
 
-    Private Sub sfrmPrinters_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub sfrmTurboLister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadPrinterCombos()
     End Sub
 
