@@ -31,7 +31,7 @@ Public Class sfrmInvoices
 
     End Sub
 
-    Private Sub sfrmPrinters_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub sfrmInvoices_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The array must be filled before LoadInvoiceInfo, which writes through it.
         PersonalMessage(1) = Me.txtMessage1
         PersonalMessage(2) = Me.txtMessage2
