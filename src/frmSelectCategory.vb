@@ -18,7 +18,7 @@ Public Class frmSelectCategory
         InitializeComponent()
     End Sub
 
-    Private Sub frmCategories_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelectCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cmbCats(1) = Cat1
         cmbCats(2) = Cat2
         cmbCats(3) = Cat3
