@@ -77,8 +77,7 @@ Public Class cSetText
     End Sub
     Function GetSetText(ByVal index As Integer) As String
         Dim db As New cDatabase
-        Dim SaveText As String = db.GetDBValue("SetText", "SetText", "SetTextId=" & index.ToString)
-        Return SaveText
+        Return db.GetDBValue("SetText", "SetText", "SetTextId=" & index.ToString)
     End Function
     Dim ContactInfo As ContactInfoType
     Private Sub LoadContactInfo(ByVal AccountId As Integer)
