@@ -26,7 +26,7 @@ Public Class cGetItemDetails
 
         ItemDetails = Nothing
         rs.ActiveConnection = cnn
-        rs.CursorType = 3
+        rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         Dim tmpsql As String = "Select * from items where ItemID='" & Replace(itemid, "'", "''") & "'"
         rs.Open(tmpsql)
         Try
