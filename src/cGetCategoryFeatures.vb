@@ -56,7 +56,7 @@ Public Class cGetCategoryFeatures
                         Dim _conditionDisplayName As String = ""
                         ' A condition without an ID is still written, as ID 0 with an empty name.
                         If cndn.IDSpecified Then
-                            _conditionId = CType(cndn.ID, Integer)
+                            _conditionId = cndn.ID
                             _conditionDisplayName = cndn.DisplayName
                         End If
                         _db.UpdateInit()
@@ -284,7 +284,7 @@ Public Class cGetCategoryFeatures
                             Dim _conditionId As Integer = 0
                             Dim _conditionDisplayName As String = ""
                             If cndn.IDSpecified Then
-                                _conditionId = CType(cndn.ID, Integer)
+                                _conditionId = cndn.ID
                                 _conditionDisplayName = cndn.DisplayName
                             End If
                             Dim _items As New ComboListBox(_conditionDisplayName, _conditionId)
