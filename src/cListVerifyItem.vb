@@ -562,7 +562,7 @@ Public Class cListVerifyItem
                 ' flagged entry sets GalleryURL.
                 For c = 0 To UBound(TemplateItems)
                     If TemplateItems(c).GalleryImage Then
-                        itemd.PictureDetails.GalleryURL = CStr(TemplateItems(c).UploadedFilename)
+                        itemd.PictureDetails.GalleryURL = TemplateItems(c).UploadedFilename
                     End If
                 Next
                 ' Each entry gets one UploadFiles row marked as not yet sent. res.Pictures grows
@@ -1240,7 +1240,7 @@ Public Class cListVerifyItem
                 Dim c As Integer
                 For c = 0 To UBound(TemplateItems)
                     If TemplateItems(c).GalleryImage Then
-                        itemd.PictureDetails.GalleryURL = CStr(TemplateItems(c).UploadedFilename)
+                        itemd.PictureDetails.GalleryURL = TemplateItems(c).UploadedFilename
                     End If
                 Next
                 For c = 0 To UBound(TemplateItems) - 1
