@@ -405,8 +405,8 @@ Public Class cAddItem
         Try
 
             feeCollection = verifyAddItem.VerifyAddItem(addItem.Item)
-            If CStr(verifyAddItem.ApiResponse.Message) <> "" Then
-                itemOut.errorMessage = CStr(verifyAddItem.ApiResponse.Message)
+            If verifyAddItem.ApiResponse.Message <> "" Then
+                itemOut.errorMessage = verifyAddItem.ApiResponse.Message
             End If
             itemOut.FeeCollection = feeCollection
             If feeCollection.Count = 0 Then
