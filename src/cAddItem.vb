@@ -1668,12 +1668,12 @@ Public Class cAddItem
         database.UpdateAdd("intItemConditionId", item.ConditionID)
         database.UpdateAdd("txtSKU", item.SKU)
         Dim crossBorderTrade As Boolean = Not item.CrossBorderTrade Is Nothing
-        database.UpdateAdd("bCrossborderTrade", CType(crossBorderTrade, Object))
+        database.UpdateAdd("bCrossborderTrade", crossBorderTrade)
         Dim hitCounterSpecified As Boolean = item.HitCounterSpecified
-        database.UpdateAdd("bCounter", CType(hitCounterSpecified, Object))
-        database.UpdateAdd("intOldSavedListingId", CType(previousitemid, Object))
+        database.UpdateAdd("bCounter", hitCounterSpecified)
+        database.UpdateAdd("intOldSavedListingId", previousitemid)
         If updatingSave Then
-            database.UpdateAdd("bUpdated", CType(True, Object))
+            database.UpdateAdd("bUpdated", True)
         End If
 
 
