@@ -674,7 +674,7 @@ Public Class cGetMyeBayBuying
                 cDB.UpdateInit()
                 ' -1 marks a bid count the API left out, so 0 keeps meaning no bids. IIf evaluates
                 ' both branches; both are plain values here.
-                cDB.UpdateAdd("BidCount", CType(IIf(ele.SellingStatus.BidCountSpecified, ele.SellingStatus.BidCount, -1), Object))
+                cDB.UpdateAdd("BidCount", IIf(ele.SellingStatus.BidCountSpecified, ele.SellingStatus.BidCount, -1))
                 If Not ele.SellingStatus.BidIncrement Is Nothing Then
                     cDB.UpdateAdd("BidIncrement", ele.SellingStatus.BidIncrement.Value)
                 End If
@@ -693,8 +693,8 @@ Public Class cGetMyeBayBuying
                     cDB.UpdateAdd("HighBidderUserId", ele.SellingStatus.HighBidder.UserID)
                 End If
                 cDB.UpdateAdd("ItemId", ele.ItemID.ToString)
-                cDB.UpdateAdd("ListingStatus", CType(IIf(ele.SellingStatus.ListingStatusSpecified, ele.SellingStatus.ListingStatus.ToString, ""), Object))
-                cDB.UpdateAdd("ListingType", CType(IIf(ele.ListingTypeSpecified, ele.ListingType.ToString, ""), Object))
+                cDB.UpdateAdd("ListingStatus", IIf(ele.SellingStatus.ListingStatusSpecified, ele.SellingStatus.ListingStatus.ToString, ""))
+                cDB.UpdateAdd("ListingType", IIf(ele.ListingTypeSpecified, ele.ListingType.ToString, ""))
 
                 If Not ele.PrimaryCategory Is Nothing Then
                     cDB.UpdateAdd("PrimaryCategory", ele.PrimaryCategory.CategoryID)
@@ -711,7 +711,7 @@ Public Class cGetMyeBayBuying
                         ' listing with no option still gets its Items row, though ShippingType is
                         ' then not written.
                         cDB.UpdateAdd("ShippingCost", ele.ShippingDetails.ShippingServiceOptions(0).ShippingServiceCost.Value)
-                        cDB.UpdateAdd("ShippingType", CType(IIf(ele.ShippingDetails.ShippingTypeSpecified, ele.ShippingDetails.ShippingType.ToString, ""), Object))
+                        cDB.UpdateAdd("ShippingType", IIf(ele.ShippingDetails.ShippingTypeSpecified, ele.ShippingDetails.ShippingType.ToString, ""))
                     Catch ex As Exception
                         MsgBox2.MsgBox3(ex.Message, "cGetMyeBayBuying.AddToDB", MsgBox2.MsgType.DatabaseError)
                     End Try
