@@ -250,7 +250,7 @@ Public Class cTurboLister
         lDatabase.UpdateAdd("DurationString", Duration)
         ' Only the digits after the first underscore count. For example, "Days_7" stores 7, while
         ' "7" or Nothing stores 0.
-        lDatabase.UpdateAdd("Duration", CType(GetDurationFromString(Duration), Integer))
+        lDatabase.UpdateAdd("Duration", GetDurationFromString(Duration))
         If PrivateAuction IsNot Nothing Then lDatabase.UpdateAdd("PrivateListing", CType(PrivateAuction, Boolean))
         If Quantity IsNot Nothing Then lDatabase.UpdateAdd("Quantity", CType(Quantity, Integer))
         If BoldTitle IsNot Nothing Then lDatabase.UpdateAdd("Bold", CType(BoldTitle, Boolean))
