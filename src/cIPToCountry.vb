@@ -88,7 +88,7 @@ Public Class cIPtoCountry
         Dim aString() As String
         Dim AnInteger As Double
         aString = Split(IPAddress, ".")
-        AnInteger = (16777216 * CDbl(CDbl(aString(0)))) + (65536 * CDbl(aString(1))) + (256 * CDbl(aString(2))) + CDbl(aString(3))
+        AnInteger = (16777216 * CDbl(aString(0))) + (65536 * CDbl(aString(1))) + (256 * CDbl(aString(2))) + CDbl(aString(3))
         ConvertIPtoNumber = AnInteger
     End Function
     Public Function GetCountryNameForIP(ByVal ipaddress As String) As String
