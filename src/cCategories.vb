@@ -11,7 +11,7 @@ Public Class cCategories
         r.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         r.ActiveConnection = cnn
         Dim CString As String = ""
-        currid = CLng(catid)
+        currid = catid
         Dim SQL As String = "Select * from Categories where CategoryId=" & currid
         r.Open(SQL)
         If Not r.EOF Then
