@@ -292,22 +292,22 @@ Public Class cTurboLister
     ''' The first line is the header; every later line is one item and is saved as it is read.
     ''' </summary>
     Public Sub ReadTurboListerDatabase(ByVal CSVFilename As String)
-        Dim lReturnString As New System.IO.StreamReader(CSVFilename)
+        Dim lReader As New System.IO.StreamReader(CSVFilename)
         Try
         Dim lColumns() As String
         Dim lLine As String
         Dim lCurrent As String
         Dim lLine2 As String()
         Dim lCount As Integer
-        lLine = lReturnString.ReadLine
+        lLine = lReader.ReadLine
         ' The header is split on plain commas, not with ParseLine, so a column name must not
         ' contain a quoted comma.
         lColumns = Split(lLine, ",")
 
         ' The same instance is reused for every row. A blank cell sets its field back to Nothing so
         ' the previous row's value is not saved again.
-        While lReturnString.EndOfStream = False
-            lLine = lReturnString.ReadLine
+        While lReader.EndOfStream = False
+            lLine = lReader.ReadLine
             lLine2 = ParseLine(lLine)
             lCount = 0
 
@@ -321,7 +321,7 @@ Public Class cTurboLister
             Update()
         End While
         Finally
-            lReturnString.Close()
+            lReader.Close()
         End Try
     End Sub
 
@@ -578,24 +578,24 @@ Public Class cTurboListerTLFormat
     ''' this one instance, so each field ends with the last non-blank cell in its column.
     ''' </summary>
     Public Sub ReadTurboListerDatabaseTLF(ByVal CSVFilename As String, Optional ByVal LineNum As Integer = 0)
-        Dim lReturnString As New System.IO.StreamReader(CSVFilename)
+        Dim lReader As New System.IO.StreamReader(CSVFilename)
         Try
         Dim lColumns() As String
         Dim lLine As String
         Dim lCurrent As String
         Dim lLine2 As String()
         Dim lCount As Integer
-        lLine = lReturnString.ReadLine
+        lLine = lReader.ReadLine
         lColumns = Split(lLine, ",")
 
         If LineNum > 0 Then
             'Skip to the specific line
             For lCount = 1 To LineNum - 1
-                lReturnString.ReadLine()
+                lReader.ReadLine()
             Next
 
             'Read only the specific line
-            lLine = lReturnString.ReadLine()
+            lLine = lReader.ReadLine()
             lLine2 = ParseLine(lLine)
             lCount = 0
 
@@ -604,8 +604,8 @@ Public Class cTurboListerTLFormat
                 lCount = lCount + 1
             Next
         Else
-            While Not lReturnString.EndOfStream
-                lLine = lReturnString.ReadLine
+            While Not lReader.EndOfStream
+                lLine = lReader.ReadLine
                 lLine2 = ParseLine(lLine)
                 lCount = 0
 
@@ -616,7 +616,7 @@ Public Class cTurboListerTLFormat
             End While
         End If
         Finally
-            lReturnString.Close()
+            lReader.Close()
         End Try
     End Sub
 
