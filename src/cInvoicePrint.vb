@@ -220,7 +220,7 @@ Public Class cInvoicePrint
 
         Dim iQtyX As Integer = 50
         Dim iItemNoW As Integer = 120
-        Dim testW As Integer
+        Dim DescriptionW As Integer
         Dim MarginDateX As Integer
         Dim InvoiceX As Integer
         Dim MarginBounds As Integer
@@ -231,25 +231,25 @@ Public Class cInvoicePrint
         MarginBounds = e.MarginBounds.Width
         ' The description column takes whatever width the four fixed columns leave. Example: a
         ' margin width of 777 gives 777-50-120-100-100 = 407.
-        testW = MarginBounds - iQtyX - iItemNoW - DateW - RecordNoW
+        DescriptionW = MarginBounds - iQtyX - iItemNoW - DateW - RecordNoW
         '***** first header
-        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
-        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
+        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
+        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
 
-        e.Graphics.DrawString("Date", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW, row)
-        e.Graphics.DrawString("Record #", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
+        e.Graphics.DrawString("Date", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row)
+        e.Graphics.DrawString("Record #", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
 
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
 
         row += Secondrow
 
         '***** Second header
-        e.Graphics.DrawString(Now.ToShortDateString, FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW, row)
-        e.Graphics.DrawString("348", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
+        e.Graphics.DrawString(Now.ToShortDateString, FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row)
+        e.Graphics.DrawString("348", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
 
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
         row += Secondrow
         '****** item qty
         e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX, row, iQtyX, Secondrow)
@@ -260,17 +260,17 @@ Public Class cInvoicePrint
         e.Graphics.DrawString("Item #", FntArial12, Brushes.Black, MarginDateX + iQtyX, row)
         e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX, row, iItemNoW, Secondrow)
         '****** description
-        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW, row, testW, Secondrow)
+        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW, row, DescriptionW, Secondrow)
         e.Graphics.DrawString("Item Name", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW, row)
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW, row, testW, Secondrow)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW, row, DescriptionW, Secondrow)
         ' *******  price
-        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
-        e.Graphics.DrawString("Price", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW, row)
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
+        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
+        e.Graphics.DrawString("Price", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
         '******* Subtotal
-        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
-        e.Graphics.DrawString("Subtotal", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
-        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
+        e.Graphics.FillRectangle(Brushes.LightGray, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
+        e.Graphics.DrawString("Subtotal", FntArial12, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
+        e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
         row += Secondrow
         '***** Third header
         If m_orderid <> "" Then
@@ -302,16 +302,16 @@ Public Class cInvoicePrint
                 e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX, row, iItemNoW, Secondrow)
 
                 e.Graphics.DrawString(rs.Fields("Title").Value, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW, row)
-                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW, row, testW, Secondrow)
+                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW, row, DescriptionW, Secondrow)
 
                 ' The Subtotal column shows a running sum, not the line total. Example: prices
                 ' 5.00 then 3.50 show 5.00 then 8.50.
                 totalprice = totalprice + rs.Fields("FinalPrice").Value
-                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & rs.Fields("FinalPrice").Value, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW, row)
-                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
+                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & rs.Fields("FinalPrice").Value, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row)
+                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
 
-                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & totalprice, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
-                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
+                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & totalprice, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
+                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
 
                 row += Secondrow
             Else
@@ -322,14 +322,14 @@ Public Class cInvoicePrint
                 e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX, row, iItemNoW, Secondrow)
 
                 e.Graphics.DrawString(rs.Fields("Title").Value, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW, row)
-                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW, row, testW, Secondrow)
+                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW, row, DescriptionW, Secondrow)
 
                 totalprice = totalprice + rs.Fields("FinalPrice").Value
-                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & rs.Fields("FinalPrice").Value, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW, row)
-                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW, row, DateW, Secondrow)
+                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & rs.Fields("FinalPrice").Value, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row)
+                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW, row, DateW, Secondrow)
 
-                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & totalprice, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
-                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row, RecordNoW, Secondrow)
+                e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & totalprice, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
+                e.Graphics.DrawRectangle(Pens.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row, RecordNoW, Secondrow)
 
                 row += Secondrow
 
@@ -374,29 +374,29 @@ Public Class cInvoicePrint
         fieldLength = e.Graphics.MeasureString(Buf, Fnt10).Width
         ' Labels are right-aligned to end where the Subtotal column begins, and the amount is
         ' drawn inside that column.
-        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW - fieldLength, row)
-        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(Subtotal, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
+        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW - fieldLength, row)
+        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(Subtotal, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
 
         ' print postage
         row += Secondrow
         Buf = "Postage & Packaging (" & ShipType & "):"
         fieldLength = e.Graphics.MeasureString(Buf, Fnt10).Width
-        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW - fieldLength, row)
-        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(shippingTotal, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
+        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW - fieldLength, row)
+        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(shippingTotal, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
 
         ' print discounts or charges
         row += Secondrow
         Buf = "Seller discounts (-) or charges (+):"
         fieldLength = e.Graphics.MeasureString(Buf, Fnt10).Width
-        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW - fieldLength, row)
-        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(v, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
+        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW - fieldLength, row)
+        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(v, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
 
 
         row += Secondrow
         Buf = "Total:"
         fieldLength = e.Graphics.MeasureString(Buf, Fnt10).Width
-        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW - fieldLength, row)
-        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(Total, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + testW + DateW, row)
+        e.Graphics.DrawString(Buf, Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW - fieldLength, row)
+        e.Graphics.DrawString(mSiteInfo.CurrencyCodeString & Format(Total, "0.00"), Fnt10, Brushes.Black, MarginDateX + iQtyX + iItemNoW + DescriptionW + DateW, row)
         row += Secondrow
 
         rs.Close()
