@@ -54,7 +54,7 @@ Public Class GetAllBidders
         ' The array has one more slot than there are offers and the last slot is always empty.
         ' With 3 offers the indices are 0 to 3, and this loop reads 0 to 2.
         For i = 0 To UBound(bidders) - 1
-            Dim strsql As String, sqlinsert As String, sqlselect As String
+            Dim strsql As String, sqlinsert As String, sqlvalues As String
             ' Doubling single quotes keeps quoted values inside their string literals.
             strsql = "Select * from Bids where UserID=" & [Global].CurrentUserID.ToString & " AND OfferUserID='" & Replace(bidders(i).OfferUserID, "'", "''") & "' and MaxBid=" & bidders(i).MaxBid.ToString(System.Globalization.CultureInfo.InvariantCulture) & " and offer=" & bidders(i).Offer.ToString(System.Globalization.CultureInfo.InvariantCulture) & " and ItemId='" & Replace(itemid, "'", "''") & "'"
             RSSearch.Open(strsql, , -1, -1)
@@ -62,47 +62,47 @@ Public Class GetAllBidders
                 ' The column list and value list are built in step. Each optional field appends to
                 ' both or to neither, so their order must match.
                 sqlinsert = "INSERT INTO Bids ("
-                sqlselect = ") VALUES ("
+                sqlvalues = ") VALUES ("
                 If bidders(i).Action IsNot Nothing Then
                     sqlinsert = sqlinsert & "[Action],"
-                    sqlselect = sqlselect & "'" & Replace(bidders(i).Action.ToString, "'", "''") & "',"
+                    sqlvalues = sqlvalues & "'" & Replace(bidders(i).Action.ToString, "'", "''") & "',"
                 End If
                 If bidders(i).itemid IsNot Nothing Then
                     sqlinsert = sqlinsert & "[ItemID],"
-                    sqlselect = sqlselect & "'" & Replace(bidders(i).itemid.ToString, "'", "''") & "',"
+                    sqlvalues = sqlvalues & "'" & Replace(bidders(i).itemid.ToString, "'", "''") & "',"
                 End If
                 sqlinsert = sqlinsert & "[MaxBid],"
-                sqlselect = sqlselect & "" & bidders(i).MaxBid.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+                sqlvalues = sqlvalues & "" & bidders(i).MaxBid.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlinsert = sqlinsert & "[offer],"
-                sqlselect = sqlselect & "" & bidders(i).Offer.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+                sqlvalues = sqlvalues & "" & bidders(i).Offer.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                 sqlinsert = sqlinsert & "[Quantity],"
-                sqlselect = sqlselect & "" & bidders(i).Quantity.ToString & ","
+                sqlvalues = sqlvalues & "" & bidders(i).Quantity.ToString & ","
                 sqlinsert = sqlinsert & "[TimeBid],"
-                sqlselect = sqlselect & "'" & bidders(i).TimeBid.ToString & "',"
+                sqlvalues = sqlvalues & "'" & bidders(i).TimeBid.ToString & "',"
                 If bidders(i).TransactionID IsNot Nothing Then
                     sqlinsert = sqlinsert & "[TransactionID],"
-                    sqlselect = sqlselect & "'" & Replace(bidders(i).TransactionID.ToString, "'", "''") & "',"
+                    sqlvalues = sqlvalues & "'" & Replace(bidders(i).TransactionID.ToString, "'", "''") & "',"
                 Else
                     ' A missing transaction ID is stored as '0' rather than left out.
                     sqlinsert = sqlinsert & "[TransactionID],"
-                    sqlselect = sqlselect & "'0',"
+                    sqlvalues = sqlvalues & "'0',"
                 End If
                 If bidders(i).UserEmail IsNot Nothing Then
                     sqlinsert = sqlinsert & "[useremail],"
-                    sqlselect = sqlselect & "'" & Replace(bidders(i).UserEmail.ToString, "'", "''") & "',"
+                    sqlvalues = sqlvalues & "'" & Replace(bidders(i).UserEmail.ToString, "'", "''") & "',"
                 End If
                 sqlinsert = sqlinsert & "[UserFeedback],"
-                sqlselect = sqlselect & "" & bidders(i).UserFeedback.ToString & ","
+                sqlvalues = sqlvalues & "" & bidders(i).UserFeedback.ToString & ","
                 If bidders(i).OfferUserID IsNot Nothing Then
                     sqlinsert = sqlinsert & "[OfferUserID],"
-                    sqlselect = sqlselect & "'" & Replace(bidders(i).OfferUserID.ToString, "'", "''") & "',"
+                    sqlvalues = sqlvalues & "'" & Replace(bidders(i).OfferUserID.ToString, "'", "''") & "',"
                 End If
 
                 ' UserID comes last and has no trailing comma, which closes both lists cleanly.
                 sqlinsert = sqlinsert & "[UserID]"
-                sqlselect = sqlselect & "" & [Global].CurrentUserID & ""
-                sqlselect = sqlselect & ")"
-                strsql = sqlinsert & sqlselect
+                sqlvalues = sqlvalues & "" & [Global].CurrentUserID & ""
+                sqlvalues = sqlvalues & ")"
+                strsql = sqlinsert & sqlvalues
                 [Global].cnn.Execute(strsql, msg, -1)
             End If
             ' The recordset must be closed before it can be opened again with the next query.
