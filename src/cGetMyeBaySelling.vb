@@ -79,23 +79,23 @@ Public Class cGetMyeBaySelling
 
     Private Sub WriteDBSoldList(ByVal SoldList As PaginatedOrderTransactionArrayType)
         If SoldList Is Nothing Then Exit Sub
-        Dim UnsoldDB = New cDatabase
+        Dim SoldDB = New cDatabase
         For intA = 0 To SoldList.OrderTransactionArray.Count - 1
             ' Entries without an Order are skipped.
             If SoldList.OrderTransactionArray(intA).Order IsNot Nothing Then
                 With SoldList.OrderTransactionArray(intA).Order
-                    UnsoldDB.UpdateInit()
-                    UnsoldDB.UpdateAdd("OrderId", .OrderID)
-                    UnsoldDB.UpdateAdd("OrderStatus", .OrderStatus.ToString)
+                    SoldDB.UpdateInit()
+                    SoldDB.UpdateAdd("OrderId", .OrderID)
+                    SoldDB.UpdateAdd("OrderStatus", .OrderStatus.ToString)
 
-                    UnsoldDB.UpdateAdd("SubTotal", .Subtotal.Value)
+                    SoldDB.UpdateAdd("SubTotal", .Subtotal.Value)
                     For Each objOrderTransactionType As TransactionType In .TransactionArray
-                        UnsoldDB.UpdateInit()
-                        UnsoldDB.UpdateAdd("OrderId", SoldList.OrderTransactionArray(intA).Order.OrderID)
-                        UnsoldDB.UpdateAdd("TransactionId", objOrderTransactionType.TransactionID)
-                        UnsoldDB.UpdateAdd("ItemId", objOrderTransactionType.Item.ItemID)
+                        SoldDB.UpdateInit()
+                        SoldDB.UpdateAdd("OrderId", SoldList.OrderTransactionArray(intA).Order.OrderID)
+                        SoldDB.UpdateAdd("TransactionId", objOrderTransactionType.TransactionID)
+                        SoldDB.UpdateAdd("ItemId", objOrderTransactionType.Item.ItemID)
 
-                        UnsoldDB.UpdateAdd("TotalPrice", objOrderTransactionType.TotalPrice.Value)
+                        SoldDB.UpdateAdd("TotalPrice", objOrderTransactionType.TotalPrice.Value)
                     Next
                 End With
             End If
