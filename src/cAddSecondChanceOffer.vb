@@ -8,8 +8,8 @@ Public Class cAddSecondChanceOffer
     Public Function AddSecondChanceItem(ByVal RecipientBidderUserId As String, ByVal BuyItNowPrice As eBay.Service.Core.Soap.AmountType, _
                             ByVal Duration As eBay.Service.Core.Soap.SecondChanceOfferDurationCodeType, ByVal ItemId As String, ByVal SellerMessage As String) As String
         Try
-            Dim Call_Renamed As New eBay.Service.Call.AddSecondChanceItemCall(Context)
-            Return Call_Renamed.AddSecondChanceItem(RecipientBidderUserId, BuyItNowPrice, Duration, ItemId, SellerMessage)
+            Dim apiCall As New eBay.Service.Call.AddSecondChanceItemCall(Context)
+            Return apiCall.AddSecondChanceItem(RecipientBidderUserId, BuyItNowPrice, Duration, ItemId, SellerMessage)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -22,10 +22,10 @@ Public Class cAddSecondChanceOffer
     Public Function AddSecondChanceItem(ByVal RecipientBidderUserId As String, ByVal BuyItNowPrice As eBay.Service.Core.Soap.AmountType, _
                               ByVal Duration As eBay.Service.Core.Soap.SecondChanceOfferDurationCodeType, ByVal ItemId As String, ByVal CopyEmailToSender As Boolean) As Boolean
         Try
-            Dim Call_Renamed As New eBay.Service.Call.AddSecondChanceItemCall(Context)
+            Dim apiCall As New eBay.Service.Call.AddSecondChanceItemCall(Context)
             ' The SDK takes the copy-email flag before the duration, unlike this method's
             ' parameter order.
-            Call_Renamed.AddSecondChanceItem(RecipientBidderUserId, BuyItNowPrice, CopyEmailToSender, Duration, ItemId)
+            apiCall.AddSecondChanceItem(RecipientBidderUserId, BuyItNowPrice, CopyEmailToSender, Duration, ItemId)
             Return True
         Catch ex As Exception
             Return False
@@ -34,10 +34,10 @@ Public Class cAddSecondChanceOffer
 
     Public Function AddSecondChanceItem(ByVal RecipientBidderUserId As String, ByVal ListingDuration As String, ByVal ItemId As String) As Boolean
         Try
-            Dim Call_Renamed As New eBay.Service.Call.AddSecondChanceItemCall(Context)
+            Dim apiCall As New eBay.Service.Call.AddSecondChanceItemCall(Context)
             ' The SDK overload takes the item ID first and the bidder last, the reverse of this
             ' method's parameters.
-            Call_Renamed.AddSecondChanceItem(ItemId, ListingDuration, RecipientBidderUserId)
+            apiCall.AddSecondChanceItem(ItemId, ListingDuration, RecipientBidderUserId)
             Return True
         Catch ex As Exception
             Return False
@@ -46,8 +46,8 @@ Public Class cAddSecondChanceOffer
 
     Public Function AddSecondChanceItem(ByVal RecipientBidderUserId As String, ByVal Item As eBay.Service.Core.Soap.ItemType) As Boolean
         Try
-            Dim Call_Renamed As New eBay.Service.Call.AddSecondChanceItemCall(Context)
-            Call_Renamed.AddSecondChanceItem(Item, RecipientBidderUserId)
+            Dim apiCall As New eBay.Service.Call.AddSecondChanceItemCall(Context)
+            apiCall.AddSecondChanceItem(Item, RecipientBidderUserId)
             Return True
         Catch ex As Exception
             Return False
