@@ -112,12 +112,12 @@ Public Class GetAllBidders
     Public Function v1_2_GetAllBidders(ByVal ItemID As String, ByVal mode As eBay.Service.Core.Soap.GetAllBiddersModeCodeType) As GetAllBiddersType()
         Try
             'Get the eBay Service API
-            Dim Call_Renamed As New eBay.Service.Call.GetAllBiddersCall(Context)
+            Dim apiCall As New eBay.Service.Call.GetAllBiddersCall(Context)
 
-            Call_Renamed.DetailLevelList.Add(eBay.Service.Core.Soap.DetailLevelCodeType.ReturnAll)
+            apiCall.DetailLevelList.Add(eBay.Service.Core.Soap.DetailLevelCodeType.ReturnAll)
 
             'Make the call to eBay
-            Dim offerCol As eBay.Service.Core.Soap.OfferTypeCollection = Call_Renamed.GetAllBidders(ItemID, mode)
+            Dim offerCol As eBay.Service.Core.Soap.OfferTypeCollection = apiCall.GetAllBidders(ItemID, mode)
             ' ReDim(n) allocates n+1 elements, so one slot is left at default values.
             ReDim GABResults(offerCol.Count)
 
