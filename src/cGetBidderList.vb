@@ -37,8 +37,8 @@ Public Class cGetBidderList
     Public Function GetBidderList(ByVal UserId As String, ByVal ActiveItemsOnly As Boolean, ByVal EndTimeFrom As Date, ByVal EndTimeTo As Date) As eBay.Service.Core.Soap.ItemTypeCollection
         Try
 
-            Dim Call_Renamed As New eBay.Service.Call.GetBidderListCall(Context)
-            Dim Items As eBay.Service.Core.Soap.ItemTypeCollection = Call_Renamed.GetBidderList(ActiveItemsOnly, EndTimeFrom, EndTimeTo, UserId, eBay.Service.Core.Soap.GranularityLevelCodeType.Fine)
+            Dim apiCall As New eBay.Service.Call.GetBidderListCall(Context)
+            Dim Items As eBay.Service.Core.Soap.ItemTypeCollection = apiCall.GetBidderList(ActiveItemsOnly, EndTimeFrom, EndTimeTo, UserId, eBay.Service.Core.Soap.GranularityLevelCodeType.Fine)
 
             Return Items
         Catch ex As Exception
