@@ -15,20 +15,20 @@ Public Class cGetCategoryFeatures
         Dim _recordsAffected As Integer = 0
         Try
 
-            Dim Call_Renamed As eBay.Service.Call.GetCategoryFeaturesCall = New eBay.Service.Call.GetCategoryFeaturesCall(Context)
-            Call_Renamed.FeatureIDList = New eBay.Service.Core.Soap.FeatureIDCodeTypeCollection
-            Call_Renamed.FeatureIDList.Add(eBay.Service.Core.Soap.FeatureIDCodeType.ItemSpecificsEnabled)
-            Call_Renamed.FeatureIDList.Add(eBay.Service.Core.Soap.FeatureIDCodeType.ItemConditionEnabled)
+            Dim apiCall As eBay.Service.Call.GetCategoryFeaturesCall = New eBay.Service.Call.GetCategoryFeaturesCall(Context)
+            apiCall.FeatureIDList = New eBay.Service.Core.Soap.FeatureIDCodeTypeCollection
+            apiCall.FeatureIDList.Add(eBay.Service.Core.Soap.FeatureIDCodeType.ItemSpecificsEnabled)
+            apiCall.FeatureIDList.Add(eBay.Service.Core.Soap.FeatureIDCodeType.ItemConditionEnabled)
 
-            Call_Renamed.DetailLevelList = New eBay.Service.Core.Soap.DetailLevelCodeTypeCollection
-            Call_Renamed.DetailLevelList.Add(eBay.Service.Core.Soap.DetailLevelCodeType.ReturnAll)
+            apiCall.DetailLevelList = New eBay.Service.Core.Soap.DetailLevelCodeTypeCollection
+            apiCall.DetailLevelList.Add(eBay.Service.Core.Soap.DetailLevelCodeType.ReturnAll)
 
             Dim _categoryFeatures As New eBay.Service.Core.Soap.CategoryFeatureTypeCollection
 
             Try
                 ' A failed request returns before the delete, so the site's existing rows are
                 ' kept.
-                _categoryFeatures = Call_Renamed.GetCategoryFeatures()
+                _categoryFeatures = apiCall.GetCategoryFeatures()
             Catch ex As Exception
                 _status = False
                 Return _status
@@ -251,17 +251,17 @@ Public Class cGetCategoryFeatures
         Dim _returnValue As New Collection
         Try
 
-            Dim Call_Renamed As eBay.Service.Call.GetCategoryFeaturesCall = New eBay.Service.Call.GetCategoryFeaturesCall(Context)
+            Dim apiCall As eBay.Service.Call.GetCategoryFeaturesCall = New eBay.Service.Call.GetCategoryFeaturesCall(Context)
 
-            Call_Renamed.DetailLevelList = New eBay.Service.Core.Soap.DetailLevelCodeTypeCollection
-            Call_Renamed.DetailLevelList.Add(eBay.Service.Core.Soap.DetailLevelCodeType.ReturnAll)
-            Call_Renamed.ViewAllNodes = True
-            Call_Renamed.CategoryID = categoryId
+            apiCall.DetailLevelList = New eBay.Service.Core.Soap.DetailLevelCodeTypeCollection
+            apiCall.DetailLevelList.Add(eBay.Service.Core.Soap.DetailLevelCodeType.ReturnAll)
+            apiCall.ViewAllNodes = True
+            apiCall.CategoryID = categoryId
 
             Dim _categoryFeatures As eBay.Service.Core.Soap.CategoryFeatureTypeCollection = New eBay.Service.Core.Soap.CategoryFeatureTypeCollection
 
             Try
-                _categoryFeatures = Call_Renamed.GetCategoryFeatures()
+                _categoryFeatures = apiCall.GetCategoryFeatures()
             Catch ex As Exception
                 Return _returnValue
             End Try
@@ -269,10 +269,10 @@ Public Class cGetCategoryFeatures
             ' Results are read from CategoryList rather than from the returned collection. That
             ' list can hold several categories, and conditions from every qualifying one are
             ' appended, so the same condition can appear more than once.
-            If Call_Renamed.CategoryList.Count > 0 Then
-                For i As Integer = 0 To Call_Renamed.CategoryList.Count - 1
+            If apiCall.CategoryList.Count > 0 Then
+                For i As Integer = 0 To apiCall.CategoryList.Count - 1
 
-                    Dim Category As eBay.Service.Core.Soap.CategoryFeatureType = Call_Renamed.CategoryList(i)
+                    Dim Category As eBay.Service.Core.Soap.CategoryFeatureType = apiCall.CategoryList(i)
 
                     ' Only categories whose conditions are Enabled or Required contribute.
                     ' Categories with conditions Disabled or unspecified are skipped.
