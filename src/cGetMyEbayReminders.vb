@@ -29,11 +29,11 @@ Public Class cGetMyEbayReminders
     Public Function GetMyEbayReminders(ByVal Buying As Boolean, ByVal Selling As Boolean) As eBay.Service.Core.Soap.GetMyeBayRemindersResponseType
         Try
 
-            Dim Call_Renamed As New eBay.Service.Call.GetMyeBayRemindersCall(Context)
-            Call_Renamed.SellingReminders.Include = Selling
-            Call_Renamed.BuyingReminders.Include = Buying
-            Call_Renamed.GetMyeBayReminders()
-            Dim retVal As eBay.Service.Core.Soap.GetMyeBayRemindersResponseType = Call_Renamed.ApiResponse
+            Dim apiCall As New eBay.Service.Call.GetMyeBayRemindersCall(Context)
+            apiCall.SellingReminders.Include = Selling
+            apiCall.BuyingReminders.Include = Buying
+            apiCall.GetMyeBayReminders()
+            Dim retVal As eBay.Service.Core.Soap.GetMyeBayRemindersResponseType = apiCall.ApiResponse
 
             Return retVal
         Catch ex As Exception
