@@ -125,8 +125,7 @@ Public Class cFeedback
     ''' </summary>
     Public Function GetFeedback(ByVal UserID As String, ByVal WriteToDB As Boolean, ByVal PageNum As Integer) As FeedbackType
 
-        Dim tmpreturn As FeedbackType = GetFeedbackInt(UserID, WriteToDB, PageNum)
-        Return tmpreturn
+        Return GetFeedbackInt(UserID, WriteToDB, PageNum)
     End Function
 
     ''' <summary>
