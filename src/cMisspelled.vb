@@ -40,14 +40,11 @@ Public Class cMisspelled
         'them to the caller.
         InsertString = ""
         OriginalString = ""
-        Dim tempstr As String
-        tempstr = GenSearchOptions(SrchString)
-        Return tempstr
+        Return GenSearchOptions(SrchString)
     End Function
     Public Function MisspellSearch(ByVal SrchString As String, ByVal PaypalOnly As Boolean, ByVal BuyItNowOnly As Boolean, ByVal IncludeOriginal As Boolean) As String
         'This function generates a large list of mispelled search options and returns
         'them to the caller.
-        Dim tempstr As String
         ' %26 and %3D are the percent-encoded "&" and "=".
         If PaypalOnly Then
             InsertString &= "%26pt%3D2"
@@ -60,8 +57,7 @@ Public Class cMisspelled
             ' comma separates it from earlier entries.
             OriginalString &= "," & SrchString.Replace(" ", "+")
         End If
-        tempstr = GenSearchOptions(SrchString)
-        Return tempstr
+        Return GenSearchOptions(SrchString)
     End Function
 
     ''' <summary>
