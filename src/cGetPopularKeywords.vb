@@ -18,9 +18,7 @@ Public Class cGetPopularKeywords
         Dim Pagination As PaginationType = New PaginationType
         Pagination.PageNumber = 1
         Pagination.EntriesPerPage = 10
-        Dim GetPKO As CategoryTypeCollection = New CategoryTypeCollection
-        GetPKO = GetPopularKeywordsInt(CategoryIDList, IncludeChildCategories, MaxKeywords, Pagination)
-        Return GetPKO
+        Return GetPopularKeywordsInt(CategoryIDList, IncludeChildCategories, MaxKeywords, Pagination)
     End Function
 
     Private Function GetPopularKeywordsInt(ByVal CategoryIDList As StringCollection, _
