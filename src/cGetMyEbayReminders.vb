@@ -33,9 +33,7 @@ Public Class cGetMyEbayReminders
             apiCall.SellingReminders.Include = Selling
             apiCall.BuyingReminders.Include = Buying
             apiCall.GetMyeBayReminders()
-            Dim retVal As eBay.Service.Core.Soap.GetMyeBayRemindersResponseType = apiCall.ApiResponse
-
-            Return retVal
+            Return apiCall.ApiResponse
         Catch ex As Exception
             Return Nothing
         End Try
