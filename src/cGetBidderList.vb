@@ -38,9 +38,7 @@ Public Class cGetBidderList
         Try
 
             Dim apiCall As New eBay.Service.Call.GetBidderListCall(Context)
-            Dim Items As eBay.Service.Core.Soap.ItemTypeCollection = apiCall.GetBidderList(ActiveItemsOnly, EndTimeFrom, EndTimeTo, UserId, eBay.Service.Core.Soap.GranularityLevelCodeType.Fine)
-
-            Return Items
+            Return apiCall.GetBidderList(ActiveItemsOnly, EndTimeFrom, EndTimeTo, UserId, eBay.Service.Core.Soap.GranularityLevelCodeType.Fine)
         Catch ex As Exception
             Return Nothing
         End Try
