@@ -21,8 +21,7 @@ Public Class cGetOrderTransactions
 
             'Make the API call by calling the method which sends the
             'request and receives the response
-            Dim OrderArray As eBay.Service.Core.Soap.OrderTypeCollection = oCall.GetOrderTransactions(ItemTransactionIDArrayList, OrderIDArrayList, eBay.Service.Core.Soap.TransactionPlatformCodeType.eBay, False)
-            Return OrderArray
+            Return oCall.GetOrderTransactions(ItemTransactionIDArrayList, OrderIDArrayList, eBay.Service.Core.Soap.TransactionPlatformCodeType.eBay, False)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -41,8 +40,7 @@ Public Class cGetOrderTransactions
 
             'Make the API call by calling the method which sends the
             'request and receives the response
-            Dim OrderArray As eBay.Service.Core.Soap.OrderTypeCollection = oCall.GetOrderTransactions(OrderIDArrayList)
-            Return OrderArray
+            Return oCall.GetOrderTransactions(OrderIDArrayList)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -61,8 +59,7 @@ Public Class cGetOrderTransactions
 
             'Make the API call by calling the method which sends the
             'request and receives the response
-            Dim OrderArray As eBay.Service.Core.Soap.OrderTypeCollection = oCall.GetOrderTransactions(ItemTransactionIDArrayList)
-            Return OrderArray
+            Return oCall.GetOrderTransactions(ItemTransactionIDArrayList)
         Catch ex As Exception
             Return Nothing
         End Try
