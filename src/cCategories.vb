@@ -44,8 +44,7 @@ Public Class cCategories
         Try
             Dim apiCallGetSuggestedCategories As New eBay.Service.Call.GetSuggestedCategoriesCall
             apiCallGetSuggestedCategories.ApiContext = Me.Context
-            Dim suggestedCategoryCollection As eBay.Service.Core.Soap.SuggestedCategoryTypeCollection = apiCallGetSuggestedCategories.GetSuggestedCategories(Query)
-            Return suggestedCategoryCollection
+            Return apiCallGetSuggestedCategories.GetSuggestedCategories(Query)
         Catch ex As Exception
             MsgBox2.MsgBox3(ex.Message, "cCategories.GetSuggestedCategories", MsgBox2.MsgType.APIError)
         End Try
