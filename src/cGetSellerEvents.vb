@@ -359,8 +359,7 @@ Public Class cGetSellerEvents
 
 
             getseller.ApiRequest.IncludeWatchCount = True
-            Dim Itemcollection As eBay.Service.Core.Soap.ItemTypeCollection = getseller.GetSellerEvents(timefilter)
-            Return Itemcollection
+            Return getseller.GetSellerEvents(timefilter)
 
         Catch ex As Exception
             Throw
