@@ -45,8 +45,7 @@ Public Class cAdverts
         AdvertsList = New Collection
         For Each theAdvert In Adverts
             ' Each advert's HTML is wrapped in a full-width table cell, centred both ways.
-            Dim newHTML As String = TableStart & theAdvert.AdvertHTML & TableEnd
-            theAdvert.AdvertHTML = newHTML
+            theAdvert.AdvertHTML = TableStart & theAdvert.AdvertHTML & TableEnd
             AdvertsList.Add(theAdvert)
         Next
         ' The array is rebuilt without Preserve, so any counts not yet sent are dropped. There is
