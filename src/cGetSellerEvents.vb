@@ -317,7 +317,7 @@ Public Class cGetSellerEvents
     End Sub
 
 
-    Private Function UpdateInDB(ByVal items As eBay.Service.Core.Soap.ItemType) As Boolean
+    Private Function UpdateInDB(ByVal item As eBay.Service.Core.Soap.ItemType) As Boolean
 
         Dim value As Boolean = False
         Dim db As New cDatabase
@@ -325,13 +325,13 @@ Public Class cGetSellerEvents
         db.UpdateInit()
 
         ' Now Update
-        db.UpdateAdd("CurrentPrice", items.SellingStatus.CurrentPrice.Value)
-        db.UpdateAdd("BidCount", items.SellingStatus.BidCount)
-        db.UpdateAdd("WatchCount", items.WatchCount)
-        db.UpdateAdd("QuantitySold", items.SellingStatus.QuantitySold)
-        db.UpdateAdd("EndTime", items.ListingDetails.EndTime.ToUniversalTime.ToString)
+        db.UpdateAdd("CurrentPrice", item.SellingStatus.CurrentPrice.Value)
+        db.UpdateAdd("BidCount", item.SellingStatus.BidCount)
+        db.UpdateAdd("WatchCount", item.WatchCount)
+        db.UpdateAdd("QuantitySold", item.SellingStatus.QuantitySold)
+        db.UpdateAdd("EndTime", item.ListingDetails.EndTime.ToUniversalTime.ToString)
         Dim result As cDatabase.ResultType
-        result = db.UpdateWrite("Listings", " [listingid]='" & SqlText(items.ItemID) & "' AND [UserId]=" & CurrentUserID.ToString)
+        result = db.UpdateWrite("Listings", " [listingid]='" & SqlText(item.ItemID) & "' AND [UserId]=" & CurrentUserID.ToString)
 
         If result.RecordsAffected = 1 Then
             value = True
