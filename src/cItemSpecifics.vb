@@ -6,7 +6,6 @@ Public Class cItemSpecifics
         Dim ArrayId As Integer
         Dim ThisId As Object
         Dim A As cDatabase
-        Dim res As Boolean
         ArrayId = 0
         ' Slot 0 holds the primary category's specifics and slot 1 the secondary's. All three
         ' methods use this mapping.
@@ -60,10 +59,7 @@ Public Class cItemSpecifics
             AttCount = AttCount + 1
         Loop
         rstAttSet.Close()
-        res = (AttCount > 0)
-
-
-        Return res
+        Return (AttCount > 0)
     End Function
 
     Public Sub SaveItemSpecifics(ByVal SavedItemId As Long, ByVal ThisCategory As Long, ByVal Primary As Boolean)
