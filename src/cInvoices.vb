@@ -31,7 +31,6 @@ Public Class cInvoices
 
     Public Function SaveInvoiceDetails(ByVal InvoiceDetails As InvoiceDetailsType) As Integer
         Dim db As cDatabase
-        Dim n As Integer = 0
         db = New cDatabase
 
         db.UpdateInit()
@@ -54,8 +53,7 @@ Public Class cInvoices
 
         ' The row is matched on UserId, so each user keeps one invoice row. The return value is
         ' the affected record count.
-        n = db.UpdateOrCreateWrite("Invoices", "UserId=" & InvoiceDetails.UserId).RecordsAffected
-        Return n
+        Return db.UpdateOrCreateWrite("Invoices", "UserId=" & InvoiceDetails.UserId).RecordsAffected
 
     End Function
     Public Function GetInvoiceDetails(ByVal UserId As Long) As InvoiceDetailsType
