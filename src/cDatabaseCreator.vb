@@ -89,14 +89,10 @@ Public Class cDatabaseCreator
 
         Dim strSQL As String = "Alter TABLE " & TableName & " ADD COLUMN " & "[" & ColName & "] "
         Dim result As Boolean
-        Dim strtype As String
 
         result = True
 
-        strtype = ""
-        strtype = CreateDataType(ColType, ColSize)
-
-        strSQL += strtype
+        strSQL += CreateDataType(ColType, ColSize)
         Try
             cnn.Execute(strSQL)
         Catch ex As Exception
