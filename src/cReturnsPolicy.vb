@@ -50,10 +50,10 @@ Public Class cReturnsPolicy
     Dim mx As Integer
     Dim myRec As New ADODB.Recordset
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     Dim sqlstr As String = "Select * from Preferences where Preferences.userid=" & CurrentUserID.ToString & " AND preferences.preferenceid=" & CurrPrefId.ToString
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     myRec.Open(sqlstr)
     mx = myRec.Fields("MaxDispatch").Value
     MaxDispatch = mx
@@ -69,10 +69,10 @@ Public Class cReturnsPolicy
     Dim mx As Integer
     Dim myRec As New ADODB.Recordset
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     Dim sqlstr As String = "Select * from Preferences where Preferences.userid=" & CurrentUserID.ToString
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     myRec.Open(sqlstr)
     mx = myRec.Fields("MaxDispatch").Value
     MaxDispatch = mx
@@ -88,14 +88,14 @@ Public Class cReturnsPolicy
     Dim mPolicy As ReturnPolicyType
     Dim myRec As New ADODB.Recordset
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     Dim sqlstr As String = "Select * from Preferences where Preferences.userid=" & CurrentUserID.ToString & " AND preferences.preferenceid=" & CurrPrefId.ToString
     Dim sRefundOption As String
     Dim sReturnsAcceptedOption As String
     Dim sReturnsWithinOption As String
     Dim sShippingCostPaidByOption As String
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     myRec.Open(sqlstr)
     mPolicy = New ReturnPolicyType
     If myRec.EOF = False Then
@@ -123,14 +123,14 @@ Public Class cReturnsPolicy
     Dim mPolicy As ReturnPolicyType
     Dim myRec As New ADODB.Recordset
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     Dim sqlstr As String = "Select * from Preferences where Preferences.userid=" & CurrentUserID.ToString
     Dim sRefundOption As String
     Dim sReturnsAcceptedOption As String
     Dim sReturnsWithinOption As String
     Dim sShippingCostPaidByOption As String
     myRec.ActiveConnection = cnn
-    myRec.CursorType = 3
+    myRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     myRec.Open(sqlstr)
     mPolicy = New ReturnPolicyType
     ' rsFields gives Nothing for a null or unreadable field, and If turns that into an empty
