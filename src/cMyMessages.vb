@@ -38,7 +38,7 @@ Public Class cMyMessages
         Dim MailColl As New Collection
         Dim Rsg As New ADODB.Recordset
         Rsg.ActiveConnection = [Global].cnn
-        Rsg.CursorType = 3
+        Rsg.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         ' Only messages with no recorded reply are returned. MarkMessageAsRepliedTo sets the flag
         ' that takes a message out of this list.
         Dim SQL As String = "Select * from MyMsgsMessages WHERE ItemId='" & Replace(ItemId, "'", "''") & "'" _
@@ -250,7 +250,7 @@ Public Class cMyMessages
     Private Sub WriteAlertsToDB(ByVal Msgs As eBay.Service.Core.Soap.MyMessagesAlertTypeCollection)
         Dim rsg As New ADODB.Recordset
         rsg.ActiveConnection = [Global].cnn
-        rsg.CursorType = 3
+        rsg.CursorType = ADODB.CursorTypeEnum.adOpenStatic
 
         Dim sql As String
         Dim DB As New cDatabase
@@ -334,7 +334,7 @@ Public Class cMyMessages
     Private Sub WriteMessagesToDB(ByVal Msgs As eBay.Service.Core.Soap.MyMessagesMessageTypeCollection)
         Dim rsg As New ADODB.Recordset
         rsg.ActiveConnection = [Global].cnn
-        rsg.CursorType = 3
+        rsg.CursorType = ADODB.CursorTypeEnum.adOpenStatic
 
         Dim sql As String
         Dim DB As New cDatabase
