@@ -14,7 +14,7 @@ Public Class cScheduledListings
     Dim recs As Integer
     Dim mySRec As New ADODB.Recordset
     mySRec.ActiveConnection = cnn
-    mySRec.CursorType = 3
+    mySRec.CursorType = ADODB.CursorTypeEnum.adOpenStatic
     Dim iDB As New cDatabase
     Dim sql As String = "Select * from Schedules, ScheduleListings, tblsavedlistings where Schedules.ScheduleId=ScheduleListings.ScheduleId " & _
       "and Schedules.SavedItemId=tblsavedlistings.intSavedListingId and Listed=false"
