@@ -144,7 +144,7 @@ nextitem:
     Public Sub Initialize()
         Dim rs As New ADODB.Recordset
 
-        rs.CursorType = 3 'adOpenStatic
+        rs.CursorType = ADODB.CursorTypeEnum.adOpenStatic
         rs.ActiveConnection = cnn
 
 
