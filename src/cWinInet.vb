@@ -291,7 +291,7 @@ Public Class cWinInet
             Else
                 ' 0 is INTERNET_OPEN_TYPE_PRECONFIG: the system proxy settings are used when
                 ' neither a named proxy nor a direct connection is chosen.
-                lAccess = 0
+                lAccess = INTERNET_OPEN_TYPE_PRECONFIG
                 sProxy = ""
             End If
 
@@ -308,10 +308,10 @@ Public Class cWinInet
             If URL Like "https://*" Then
                 ' GetPort returns 0 when the URL names no port, so the scheme default is used
                 ' instead.
-                If lPort = 0 Then lPort = 443
+                If lPort = 0 Then lPort = INTERNET_DEFAULT_HTTPS_PORT
                 lServFlags = lServFlags Or INTERNET_FLAG_SECURE Or INTERNET_FLAG_IGNORE_CERT_CN_INVALID Or INTERNET_FLAG_IGNORE_CERT_DATE_INVALID
             Else
-                If lPort = 0 Then lPort = 80
+                If lPort = 0 Then lPort = INTERNET_DEFAULT_HTTP_PORT
             End If
 
             hReqOpen = 0
@@ -468,7 +468,7 @@ Public Class cWinInet
         Else
             ' 0 is INTERNET_OPEN_TYPE_PRECONFIG: the system proxy settings are used when neither a
             ' named proxy nor a direct connection is chosen.
-            lAccess = 0
+            lAccess = INTERNET_OPEN_TYPE_PRECONFIG
             sProxy = ""
         End If
 
@@ -488,10 +488,10 @@ Public Class cWinInet
 
         If URL Like "https://*" Then
             ' GetPort returns 0 when the URL names no port, so the scheme default is used instead.
-            If lPort = 0 Then lPort = 443
+            If lPort = 0 Then lPort = INTERNET_DEFAULT_HTTPS_PORT
             lServFlags = lServFlags Or INTERNET_FLAG_SECURE
         Else
-            If lPort = 0 Then lPort = 80
+            If lPort = 0 Then lPort = INTERNET_DEFAULT_HTTP_PORT
         End If
 
         hReqOpen = 0
