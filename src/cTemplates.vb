@@ -861,7 +861,7 @@ Public Class cTemplates
         ' The +1 drops one character after the end marker, the same as RemoveSection.
         Dim EndPos3 = InStr(TemplateHTML, "<!--End_of_Repeat_Section-->") + "<!--End_of_Repeat_Section-->".Length + 1
         Dim Temp2 = Mid(TemplateHTML, 1, StartPos1 - 1)
-        Temp2 = Temp2 & Mid(TemplateHTML, CType(EndPos3, Integer))
+        Temp2 = Temp2 & Mid(TemplateHTML, EndPos3)
         TemplateHTML = Temp2
 
         If TemplateItemTitles.PaymentDetails = "" Then
