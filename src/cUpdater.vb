@@ -19,26 +19,26 @@ Public Class cUpdater
 
         ' One recordset is reused: first for the EULA table, then for the Versions table after it
         ' is closed.
-        Dim conn As ADODB.Recordset = New ADODB.Recordset
+        Dim rs As ADODB.Recordset = New ADODB.Recordset
 
-        conn.ActiveConnection = [Global].cnn
-        conn.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
+        rs.ActiveConnection = [Global].cnn
+        rs.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
 
         Dim sql As String
 
         sql = "Select * from EULA"
 
-        conn.Open(sql)
+        rs.Open(sql)
 
         ' If the EULA table is empty or its address is null, Email stays "" and is still sent with
         ' the check.
-        If conn.EOF = False Then
-            If IsDBNull(conn.Fields("EmailAddress").Value) = False Then
-                Email = conn.Fields("EmailAddress").Value
+        If rs.EOF = False Then
+            If IsDBNull(rs.Fields("EmailAddress").Value) = False Then
+                Email = rs.Fields("EmailAddress").Value
             End If
         End If
 
-        conn.Close()
+        rs.Close()
 
         ws = New DalriRaWS.Service1
         Success = True
@@ -72,21 +72,21 @@ Public Class cUpdater
         End If
 
         Try
-            conn.ActiveConnection = [Global].cnn
-            conn.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
+            rs.ActiveConnection = [Global].cnn
+            rs.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
             sql = "Select * from Versions"
-            conn.Open(sql)
+            rs.Open(sql)
 
             ' If Versions has no row, CurrentVersions keeps whatever values it already held.
-            If conn.EOF = False Then
-                [Global].CurrentVersions.CategoriesVersion = cDatabase.GetVal(conn.Fields("CategoriesVersion").Value, cDatabase.OutputType.t_integer)
-                [Global].CurrentVersions.TemplatesVersion = cDatabase.GetVal(conn.Fields("TemplatesVersion").Value, cDatabase.OutputType.t_integer)
-                [Global].CurrentVersions.ItemSpecificsVersion = cDatabase.GetVal(conn.Fields("ItemSpecificsVersion").Value, cDatabase.OutputType.t_integer)
-                [Global].CurrentVersions.ShippingServicesVersion = cDatabase.GetVal(conn.Fields("ShippingServicesVersion").Value, cDatabase.OutputType.t_integer)
-                [Global].CurrentVersions.CalculatedShippingVersion = cDatabase.GetVal(conn.Fields("CalculatedShippingVersion").Value, cDatabase.OutputType.t_integer)
-                [Global].CurrentVersions.ShipToLocationVersion = cDatabase.GetVal(conn.Fields("ShipToLocationVersion").Value, cDatabase.OutputType.t_integer)
+            If rs.EOF = False Then
+                [Global].CurrentVersions.CategoriesVersion = cDatabase.GetVal(rs.Fields("CategoriesVersion").Value, cDatabase.OutputType.t_integer)
+                [Global].CurrentVersions.TemplatesVersion = cDatabase.GetVal(rs.Fields("TemplatesVersion").Value, cDatabase.OutputType.t_integer)
+                [Global].CurrentVersions.ItemSpecificsVersion = cDatabase.GetVal(rs.Fields("ItemSpecificsVersion").Value, cDatabase.OutputType.t_integer)
+                [Global].CurrentVersions.ShippingServicesVersion = cDatabase.GetVal(rs.Fields("ShippingServicesVersion").Value, cDatabase.OutputType.t_integer)
+                [Global].CurrentVersions.CalculatedShippingVersion = cDatabase.GetVal(rs.Fields("CalculatedShippingVersion").Value, cDatabase.OutputType.t_integer)
+                [Global].CurrentVersions.ShipToLocationVersion = cDatabase.GetVal(rs.Fields("ShipToLocationVersion").Value, cDatabase.OutputType.t_integer)
             End If
-            conn.Close()
+            rs.Close()
         Catch ex As Exception
             Success = False
         End Try
