@@ -144,11 +144,11 @@ Public Class cUploadItems
 
         Dim Success As Boolean = True
 
-        Dim connUploadFiles As ADODB.Recordset = New ADODB.Recordset
+        Dim rsUploadFiles As ADODB.Recordset = New ADODB.Recordset
         Try
 
-            connUploadFiles.ActiveConnection = [Global].cnn
-            connUploadFiles.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
+            rsUploadFiles.ActiveConnection = [Global].cnn
+            rsUploadFiles.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
 
             Dim sql As String = ""
 
@@ -156,7 +156,7 @@ Public Class cUploadItems
             ' are not selected either.
             sql = "Select * from UploadFiles where SentToServer=false and localitempicture <> ''"
 
-            connUploadFiles.Open(sql)
+            rsUploadFiles.Open(sql)
 
             Dim LocalFilename As String
             Dim ImageRot As Integer
@@ -170,26 +170,26 @@ Public Class cUploadItems
 
             Dim UploadID As Long
 
-            While connUploadFiles.EOF = False
+            While rsUploadFiles.EOF = False
 
                 ' ItemType 0 goes to the image path and 1 to the video path. Other values are left
                 ' unsent.
-                If connUploadFiles.Fields("ItemType").Value = 0 Then
+                If rsUploadFiles.Fields("ItemType").Value = 0 Then
                     LocalFilename = ""
                     ImageRot = 0
                     RemoteFilename = ""
-                    UploadID = connUploadFiles.Fields("UploadId").Value
+                    UploadID = rsUploadFiles.Fields("UploadId").Value
 
-                    If IsDBNull(connUploadFiles.Fields("LocalItemPicture").Value) = False Then
-                        LocalFilename = connUploadFiles.Fields("LocalItemPicture").Value
+                    If IsDBNull(rsUploadFiles.Fields("LocalItemPicture").Value) = False Then
+                        LocalFilename = rsUploadFiles.Fields("LocalItemPicture").Value
                     End If
 
-                    If IsDBNull(connUploadFiles.Fields("RemoteItemPicture").Value) = False Then
-                        RemoteFilename = connUploadFiles.Fields("RemoteItemPicture").Value
+                    If IsDBNull(rsUploadFiles.Fields("RemoteItemPicture").Value) = False Then
+                        RemoteFilename = rsUploadFiles.Fields("RemoteItemPicture").Value
                     End If
 
-                    If IsDBNull(connUploadFiles.Fields("Rotate").Value) = False Then
-                        ImageRot = connUploadFiles.Fields("Rotate").Value
+                    If IsDBNull(rsUploadFiles.Fields("Rotate").Value) = False Then
+                        ImageRot = rsUploadFiles.Fields("Rotate").Value
                     End If
 
                     ' A local file that no longer exists is still marked as sent, so the row drops
@@ -208,17 +208,17 @@ Public Class cUploadItems
                     Else
                         [Global].cnn.Execute("Update UploadFiles set [SentToServer]=true where UploadId=" & UploadID.ToString & " and RemoteItemPicture='" & Replace(RemoteFilename, "'", "''") & "'", [Global].RecordsAffected, -1)
                     End If
-                ElseIf connUploadFiles.Fields("ItemType").Value = 1 Then
+                ElseIf rsUploadFiles.Fields("ItemType").Value = 1 Then
                     LocalVideoFilename = ""
                     RemoteVideoFilename = ""
-                    UploadID = connUploadFiles.Fields("UploadId").Value
+                    UploadID = rsUploadFiles.Fields("UploadId").Value
 
-                    If IsDBNull(connUploadFiles.Fields("LocalItemPicture").Value) = False Then
-                        LocalVideoFilename = connUploadFiles.Fields("LocalItemPicture").Value
+                    If IsDBNull(rsUploadFiles.Fields("LocalItemPicture").Value) = False Then
+                        LocalVideoFilename = rsUploadFiles.Fields("LocalItemPicture").Value
                     End If
 
-                    If IsDBNull(connUploadFiles.Fields("RemoteItemPicture").Value) = False Then
-                        RemoteVideoFilename = connUploadFiles.Fields("RemoteItemPicture").Value
+                    If IsDBNull(rsUploadFiles.Fields("RemoteItemPicture").Value) = False Then
+                        RemoteVideoFilename = rsUploadFiles.Fields("RemoteItemPicture").Value
                     End If
 
                     VideoUploaded = False
@@ -231,14 +231,14 @@ Public Class cUploadItems
 
                 End If
 
-                connUploadFiles.MoveNext()
+                rsUploadFiles.MoveNext()
             End While
-            connUploadFiles.Close()
+            rsUploadFiles.Close()
 
         Catch ex As Exception
             Success = False
             Try
-                If connUploadFiles.State <> ADODB.ObjectStateEnum.adStateClosed Then connUploadFiles.Close()
+                If rsUploadFiles.State <> ADODB.ObjectStateEnum.adStateClosed Then rsUploadFiles.Close()
             Catch exClose As Exception
 
             End Try
