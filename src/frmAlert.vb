@@ -26,14 +26,14 @@ Public Class frmAlert
 
     End Sub
 
-    Private Sub frmExample_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmAlert_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Minimizing hides the window rather than leaving it minimized.
         If Me.WindowState = FormWindowState.Minimized Then
             Me.Hide()
         End If
     End Sub
 
-    Private Sub frmExample_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAlert_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FormWidth = Me.Width
         FormHeight = Me.Height
