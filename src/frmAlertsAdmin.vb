@@ -145,7 +145,7 @@ Public Class frmAlertsAdmin
         rs.Close()
     End Sub
 
-    Private Sub frmAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAlertsAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The arrays must exist before FillComboBoxes, which reads them at indexes 1 to 3.
         cbWatchingSounds = getControlArray(Me, "cboWatchingSound", "")
