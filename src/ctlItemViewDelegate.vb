@@ -501,7 +501,7 @@ Public Class ctlItemViewDelegate
 
     End Function
 
-    Private Sub ctlItemView_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub ctlItemViewDelegate_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
 
         ' Stops ticks from calling Invoke on a disposed control.
         ETTimer.Enabled = False
