@@ -128,7 +128,7 @@ Public Class frmAdmin
         End If
     End Sub
 
-    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblLogAlert.Click
+    Private Sub lblLogAlert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblLogAlert.Click
 
     End Sub
 
