@@ -574,39 +574,39 @@ Public Class frmBuyingAlert
     End Sub
 
     Public Sub RefreshBiddingItems2()
-        Dim rsWatchingItems As Recordset
-        rsWatchingItems = New Recordset
+        Dim rsBidding As Recordset
+        rsBidding = New Recordset
         Dim count As Integer = 0
 
-        rsWatchingItems.ActiveConnection = cnn
-        rsWatchingItems.CursorType = CursorTypeEnum.adOpenStatic
+        rsBidding.ActiveConnection = cnn
+        rsBidding.CursorType = CursorTypeEnum.adOpenStatic
         Dim sql As String
         sql = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
         sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " Order by Endtime"
 
-        rsWatchingItems.Open(sql)
-        If rsWatchingItems.EOF Then
-            rsWatchingItems.Close()
+        rsBidding.Open(sql)
+        If rsBidding.EOF Then
+            rsBidding.Close()
             Exit Sub
         End If
         count = 1
-        Do While Not rsWatchingItems.EOF And count <= BiddingItems.Count And count < 10
-            If BiddingItems(count) <> rsWatchingItems.Fields("bidList.ItemId").Value Then
-                rsWatchingItems.Close()
+        Do While Not rsBidding.EOF And count <= BiddingItems.Count And count < 10
+            If BiddingItems(count) <> rsBidding.Fields("bidList.ItemId").Value Then
+                rsBidding.Close()
                 ReloadBuyingItems()
                 Exit Sub
             End If
             count = count + 1
-            rsWatchingItems.MoveNext()
+            rsBidding.MoveNext()
         Loop
-        If (rsWatchingItems.EOF And count <= BiddingItems.Count) Or (Not rsWatchingItems.EOF And count > BiddingItems.Count) Then
-            rsWatchingItems.Close()
+        If (rsBidding.EOF And count <= BiddingItems.Count) Or (Not rsBidding.EOF And count > BiddingItems.Count) Then
+            rsBidding.Close()
             ReloadBuyingItems()
             Exit Sub
         End If
-        rsWatchingItems.MoveFirst()
-        rsWatchingItems.Close()
+        rsBidding.MoveFirst()
+        rsBidding.Close()
 
     End Sub
 
@@ -680,51 +680,51 @@ Public Class frmBuyingAlert
     End Sub
 
     Public Sub RefreshOutbidItems2()
-        Dim rsWatchingItems As Recordset
-        rsWatchingItems = New Recordset
+        Dim rsOutBid As Recordset
+        rsOutBid = New Recordset
         Dim count As Integer = 0
 
-        rsWatchingItems.ActiveConnection = cnn
-        rsWatchingItems.CursorType = CursorTypeEnum.adOpenStatic
+        rsOutBid.ActiveConnection = cnn
+        rsOutBid.CursorType = CursorTypeEnum.adOpenStatic
         Dim sql As String
         sql = "Select * from bidList,Items where items.itemid=bidlist.itemid and bidList.userid=" & CurrentUserID.ToString
         sql = sql & " AND (Endtime > #" & Now.ToUniversalTime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#) "
         sql = sql & " AND (HighBidderUserId <> '" & Replace(CurrentUserName, "'", "''") & "') "
         sql = sql & " Order by Endtime"
 
-        rsWatchingItems.Open(sql)
-        If rsWatchingItems.EOF Then
-            rsWatchingItems.Close()
+        rsOutBid.Open(sql)
+        If rsOutBid.EOF Then
+            rsOutBid.Close()
             Exit Sub
         End If
         count = 1
         ' Rows exist but nothing is shown yet, so the list is built from scratch instead of
         ' compared.
         If OutbidItems.Count = 0 Then
-            rsWatchingItems.Close()
+            rsOutBid.Close()
             ReloadOutBidItems()
             Exit Sub
         End If
-        Do While Not rsWatchingItems.EOF And count <= OutbidItems.Count And count < 10
+        Do While Not rsOutBid.EOF And count <= OutbidItems.Count And count < 10
             ' Ids are compared as strings.
             Dim st1 As String = OutbidItems(count)
-            Dim st2 As String = rsWatchingItems.Fields("bidList.ItemId").Value
+            Dim st2 As String = rsOutBid.Fields("bidList.ItemId").Value
             If st1 <> st2 Then
-                rsWatchingItems.Close()
+                rsOutBid.Close()
                 ReloadOutBidItems()
                 Exit Sub
             End If
             count = count + 1
 
-            rsWatchingItems.MoveNext()
+            rsOutBid.MoveNext()
         Loop
-        If (rsWatchingItems.EOF And count <= OutbidItems.Count) Or (Not rsWatchingItems.EOF And count > OutbidItems.Count) Then
-            rsWatchingItems.Close()
+        If (rsOutBid.EOF And count <= OutbidItems.Count) Or (Not rsOutBid.EOF And count > OutbidItems.Count) Then
+            rsOutBid.Close()
             ReloadOutBidItems()
             Exit Sub
         End If
-        rsWatchingItems.MoveFirst()
-        rsWatchingItems.Close()
+        rsOutBid.MoveFirst()
+        rsOutBid.Close()
     End Sub
 
     ''' <summary>
