@@ -127,24 +127,24 @@ Public Class frmBuyingAlert
 
     Public Sub RefreshAllItems()
 
-        Dim arrowcount As Integer = 0
+        Dim NextAlertIndex As Integer = 0
         Dim NextTime As Date = DateAdd(DateInterval.Year, 1, Now)
         Dim g As Integer
 
         ' The earliest-ending alert that is neither triggered nor cancelled is picked, so only one
         ' sound plays per call. NextTime starts one year ahead, so an alert ending later than that
-        ' is never picked, and arrowcount stays 0 when nothing qualifies. The collection is
+        ' is never picked, and NextAlertIndex stays 0 when nothing qualifies. The collection is
         ' 1-based.
         For g = 1 To AllAlertsCollection.Count
             If AllAlertsCollection(g).EndTime < NextTime And Not AllAlertsCollection(g).triggered And Not AllAlertsCollection(g).Cancelled Then
-                arrowcount = g
+                NextAlertIndex = g
                 NextTime = AllAlertsCollection(g).EndTime
             End If
         Next
 
         Dim bat As BuyingAlertType
-        g = arrowcount
-        If arrowcount > 0 Then
+        g = NextAlertIndex
+        If NextAlertIndex > 0 Then
             bat = CType(AllAlertsCollection(g), BuyingAlertType)
             If bat.AlertType = BuyingAlertsEnum.OutBid Then
                 If OutBidAlerts.AlertSound <> "" Then
