@@ -17,7 +17,7 @@ Public Class cRelistItem
     ''' Stores the relisted item's ID in RelistItemParentId on the Listings row of the original
     ''' listing. Quotes are doubled so the ID is a valid SQL string literal.
     ''' </summary>
-    Private Function SaveFees(ByVal OriginalItemId As String, ByVal ItemId As String, ByVal fees As eBay.Service.Core.Soap.FeeTypeCollection) As Boolean
+    Private Function SaveRelistedItemId(ByVal OriginalItemId As String, ByVal ItemId As String, ByVal fees As eBay.Service.Core.Soap.FeeTypeCollection) As Boolean
         '---------------------
         Dim db As New cDatabase
         db.UpdateInit()
@@ -43,7 +43,7 @@ Public Class cRelistItem
             ' After the call, ItemID holds the new listing's ID, while Item.ItemID still holds the
             ' original ID.
             Dim ItemId As String = Call_Renamed.ItemID
-            SaveFees(Item.ItemID, ItemId, fees)
+            SaveRelistedItemId(Item.ItemID, ItemId, fees)
             Return fees
         Catch ex As Exception
             Return Nothing
