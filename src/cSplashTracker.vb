@@ -127,14 +127,14 @@ Public Class cSplashTracker
         Return sSortTerm
     End Function
     Public Function DownloadStats() As DalriRa.DalriRaWS.SplashTrackerType()
-        Dim ebay As New DalriRaWS.Service1
+        Dim ws As New DalriRaWS.Service1
         ' 30000 ms is 30 seconds. Any failure falls through and returns Nothing, which
         ' DownloadStatsIntoDB treats as zero rows.
-        ebay.Timeout = 30000
+        ws.Timeout = 30000
 
         Try
 
-            Return ebay.GetSplashTrackerStats(CurrentUserName)
+            Return ws.GetSplashTrackerStats(CurrentUserName)
         Catch exp As Exception
 
         End Try
