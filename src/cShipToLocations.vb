@@ -75,15 +75,15 @@ Public Class cShipToLocations
     ''' untouched, if the call throws or returns Nothing.
     ''' </summary>
     Public Function RefreshShipToLocations() As Boolean
-        Dim aa As New DalriRaWS.Service1
+        Dim ws As New DalriRaWS.Service1
 
         Dim MirrorSetup As Boolean = False
 
-        aa.Timeout = 30000
+        ws.Timeout = 30000
 
         Dim ShipToLocationWebService() As DalriRaWS.ShipToLocationsType
         Try
-            ShipToLocationWebService = aa.GetShipToLocations
+            ShipToLocationWebService = ws.GetShipToLocations
         Catch ex As Exception
             Return False
         End Try
