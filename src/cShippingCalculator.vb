@@ -155,14 +155,14 @@ TryAgainMirror:
     ''' the service call reaches the caller.
     ''' </summary>
     Private Shared Function RefreshShippingPackageServiceMapping() As Boolean
-        Dim aa As New DalriRaWS.Service1
+        Dim ws As New DalriRaWS.Service1
 
         Dim MirrorSetup As Boolean = False
 
         ' The timeout is in milliseconds, so this is 30 seconds.
-        aa.Timeout = 30000
+        ws.Timeout = 30000
 
-        Dim ShipPackagesWebService() As DalriRaWS.ShipPackageServiceMappingType = aa.GetShipPackageServiceMapping
+        Dim ShipPackagesWebService() As DalriRaWS.ShipPackageServiceMappingType = ws.GetShipPackageServiceMapping
 
         Dim d As New cDatabase
         Dim loopcount As Integer = 0
@@ -193,13 +193,13 @@ TryAgainMirror:
     ''' RefreshShippingPackageServiceMapping.
     ''' </summary>
     Private Shared Function RefreshShippingPackages() As Boolean
-        Dim aa As New DalriRaWS.Service1
+        Dim ws As New DalriRaWS.Service1
 
         Dim MirrorSetup As Boolean = False
 
-        aa.Timeout = 30000
+        ws.Timeout = 30000
 
-        Dim ShipPackagesWebService() As DalriRaWS.ShipPackagesType = aa.GetShipPackages
+        Dim ShipPackagesWebService() As DalriRaWS.ShipPackagesType = ws.GetShipPackages
 
         Dim d As New cDatabase
         Dim loopcount As Integer = 0
