@@ -90,12 +90,12 @@ Public Class cTemplates
 
         Dim VideoText As String = ""
 
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
+        Dim ws As New DalriRa.DalriRaWS.Service1()
         Dim HTMLOK As Boolean = False
 
         Try
-            AS1AZ.Timeout = 30000
-            VideoText = AS1AZ.GetVideoHTML()
+            ws.Timeout = 30000
+            VideoText = ws.GetVideoHTML()
 
             If VideoText <> "" Then
                 ' TemplateInfo is kept as one row: the update runs first, and a new row is
@@ -130,13 +130,13 @@ Public Class cTemplates
         ' The tracker HTML is cached in DalriRaTracker and fetched only while that is empty.
         If DalriRaTracker = "" Then
 
-            Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
+            Dim ws As New DalriRa.DalriRaWS.Service1()
             Dim HTMLOK As Boolean = False
             Dim TrackerText As String = ""
 
             Try
-                AS1AZ.Timeout = 30000
-                TrackerText = AS1AZ.GetTrackerHTML()
+                ws.Timeout = 30000
+                TrackerText = ws.GetTrackerHTML()
 
                 If TrackerText <> "" Then
                     Dim strSQL As String = "Update TemplateInfo set [DalriRaTracker]='" & Replace(TrackerText, "'", "''") & "'"
@@ -172,12 +172,12 @@ Public Class cTemplates
     Public Shared Function GetGalleryView() As Boolean
         Dim galleryView As String = ""
 
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
+        Dim ws As New DalriRa.DalriRaWS.Service1()
         Dim HTMLOK As Boolean = False
 
         Try
-            AS1AZ.Timeout = 30000
-            galleryView = AS1AZ.GetGalleryViewHTML
+            ws.Timeout = 30000
+            galleryView = ws.GetGalleryViewHTML
 
             If galleryView <> "" Then
                 Dim strSQL As String = "Update TemplateInfo set [MultiPicsIndex]='" & Replace(galleryView, "'", "''") & "'"
@@ -217,12 +217,12 @@ Public Class cTemplates
     Public Shared Function GetGalleryView24() As Boolean
         Dim galleryView As String = ""
 
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
+        Dim ws As New DalriRa.DalriRaWS.Service1()
         Dim HTMLOK As Boolean = False
 
         Try
-            AS1AZ.Timeout = 30000
-            galleryView = AS1AZ.GetGalleryView24HTML
+            ws.Timeout = 30000
+            galleryView = ws.GetGalleryView24HTML
 
             If galleryView <> "" Then
                 Dim strSQL As String = "Update TemplateInfo set [nvGallery24]='" & Replace(galleryView, "'", "''") & "'"
@@ -248,15 +248,15 @@ Public Class cTemplates
     End Function
 
     Function LoadAllTemplates(ByVal LastUpdate As Date, ByVal FullDetails As Boolean) As DalriRa.DalriRaWS.TemplateType()
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
+        Dim ws As New DalriRa.DalriRaWS.Service1()
 
         ' The date goes to the service as a two-digit year, month and day joined by slashes.
         Dim LastUpdateString As String = Format(LastUpdate, "yy/MM/dd")
 
         Try
             ' The full list gets a 120 s limit; the single-fragment calls use 30 s.
-            AS1AZ.Timeout = 120000
-            LoadAllTemplates = AS1AZ.GetAllTemplates(LastUpdateString, FullDetails, CurrentUserName)
+            ws.Timeout = 120000
+            LoadAllTemplates = ws.GetAllTemplates(LastUpdateString, FullDetails, CurrentUserName)
         Catch ex As Exception
             MsgBox2.MsgBox3(ex.Message, "cTemplates.LoadAllTemplates", MsgBox2.MsgType.eBayError)
             Return Nothing
@@ -277,11 +277,11 @@ Public Class cTemplates
     End Function
 
     Function LoadCategories() As Boolean
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
-        AS1AZ.Timeout = 30000
+        Dim ws As New DalriRa.DalriRaWS.Service1()
+        ws.Timeout = 30000
         Dim Categories As DalriRa.DalriRaWS.CategoryType()
         Try
-            Categories = AS1AZ.GetListOfCategories()
+            Categories = ws.GetListOfCategories()
         Catch ex As Exception
             Return False
         End Try
@@ -317,13 +317,13 @@ Public Class cTemplates
     Function LoadTemplatesPopular(ByVal NumToReturn As Integer) As DalriRa.DalriRaWS.TemplateType()
         ' Retrieves list of most popular templates as array of templates
 
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
-        AS1AZ.Timeout = 60000
+        Dim ws As New DalriRa.DalriRaWS.Service1()
+        ws.Timeout = 60000
 
         Dim AS1T As DalriRa.DalriRaWS.TemplateType()
 
         Try
-            AS1T = AS1AZ.GetPopularTemplates(NumToReturn)
+            AS1T = ws.GetPopularTemplates(NumToReturn)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -348,11 +348,11 @@ Public Class cTemplates
             TemplatesArray(ctr) = SelectedTemplates(ctr).TemplateId
         Next
 
-        Dim AS1AZ As New DalriRa.DalriRaWS.Service1()
-        AS1AZ.Timeout = 60000
+        Dim ws As New DalriRa.DalriRaWS.Service1()
+        ws.Timeout = 60000
         Dim AS1Ts As DalriRa.DalriRaWS.TemplateType()
         Try
-            AS1Ts = AS1AZ.GetTemplatesFromList(TemplatesArray)
+            AS1Ts = ws.GetTemplatesFromList(TemplatesArray)
         Catch ex As Exception
             Return False
         End Try
