@@ -320,19 +320,19 @@ Public Class cTemplates
         Dim ws As New DalriRa.DalriRaWS.Service1()
         ws.Timeout = 60000
 
-        Dim AS1T As DalriRa.DalriRaWS.TemplateType()
+        Dim templates As DalriRa.DalriRaWS.TemplateType()
 
         Try
-            AS1T = ws.GetPopularTemplates(NumToReturn)
+            templates = ws.GetPopularTemplates(NumToReturn)
         Catch ex As Exception
             Return Nothing
         End Try
 
         ' An upper bound of 0 means a single element, and that is treated the same as no
         ' templates.
-        If AS1T.GetUpperBound(0) = 0 Then Return Nothing
+        If templates.GetUpperBound(0) = 0 Then Return Nothing
 
-        LoadTemplatesPopular = AS1T
+        LoadTemplatesPopular = templates
 
     End Function
 
@@ -350,14 +350,14 @@ Public Class cTemplates
 
         Dim ws As New DalriRa.DalriRaWS.Service1()
         ws.Timeout = 60000
-        Dim AS1Ts As DalriRa.DalriRaWS.TemplateType()
+        Dim templates As DalriRa.DalriRaWS.TemplateType()
         Try
-            AS1Ts = ws.GetTemplatesFromList(TemplatesArray)
+            templates = ws.GetTemplatesFromList(TemplatesArray)
         Catch ex As Exception
             Return False
         End Try
 
-        Dim result As Boolean = SaveTemplates(AS1Ts)
+        Dim result As Boolean = SaveTemplates(templates)
         Return result
     End Function
 
