@@ -38,10 +38,7 @@ Public Class cTemplates
 
     Public Shared Function getTemplate(ByVal templateId As Integer) As String
         ' Load Template from DB
-        Dim tempString As String
-
-        tempString = cDatabase.GetScalar("Select TemplateString from tblTemplates where templateId=" & templateId).ToString
-        Return tempString
+        Return cDatabase.GetScalar("Select TemplateString from tblTemplates where templateId=" & templateId).ToString
     End Function
 
     Public Shared Function getGalleryTextNew() As String
@@ -310,8 +307,7 @@ Public Class cTemplates
 
         If templates Is Nothing Then Return False
 
-        Dim RetrieveOK As Boolean = RetrieveTemplates(templates)
-        Return RetrieveOK
+        Return RetrieveTemplates(templates)
     End Function
 
     Function LoadTemplatesPopular(ByVal NumToReturn As Integer) As DalriRa.DalriRaWS.TemplateType()
@@ -357,15 +353,12 @@ Public Class cTemplates
             Return False
         End Try
 
-        Dim result As Boolean = SaveTemplates(templates)
-        Return result
+        Return SaveTemplates(templates)
     End Function
 
     Shared Function ConvertToLocal(ByVal picfilename As String) As String
-        Dim newFilename As String = ""
         ' Every ".html" in the name becomes ".jpg"; for example, "blue.html" gives "blue.jpg".
-        newFilename = Replace(picfilename, ".html", ".jpg")
-        Return newFilename
+        Return Replace(picfilename, ".html", ".jpg")
     End Function
 
     Function SaveTemplates(ByVal templates As DalriRa.DalriRaWS.TemplateType()) As Boolean
