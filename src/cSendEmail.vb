@@ -19,8 +19,7 @@ Public Class cSendEmail
         myMessage.IsBodyHtml = True
         For Each myfile As String In fileList
           If myfile <> "" Then
-            Dim sFiles As New System.Net.Mail.Attachment(myfile)
-            myMessage.Attachments.Add(sFiles)
+            myMessage.Attachments.Add(New System.Net.Mail.Attachment(myfile))
           End If
         Next
         Using myMailer As New System.Net.Mail.SmtpClient
@@ -51,8 +50,7 @@ Public Class cSendEmail
       myMessage.Priority = System.Net.Mail.MailPriority.High
       myMessage.IsBodyHtml = True
       If file <> "" Then
-        Dim files As New System.Net.Mail.Attachment(file)
-        myMessage.Attachments.Add(files)
+        myMessage.Attachments.Add(New System.Net.Mail.Attachment(file))
       End If
       Using myMailer As New System.Net.Mail.SmtpClient
       myMailer.Credentials = New NetworkCredential("support@mailer.example", "SMTP_PASSWORD")
