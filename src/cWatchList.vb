@@ -44,10 +44,8 @@ Public Class cWatchList
                 Return wl
             End Try
 
-            Dim iwatchlistcount As Integer = apiCall.WatchListCount
-            Dim iwatchlistmaximum As Integer = apiCall.WatchListMaximum
-            wl.WatchListCount = iwatchlistcount
-            wl.WatchListMaximum = iwatchlistmaximum
+            wl.WatchListCount = apiCall.WatchListCount
+            wl.WatchListMaximum = apiCall.WatchListMaximum
 
             Return wl
         Catch ex As Exception
@@ -68,12 +66,10 @@ Public Class cWatchList
                 Return wl
             End Try
 
-            Dim iwatchlistcount As Integer = api.WatchListCount
-            Dim iwatchlistmaximum As Integer = api.WatchListMaximum
             ' This is the number of IDs sent, not a per-item confirmation.
             wl.NumberAdded = ItemIDs.Count
-            wl.WatchListCount = iwatchlistcount
-            wl.WatchListMaximum = iwatchlistmaximum
+            wl.WatchListCount = api.WatchListCount
+            wl.WatchListMaximum = api.WatchListMaximum
 
             Return wl
         Catch ex As Exception
@@ -93,11 +89,9 @@ Public Class cWatchList
                 wl.NumberAdded = 0
                 Return wl
             End Try
-            Dim iwatchlistcount As Integer = api.WatchListCount
-            Dim iwatchlistmaximum As Integer = api.WatchListMaximum
             wl.NumberAdded = ItemIDs.Count
-            wl.WatchListCount = iwatchlistcount
-            wl.WatchListMaximum = iwatchlistmaximum
+            wl.WatchListCount = api.WatchListCount
+            wl.WatchListMaximum = api.WatchListMaximum
 
             ' Rows are only flagged after the API call succeeds, and they are never deleted, so
             ' IsInWatchList stops matching them.
@@ -203,11 +197,9 @@ Public Class cWatchList
                 Return wl
             End Try
 
-            Dim iwatchlistcount As Integer = api.WatchListCount
-            Dim iwatchlistmaximum As Integer = api.WatchListMaximum
             wl.NumberAdded = ItemIDs.Count
-            wl.WatchListCount = iwatchlistcount
-            wl.WatchListMaximum = iwatchlistmaximum
+            wl.WatchListCount = api.WatchListCount
+            wl.WatchListMaximum = api.WatchListMaximum
 
             Return wl
         Catch ex As Exception
