@@ -25,7 +25,7 @@ Public Class cUploadImage
         Dim tmpImage As Image
         tmpImage = Image.FromFile(ImageFilename)
 
-        Dim ImageFlanc As LoadThumbsAndRotate = New LoadThumbsAndRotate
+        Dim LoadThumbs As LoadThumbsAndRotate = New LoadThumbsAndRotate
         Dim Resize As Boolean = False
 
         If tmpImage.Width > tmpImage.Height Then
@@ -43,12 +43,12 @@ Public Class cUploadImage
 
         If Resize Then
             If tmpImage.Width > tmpImage.Height Then
-                ResizedImage = ImageFlanc.LoadImageAndRotate(tmpImage, [Global].ResizeSizeX, 0, ExifReader.Orientations.Undefined)
+                ResizedImage = LoadThumbs.LoadImageAndRotate(tmpImage, [Global].ResizeSizeX, 0, ExifReader.Orientations.Undefined)
             Else
-                ResizedImage = ImageFlanc.LoadImageAndRotate(tmpImage, 0, [Global].ResizeSizeX, ExifReader.Orientations.Undefined)
+                ResizedImage = LoadThumbs.LoadImageAndRotate(tmpImage, 0, [Global].ResizeSizeX, ExifReader.Orientations.Undefined)
             End If
         Else
-            ResizedImage = ImageFlanc.RotateForOrientation(tmpImage, ExifReader.Orientations.Undefined)
+            ResizedImage = LoadThumbs.RotateForOrientation(tmpImage, ExifReader.Orientations.Undefined)
         End If
 
         ' The image is always re-encoded as JPEG, even when no resize is done.
