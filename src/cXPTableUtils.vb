@@ -9,7 +9,7 @@ Public Class cXPTableUtils
     Public Structure ColType
         Dim ColIndex As Integer
         Dim ColName As String
-        Dim r As ColumnType
+        Dim ColKind As ColumnType
         Dim ColTag As String
     End Structure
 
@@ -35,7 +35,7 @@ Public Class cXPTableUtils
             Colj.ColName = ColModel.Columns(i).Text
             ' Matches the exact runtime type name. Any other type gets 0, which is not a
             ' ColumnType member.
-            Colj.r = ConvertToType(ColModel.Columns(i).GetType.ToString)
+            Colj.ColKind = ConvertToType(ColModel.Columns(i).GetType.ToString)
             Colj.ColTag = ColModel.Columns(i).ToolTipText
             Col.Add(Colj)
         Next
@@ -78,6 +78,6 @@ Public Class cXPTableUtils
 
     Public Function GetColType(ByVal index As Integer) As ColumnType
         ' Index is the list position, equal to ColIndex. An index out of range throws.
-        Return Col(index).r
+        Return Col(index).ColKind
     End Function
 End Class
