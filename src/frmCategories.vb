@@ -49,7 +49,7 @@ Public Class frmCategories
     ''' Bound to SelectedValueChanged, so it also runs when the selection is set in code. The
     ''' pre-selection cascade depends on that.
     ''' </summary>
-    Private Sub Cat1_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat1.SelectedValueChanged
+    Private Sub Cat1_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat1.SelectedValueChanged
         ' Clearing or resetting the box can raise the event with no item selected.
         If Me.Cat1.SelectedItem Is Nothing Then Exit Sub
         Try
@@ -103,7 +103,7 @@ Public Class frmCategories
         End Try
     End Sub
 
-    Private Sub Cat2_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat2.SelectedIndexChanged
+    Private Sub Cat2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat2.SelectedIndexChanged
         ' Clearing Cat2 from Cat1's handler can raise this event with no selection. The member
         ' access on Nothing then throws, and the Catch ends the handler.
         Try
@@ -153,7 +153,7 @@ Public Class frmCategories
         End Try
     End Sub
 
-    Private Sub Cat3_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat3.SelectedIndexChanged
+    Private Sub Cat3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat3.SelectedIndexChanged
         Try
             Me.Cat4.Items.Clear()
             Me.Cat4.Text = "Select 4th Level Category"
@@ -194,7 +194,7 @@ Public Class frmCategories
         End Try
     End Sub
 
-    Private Sub Cat4_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat4.SelectedIndexChanged
+    Private Sub Cat4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat4.SelectedIndexChanged
         Try
             Me.Cat5.Items.Clear()
             Me.Cat5.Text = "Select 5th Level Category"
@@ -234,7 +234,7 @@ Public Class frmCategories
 
     End Sub
 
-    Private Sub Cat5_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat5.SelectedIndexChanged
+    Private Sub Cat5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat5.SelectedIndexChanged
         Try
             Me.Cat6.Items.Clear()
             Me.Cat6.Text = "Select 6th Level Category"
@@ -273,7 +273,7 @@ Public Class frmCategories
 
     End Sub
 
-    Private Sub Cat6_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat6.SelectedIndexChanged
+    Private Sub Cat6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cat6.SelectedIndexChanged
         Try
             Dim currentcat As Categories = Me.Cat6.SelectedItem
             CategoryID = currentcat.catid
