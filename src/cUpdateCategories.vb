@@ -43,9 +43,9 @@ Public Class cUpdateCategories
             For Each c In catAry
                 ' Reserve price values come from the whole response, so every row gets the same
                 ' pair.
-                Dim nocr As Boolean = apicall.ApiResponse.ReservePriceAllowed
+                Dim reserveAllowed As Boolean = apicall.ApiResponse.ReservePriceAllowed
                 ' Level 1 categories are stored with ParentID 0.
-                sql = "INSERT INTO Categories([CategoryID],[Level],[Name],[ParentID],[Leaf],[BestOfferEnabled],[ReservePriceAllowed],[MinimumReservePrice],[intSiteid]) VALUES(" & c.CategoryID & "," & c.CategoryLevel & ",'" & Replace(c.CategoryName, "'", "''") & "'," & IIf(c.CategoryLevel = 1, "0", c.CategoryParentID(0)) & "," & c.LeafCategory & "," & c.BestOfferEnabled & "," & nocr & "," & apicall.ApiResponse.MinimumReservePrice & "," & Context.Site & ")"
+                sql = "INSERT INTO Categories([CategoryID],[Level],[Name],[ParentID],[Leaf],[BestOfferEnabled],[ReservePriceAllowed],[MinimumReservePrice],[intSiteid]) VALUES(" & c.CategoryID & "," & c.CategoryLevel & ",'" & Replace(c.CategoryName, "'", "''") & "'," & IIf(c.CategoryLevel = 1, "0", c.CategoryParentID(0)) & "," & c.LeafCategory & "," & c.BestOfferEnabled & "," & reserveAllowed & "," & apicall.ApiResponse.MinimumReservePrice & "," & Context.Site & ")"
                 cnn.Execute(sql, x)
             Next
             cnn.CommitTrans()
