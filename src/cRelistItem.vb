@@ -38,11 +38,11 @@ Public Class cRelistItem
         Context = cContext.Context
 
         Try
-            Dim Call_Renamed As New eBay.Service.Call.RelistItemCall(Context)
-            Dim fees As eBay.Service.Core.Soap.FeeTypeCollection = Call_Renamed.RelistItem(Item)
+            Dim apiCall As New eBay.Service.Call.RelistItemCall(Context)
+            Dim fees As eBay.Service.Core.Soap.FeeTypeCollection = apiCall.RelistItem(Item)
             ' After the call, ItemID holds the new listing's ID, while Item.ItemID still holds the
             ' original ID.
-            Dim ItemId As String = Call_Renamed.ItemID
+            Dim ItemId As String = apiCall.ItemID
             SaveRelistedItemId(Item.ItemID, ItemId, fees)
             Return fees
         Catch ex As Exception
