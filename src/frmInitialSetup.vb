@@ -35,7 +35,7 @@ Public Class frmInitialSetup
         startChecks()
     End Sub
 
-    Private Sub frmAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInitialSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cSkinForm.SkinForm(Me)
 
         InitializeTable()
