@@ -54,7 +54,7 @@ Public Class frmProSetup
         XPTable.HeaderRenderer = r2
 
     End Sub
-    Private Sub frmAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmProSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cSkinForm.SkinForm(Me)
 
         InitializeTable()
