@@ -140,16 +140,18 @@ Public Class SearchTests
         Listing("Gold proof coin", "1001", 50, ListingTypeCodeType.FixedPriceItem)
         Dim camera As String = Listing("Digital camera with lens", "2002", 30, ListingTypeCodeType.FixedPriceItem)
         Dim frm As frmSearch = OpenSearchGrid("coin")
-        Dim t As New Timer With {.Interval = 1}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               frm.cmbPreviousSearches.Text = "camera"
-                               Click(frm, "SearchButton_Click")
-                           End Sub
+        ' The second search starts when the first fill shows its match count, before its rows: the point
+        ' where a click let through by the fill's DoEvents would run it, but without waiting on a timer.
+        Dim started As Boolean = False
+        AddHandler frm.lblNumMatches.TextChanged, Sub()
+                                                      If started Then Return
+                                                      started = True
+                                                      frm.cmbPreviousSearches.Text = "camera"
+                                                      Click(frm, "SearchButton_Click")
+                                                  End Sub
         Try
-            t.Start()
             Click(frm, "SearchButton_Click")
-            Assert.False(t.Enabled)
+            Assert.True(started)
             Assert.Equal({camera}, Enumerable.Range(0, frm.TableModel1.Rows.Count).Select(Function(r) frm.TableModel1(r, 7).Text))
         Finally
             frm.Close()
