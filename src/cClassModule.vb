@@ -331,6 +331,9 @@ Public Class cItem
 
         End If
         m_ShippingDetails.InsuranceOption = InsuranceOption
+        If m_ShippingDetails.InsuranceFee Is Nothing Then
+            m_ShippingDetails.InsuranceFee = New AmountType()
+        End If
         m_ShippingDetails.InsuranceFee.Value = InsuranceFee
         ' The listing currency takes precedence. The Currency argument is used only while
         ' m_ListingCurrency is still the enum's zero value.

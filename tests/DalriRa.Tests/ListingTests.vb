@@ -394,4 +394,14 @@ Public Class ListingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AnItemsInsuranceFeeIsSentInTheListingCurrency()
+        Dim item As New cItem
+        item.m_ListingCurrency = CurrencyCodeType.GBP
+        item.AddInsuranceOptions(InsuranceOptionCodeType.Optional, 1.5, CurrencyCodeType.USD)
+        item.CreateItem()
+        Assert.Equal(1.5, item.m_Item.ShippingDetails.InsuranceFee.Value)
+        Assert.Equal(CurrencyCodeType.GBP, item.m_Item.ShippingDetails.InsuranceFee.currencyID)
+    End Sub
+
 End Class
