@@ -386,7 +386,7 @@ Public Class frmScheduleListings
                 TableModel2(row, 1).Image = My.Resources.FreeEditIcon_24x24
             End If
 
-            TableModel2(row, 8).Image = My.Resources.DeleteIcon_96x24
+            TableModel2(row, 12).Image = My.Resources.DeleteIcon_96x24
             TableModel2(row, 9).Checked = rst.Fields("Listed").Value
             ' Del is enabled only while there is no ListingId. XPTable2_Click checks Enabled
             ' before deleting.
