@@ -1400,9 +1400,9 @@ Public Class cTemplates
 
                                 ' Set WIDTH_HEIGHT replacements based
                                 If SelectedRPics(ctr).PicImage.Width > SelectedRPics(ctr).PicImage.Height Then
-                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & (ctr + 1).ToString & "}", " width=""100"" ")
+                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & ImageCtr1.ToString & "}", " width=""100"" ")
                                 Else
-                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & (ctr + 1).ToString & "}", " height=""100"" ")
+                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & ImageCtr1.ToString & "}", " height=""100"" ")
                                 End If
 
                                 ImageCtr1 = ImageCtr1 + 1
@@ -1430,9 +1430,9 @@ Public Class cTemplates
 
                                 ' Set WIDTH_HEIGHT replacements based
                                 If SelectedRPics(ctr).PicImage.Width > SelectedRPics(ctr).PicImage.Height Then
-                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & (ctr + 1).ToString & "}", " width=""100"" ")
+                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & ImageCtr1.ToString & "}", " width=""100"" ")
                                 Else
-                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & (ctr + 1).ToString & "}", " height=""100"" ")
+                                    MultiPicsPart = Replace(MultiPicsPart, "{WIDTH_HEIGHT_" & ImageCtr1.ToString & "}", " height=""100"" ")
                                 End If
 
                                 ImageCtr1 = ImageCtr1 + 1

@@ -372,6 +372,28 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub PicturesInSlotsApartEachTakeTheSizeOfTheirOwnGalleryImage()
+        Dim dir As String = NewDataFolder("listing")
+        ' A gallery fragment from the web service whose images carry a size token each.
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("MultiPicsIndex", "<div><img src=""{MAIN_IMAGE_FILENAME}""><!--image_1<img src=""{IMAGE_1}""{WIDTH_HEIGHT_1}>--><!--image_2<img src=""{IMAGE_2}""{WIDTH_HEIGHT_2}>--></div>")
+        db.UpdateOrCreateWrite("TemplateInfo")
+        ' Pictures in slots 0 and 2, as Store Item builds the description from them.
+        Dim pics(23) As cAddItem.MultiPicsType
+        For Each slot As Integer In {0, 2}
+            Dim f As String = IO.Path.Combine(dir, slot & "_resized.jpg")
+            Dim img As New Drawing.Bitmap(64, 48)
+            img.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+            pics(slot) = New cAddItem.MultiPicsType With {.Filename = f, .LocalFilename = f, .PicImage = img}
+        Next
+        Dim html As String = New cTemplates().AddTemplateItemMultiPics(New cTemplates.TemplateItemType With {.AuctionTitle = "Silver penny coin", .MainText = "A fine penny."}, pics, "<html>{AUCTION_TITLE}{MP_TEXT}{IMAGE_GALLERY}</html>", False, False)
+        ' The second picture is the gallery's second image, and it is sized as the first is.
+        Assert.DoesNotContain("{WIDTH_HEIGHT_", html)
+        Assert.Equal(2, html.Split({"boxes.png"" width=""100"" >"}, StringSplitOptions.None).Length - 1)
+    End Sub
+
+    <Fact>
     Public Sub ScheduledItemsListTheUsersSavedListings()
         NewDataFolder("listing")
         Dim db As New cDatabase
