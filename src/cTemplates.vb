@@ -1018,10 +1018,10 @@ Public Class cTemplates
         ctr = 0
         UploadedVideoFilename = ""
         ImgSendOk = True
-        If DescrItems Is Nothing Then Return False
+        If DescrItems Is Nothing Then Return ""
         ' An upper bound of 0 means one element, which the loops below would skip, so it is
         ' treated as nothing to render.
-        If UBound(DescrItems) = 0 Then Return False
+        If UBound(DescrItems) = 0 Then Return ""
 
         If System.IO.File.Exists(DescrItems(ctr).PicImageFilename) = False Then
             Return ""

@@ -394,6 +394,15 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub AMultipleItemsTemplateWithNoItemsBuildsNoDescription()
+        NewDataFolder("listing")
+        ' No items (none, or the spare last slot alone): no description is built, as for a missing picture.
+        Dim titles As New cTemplates.TemplateItemType With {.AuctionTitle = "Silver penny coin"}
+        Assert.Equal("", New cTemplates().AddTemplateItemMultiItems(titles, Nothing, "<html>{AUCTION_TITLE}</html>", True, False))
+        Assert.Equal("", New cTemplates().AddTemplateItemMultiItems(titles, New cTemplates.DescItemsType(0) {}, "<html>{AUCTION_TITLE}</html>", True, False))
+    End Sub
+
+    <Fact>
     Public Sub ScheduledItemsListTheUsersSavedListings()
         NewDataFolder("listing")
         Dim db As New cDatabase
