@@ -456,7 +456,7 @@ Public Class cTemplates
             tTemplate.Version = rs.Fields("Version").Value
             tTemplate.TemplateId = rs.Fields("TemplateId").Value
             tTemplate.CatId = rs.Fields("CatId").Value
-            tTemplate.Keywords = rs.Fields("Keywords").Value
+            tTemplate.Keywords = IIf(rs.Fields("Keywords").Value Is DBNull.Value, "", rs.Fields("Keywords").Value)
             GetAllTemplates.SetValue(New DalriRa.DalriRaWS.TemplateType, ctr)
             GetAllTemplates.SetValue(tTemplate, ctr)
             ctr = ctr + 1

@@ -286,6 +286,18 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub ATemplateDownloadedWithoutKeywordsIsListedWithAllTemplates()
+        NewDataFolder("listing")
+        ' A catalogue entry that carries no keywords, stored as the template download stores it.
+        Dim t As New DalriRaWS.TemplateType With {.TemplateId = 5, .CatId = 1, .TemplateFilename = "/Plain/Boxes.html", .PicFilename = "/Plain/Boxes.jpg", .TemplateString = "<html></html>"}
+        Assert.True(New cTemplates().SaveTemplates({t}))
+        ' As Choose Template's Load all Template Thumbnails reads them.
+        Dim all As DalriRaWS.TemplateType() = New cTemplates().GetAllTemplates
+        Assert.Equal(5, CInt(all(0).TemplateId))
+        Assert.Equal("", all(0).Keywords)
+    End Sub
+
+    <Fact>
     Public Sub ATemplateTakenFromItsCategoryIsShownAgainWhenTheChooserReopens()
         NewDataFolder("listing")
         Dim db As New cDatabase
