@@ -289,9 +289,9 @@ Public Class frmReply
 
         Dim s As String = ""
 
-        ' A question is answered as ResponseToASQQuestion. For any type other than these two, s
-        ' stays empty and "NOT SENT" is shown.
-        If MailContext.MessageType = MessageTypeCodeType.AskSellerQuestion.ToString Then
+        ' A question, or a response to one, is answered as ResponseToASQQuestion. For any other
+        ' type than these three, s stays empty and "NOT SENT" is shown.
+        If MailContext.MessageType = MessageTypeCodeType.AskSellerQuestion.ToString Or MailContext.MessageType = MessageTypeCodeType.ResponseToASQQuestion.ToString Then
             s = mm.AddMemberMessageRTQ(MailContext.ParentMessageId, MailContext.ItemId, MailContext.Sender, rtbMessage.Text, chkCopySender.Checked, chkMakePublic.Checked, chkHideSender.Checked, MessageTypeCodeType.ResponseToASQQuestion)
         ElseIf MailContext.MessageType = MessageTypeCodeType.ContactTransactionPartner.ToString Then
             s = mm.AddMemberMessageAAQToPartner(MailContext.ParentMessageId, MailContext.ItemId, MailContext.Sender, rtbMessage.Text, chkCopySender.Checked, chkMakePublic.Checked, chkHideSender.Checked)

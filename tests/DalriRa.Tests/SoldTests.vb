@@ -5,7 +5,7 @@ Imports eBay.Service.Core.Sdk
 Imports eBay.Service.Core.Soap
 
 ' The Sold view: a buyer's purchase fetched into Winners, marked paid and shipped through CompleteSale, its invoice,
-' the e-mail to its buyer and the feedback comments saved after it.
+' the e-mail to its buyer, a reply to a member's message and the feedback comments saved after it.
 Public Class SoldTests
 
     ' A sale on the site fetched by the Sold view's refresh: its item and transaction ids.
@@ -118,6 +118,43 @@ Public Class SoldTests
             ' The last merge field is offered too.
             Assert.Contains("COMPANYNAME", frm.cmnuSetText.Items.Cast(Of ToolStripItem).Select(Function(x) x.Text))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AReplyToASellersAnswerIsSentAsAnEbayMessage()
+        Dim ctx As ApiContext = NewSeller("reply", SiteCodeType.US)
+        Dim it As New ItemType With {.Title = "Pewter jug", .ListingType = ListingTypeCodeType.FixedPriceItem, .ListingDuration = "Days_7", .Quantity = 1, .Currency = CurrencyCodeType.USD}
+        it.PrimaryCategory = New CategoryType With {.CategoryID = "1001"}
+        it.StartPrice = New AmountType With {.Value = 12, .currencyID = CurrencyCodeType.USD}
+        Dim id As String = StandIn.AddListing("seller2", it)
+        ' The user asks seller2 a question and seller2 answers it.
+        Dim q As String = StandIn.AddQuestion(id, "seller1", "Postage", "Do you post abroad?")
+        Dim seller2 As New ApiContext
+        seller2.ApiCredential.eBayAccount.UserName = "seller2"
+        Call New cMyMessages With {.Context = seller2}.AddMemberMessageRTQ(q, id, "seller1", "Yes, to Europe.", False, False, False)
+        Dim answer As MemberMessageType = New eBay.Service.Call.GetMemberMessagesCall(ctx).GetMemberMessages(id, MessageTypeCodeType.ResponseToASQQuestion, MessageStatusTypeCodeType.CustomCode, False, Date.MinValue, Date.MinValue, Nothing, "", "")(0).Question
+        Using frm As New frmReply
+            frm.MailContext.MessageId = answer.MessageID
+            frm.MailContext.ParentMessageId = answer.MessageID
+            frm.MailContext.MessageType = answer.MessageType.ToString
+            frm.MailContext.Sender = "seller2"
+            frm.MailContext.Subject = answer.Subject
+            frm.MailContext.ItemId = id
+            frm.Show()
+            Assert.True(frm.radSendeBayMsgs.Checked)
+            frm.rtbMessage.Text = "Thank you, I will buy it."
+            ' Send, its message box answered as the user does.
+            Dim ok As New Timer With {.Interval = 100}
+            AddHandler ok.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms
+                                        If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then ok.Stop() : f.DialogResult = DialogResult.OK : Exit For
+                                    Next
+                                End Sub
+            ok.Start()
+            GetType(frmReply).GetMethod("tsbSend_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.tsbSend, EventArgs.Empty})
+        End Using
+        Dim got As MemberMessageExchangeTypeCollection = New eBay.Service.Call.GetMemberMessagesCall(seller2).GetMemberMessages(id, MessageTypeCodeType.All, MessageStatusTypeCodeType.CustomCode, False, Date.MinValue, Date.MinValue, Nothing, "", "seller1")
+        Assert.Contains("Thank you, I will buy it.", got.Select(Function(m) m.Question.Body))
     End Sub
 
     <Fact>
