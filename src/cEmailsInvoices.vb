@@ -457,10 +457,12 @@ Public Class cEmailsInvoices
         intext = Replace(intext, "{B_STATE}", AutoText.B_STATE)
         intext = Replace(intext, "{B_ZIPCODE}", AutoText.B_ZIPCODE)
         intext = Replace(intext, "{B_COUNTRY}", AutoText.B_COUNTRY)
+        ' An order's items, titles, quantities and payment methods are listed with commas between them.
+        intext = Replace(intext, "{ITEM#}", If(AutoText.ITEM_NUM Is Nothing, "", Join(AutoText.ITEM_NUM.ToArray, ", ")))
 
-        ' No Replace runs in this method for {ITEM#}, {TITLE}, {QUANTITY} or {S_PAYMENT}, so those
-        ' tokens stay in the text.
+        intext = Replace(intext, "{TITLE}", If(AutoText.TITLE Is Nothing, "", Join(AutoText.TITLE.ToArray, ", ")))
         intext = Replace(intext, "{ITEMLINK}", AutoText.ITEMLINK)
+        intext = Replace(intext, "{QUANTITY}", If(AutoText.QUANTITY Is Nothing, "", Join(AutoText.QUANTITY.ToArray, ", ")))
         intext = Replace(intext, "{FEEDBACKLINK}", AutoText.FEEDBACKLINK)
         intext = Replace(intext, "{CLOSINGDATETIME}", AutoText.CLOSINGDATETIME)
 
@@ -470,6 +472,7 @@ Public Class cEmailsInvoices
         intext = Replace(intext, "{INSURANCE}", AutoText.INSURANCE)
         intext = Replace(intext, "{INSURANCE_OPTION}", AutoText.INSURANCE_OPTION)
 
+        intext = Replace(intext, "{S_PAYMENT}", If(AutoText.S_PAYMENT Is Nothing, "", Join(AutoText.S_PAYMENT.ToArray, ", ")))
         intext = Replace(intext, "{PAYMENTINSTRUCTIONS}", AutoText.PAYMENTINSTRUCTIONS)
 
         intext = Replace(intext, "{SELLERUSERNAME}", AutoText.SELLERUSERNAME)
