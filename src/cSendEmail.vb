@@ -23,7 +23,7 @@ Public Class cSendEmail
           End If
         Next
         Using myMailer As New System.Net.Mail.SmtpClient
-        myMailer.Credentials = New NetworkCredential("support@mailer.example", "SMTP_PASSWORD")
+        myMailer.Credentials = New NetworkCredential(My.Settings.SendEmailUserName, My.Settings.SendEmailPassword)
         myMailer.Host = "smtp.mailer.example"
         myMailer.Send(myMessage)
         End Using
@@ -53,7 +53,7 @@ Public Class cSendEmail
         myMessage.Attachments.Add(New System.Net.Mail.Attachment(file))
       End If
       Using myMailer As New System.Net.Mail.SmtpClient
-      myMailer.Credentials = New NetworkCredential("support@mailer.example", "SMTP_PASSWORD")
+      myMailer.Credentials = New NetworkCredential(My.Settings.SendEmailUserName, My.Settings.SendEmailPassword)
       myMailer.Host = "smtp.mailer.example"
       myMailer.Send(myMessage)
       End Using

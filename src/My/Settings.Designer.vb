@@ -214,6 +214,24 @@ Namespace My
                 Return CType(Me("DalriRa_GardaTorWS_Registration"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("support@mailer.example")>  _
+        Public ReadOnly Property SendEmailUserName() As String
+            Get
+                Return CType(Me("SendEmailUserName"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("SMTP_PASSWORD")>  _
+        Public ReadOnly Property SendEmailPassword() As String
+            Get
+                Return CType(Me("SendEmailPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
