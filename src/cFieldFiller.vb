@@ -73,8 +73,8 @@ Public Class cFieldFiller
     End Sub
 
     ''' <summary>
-    ''' Reads only the first row of strSQL. If the query fails to open, no control changes and no
-    ''' error is raised.
+    ''' Reads only the first row of strSQL. If the query fails to open, no control changes and the
+    ''' error is shown.
     ''' </summary>
     Public Sub ReadFields()
         Dim rs As New ADODB.Recordset
@@ -129,7 +129,7 @@ Public Class cFieldFiller
             Next
             rs.Close()
         Catch ex As Exception
-
+            MsgBox("Error - " & ex.Message)
         End Try
     End Sub
     Public Sub SaveFields(ByVal TName As String, ByVal Cond As String)
