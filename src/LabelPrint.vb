@@ -55,6 +55,7 @@ Public Class LabelPrint
     Dim m_xFactor As Single
     Dim m_yfactor As Single
     Dim m_StartLabel As Integer
+    Dim m_FirstLabel As Integer
 
     ''' <summary>
     ''' These properties share the fields that the print handler fills from each label, so after
@@ -158,7 +159,7 @@ Public Class LabelPrint
     Public Sub PrintLabel(ByVal LabelDetails() As LabelPrintType, ByVal StartLabel As Integer, ByVal PrintPreview As Boolean)
         AddHandler pdoc.PrintPage, AddressOf pdoc_PrintLabel
 
-        m_StartLabel = StartLabel
+        m_FirstLabel = StartLabel
         ' This must run before printing starts because the layout reads the paper size of the
         ' chosen printer.
         InitializePrinting()
@@ -432,6 +433,14 @@ Public Class LabelPrint
         ' This is reached after the last entry, so no further page is requested.
         e.HasMorePages = False
 
+    End Sub
+    ''' <summary>
+    ''' Each print run, a preview or a print from the preview included, starts again at the first
+    ''' entry in the cell given to PrintLabel.
+    ''' </summary>
+    Private Sub pdoc_BeginPrint(ByVal sender As Object, ByVal e As Printing.PrintEventArgs) Handles pdoc.BeginPrint
+        labelindex = 0
+        m_StartLabel = m_FirstLabel
     End Sub
     Private Sub InitializePrinting()
         ' An empty LabelPrinterName keeps the printer already selected in the settings.
