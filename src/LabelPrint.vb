@@ -157,6 +157,7 @@ Public Class LabelPrint
     ''' down. Later sheets start at cell 0.
     ''' </summary>
     Public Sub PrintLabel(ByVal LabelDetails() As LabelPrintType, ByVal StartLabel As Integer, ByVal PrintPreview As Boolean)
+        RemoveHandler pdoc.PrintPage, AddressOf pdoc_PrintLabel
         AddHandler pdoc.PrintPage, AddressOf pdoc_PrintLabel
 
         m_FirstLabel = StartLabel
