@@ -619,15 +619,12 @@ Public Class frmFeedback
                 tempRS.Close()
                 Return ""
             End If
-        Else
-            If tempRS.EOF = False Then
-                Dim tempresult As String = tempRS.Fields("FeedbackText").Value
-                tempRS.MoveNext()
-                Return tempresult
-            Else
-                tempRS.MoveFirst()
-            End If
+        ElseIf tempRS.EOF Then
+            tempRS.MoveFirst()
         End If
+        Dim tempresult As String = tempRS.Fields("FeedbackText").Value
+        tempRS.MoveNext()
+        Return tempresult
 
     End Function
     Private Sub SaveFeedbackText(ByVal FdbkText As String)

@@ -180,4 +180,35 @@ Public Class SoldTests
         End Using
     End Sub
 
+    ' The feedback window opened from the status panel: Random hands out the tab's own positive comments in turn.
+    Private Shared Function FeedbackForm(ByVal ParamArray sellingComments As String()) As frmFeedback
+        NewDataFolder("feedback")
+        For Each c As String In sellingComments
+            SaveComment(c, 2)
+        Next
+        Dim frm As New frmFeedback
+        frm.TabControl1.SelectedTab = frm.tabSelling
+        Return frm
+    End Function
+
+    ' A positive comment as Leave Feedback saves it, specific to buying (1) or selling (2).
+    Private Shared Sub SaveComment(ByVal text As String, ByVal buySell As Integer)
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("FeedbackText", text)
+        db.UpdateAdd("FeedbackBuySell", buySell)
+        db.CreateWrite("FeedbackText", "")
+    End Sub
+
+    Private Shared Function NextRandom(ByVal frm As frmFeedback) As String
+        Return CStr(GetType(frmFeedback).GetMethod("GetNextFeedback", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+    End Function
+
+    <Fact>
+    Public Sub RandomFeedbackGivesEachCommentInTurnFromTheFirstItem()
+        Using frm As frmFeedback = FeedbackForm("Great buyer", "Fast payment")
+            Assert.Equal({"Great buyer", "Fast payment", "Great buyer"}, {NextRandom(frm), NextRandom(frm), NextRandom(frm)})
+        End Using
+    End Sub
+
 End Class
