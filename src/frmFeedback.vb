@@ -595,16 +595,14 @@ Public Class frmFeedback
     End Sub
 
     ''' <summary>
-    ''' tempRS is opened once, on the first call, using the feedback type and tab in effect at that
-    ''' moment. Later calls walk through it and wind back to the first row at the end. It stays open
-    ''' until the form closes. FirstRun is never reset, so later changes of type or tab do not
-    ''' requery it.
+    ''' tempRS is opened on the first call, and again on each call while it finds no comments, using
+    ''' the feedback type and tab in effect at that moment. Later calls walk through it and wind back
+    ''' to the first row at the end. It stays open until the form closes. FirstRun is never reset, so
+    ''' later changes of type or tab do not requery it.
     ''' </summary>
     Private Function GetNextFeedback() As String
 
         If FirstRun Then
-            FirstRun = False
-
             tempRS.ActiveConnection = cnn
             tempRS.CursorType = CursorTypeEnum.adOpenStatic
 
@@ -619,6 +617,7 @@ Public Class frmFeedback
                 tempRS.Close()
                 Return ""
             End If
+            FirstRun = False
         ElseIf tempRS.EOF Then
             tempRS.MoveFirst()
         End If

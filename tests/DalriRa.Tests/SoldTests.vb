@@ -211,4 +211,14 @@ Public Class SoldTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RandomFeedbackFindsACommentSavedAfterItFoundNone()
+        Using frm As frmFeedback = FeedbackForm()
+            ' None yet: the caller sends the typed text, and Leave Feedback saves it for selling.
+            Assert.Equal("", NextRandom(frm))
+            SaveComment("Great buyer", 2)
+            Assert.Equal("Great buyer", NextRandom(frm))
+        End Using
+    End Sub
+
 End Class
