@@ -298,16 +298,19 @@ Public Class frmFeedback
     ''' twice; the second load sees the final choice.
     ''' </summary>
     Private Sub rbNeutral_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNeutral.CheckedChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 
 
     Private Sub rbNegative_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNegative.CheckedChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 
 
     Private Sub rbPositive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbPositive.CheckedChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 
@@ -597,12 +600,13 @@ Public Class frmFeedback
     ''' <summary>
     ''' tempRS is opened on the first call, and again on each call while it finds no comments, using
     ''' the feedback type and tab in effect at that moment. Later calls walk through it and wind back
-    ''' to the first row at the end. It stays open until the form closes. FirstRun is never reset, so
-    ''' later changes of type or tab do not requery it.
+    ''' to the first row at the end. A change of type or tab sets FirstRun, so the next call opens it
+    ''' again for the new choice. It stays open until the form closes.
     ''' </summary>
     Private Function GetNextFeedback() As String
 
         If FirstRun Then
+            If tempRS.State = ObjectStateEnum.adStateOpen Then tempRS.Close()
             tempRS.ActiveConnection = cnn
             tempRS.CursorType = CursorTypeEnum.adOpenStatic
 
@@ -774,6 +778,7 @@ Public Class frmFeedback
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         ' The comment list depends on the tab, since buying and selling keep separate specific
         ' comments.
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 End Class

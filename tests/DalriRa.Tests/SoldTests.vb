@@ -221,4 +221,19 @@ Public Class SoldTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RandomFeedbackFollowsTheTypeAndTabChosenAfterIt()
+        Using frm As frmFeedback = FeedbackForm("Great buyer")
+            SaveComment("Fast seller", 1)
+            Assert.Equal("Great buyer", NextRandom(frm))
+            ' The user switches tabs on screen, where the tab control has its window.
+            Dim onScreen As IntPtr = frm.TabControl1.Handle
+            frm.TabControl1.SelectedTab = frm.tabPurchasing
+            Assert.Equal("Fast seller", NextRandom(frm))
+            ' No negative comments are kept: the caller sends the typed text.
+            frm.rbNegative.Checked = True
+            Assert.Equal("", NextRandom(frm))
+        End Using
+    End Sub
+
 End Class
