@@ -380,7 +380,8 @@ Back:
 
 
     ''' <summary>
-    ''' Collects all pages, 200 transactions per page, starting at page 1.
+    ''' Collects all pages, 200 transactions per page, starting at page 1. A failed page ends it with
+    ''' the pages collected so far.
     ''' </summary>
     Public Function GetAllItemsAwaitingFeedback() As eBay.Service.Core.Soap.TransactionTypeCollection
 
@@ -393,6 +394,7 @@ Back:
         Do While True
 
             reply = GetItemsAwaitingFeedback(pagecount)
+            If reply Is Nothing Then Return returncol
 
             For Each tmptrans In reply.TransactionArray
                 returncol.Add(tmptrans)

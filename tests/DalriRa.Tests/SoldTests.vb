@@ -236,4 +236,13 @@ Public Class SoldTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AFailedAwaitingFeedbackCallGivesNoItems()
+        NewDataFolder("feedback")
+        ' The site's answer cannot be read, so the call fails.
+        IO.File.WriteAllText(StandIn.StatePath, "no state")
+        StandIn.StatePath = StandIn.StatePath
+        Assert.Empty(New cFeedback With {.context = New ApiContext}.GetAllItemsAwaitingFeedback())
+    End Sub
+
 End Class
