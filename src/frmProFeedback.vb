@@ -289,14 +289,17 @@ Public Class frmProFeedback
     ''' twice.
     ''' </summary>
     Private Sub rbNeutral_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNeutral.CheckedChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 
     Private Sub rbNegative_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNegative.CheckedChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 
     Private Sub rbPositive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbPositive.CheckedChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
     ''' <summary>
@@ -562,12 +565,12 @@ Public Class frmProFeedback
     Private FirstRun As Boolean = True
     ''' <summary>
     ''' Cycles through the comments stored for this type and tab. Only rows saved as specific (1 or
-    ''' 2) are used, never 0. The query is built on the first call only, so the type and tab chosen
-    ''' then hold for the life of the form.
+    ''' 2) are used, never 0. The query is built on the first call, again on each call while it
+    ''' finds no comments, and again after a change of type or tab, which sets FirstRun.
     ''' </summary>
     Private Function GetNextFeedback() As String
         If FirstRun Then
-            FirstRun = False
+            If tempRS.State = ADODB.ObjectStateEnum.adStateOpen Then tempRS.Close()
             tempRS.ActiveConnection = cnn
             tempRS.CursorType = ADODB.CursorTypeEnum.adOpenStatic
 
@@ -585,18 +588,15 @@ Public Class frmProFeedback
                 tempRS.Close()
                 Return ""
             End If
-        Else
-            If Not tempRS.EOF Then
-                Dim s As String
-                s = tempRS.Fields("FeedbackText").Value
-                tempRS.MoveNext()
-                Return s
-            Else
-                ' After the last comment the cursor rewinds, and this call returns nothing, so
-                ' that row gets the combo text.
-                tempRS.MoveFirst()
-            End If
+            FirstRun = False
+        ElseIf tempRS.EOF Then
+            ' After the last comment the cursor rewinds, so this call gives the first comment again.
+            tempRS.MoveFirst()
         End If
+        Dim s As String
+        s = tempRS.Fields("FeedbackText").Value
+        tempRS.MoveNext()
+        Return s
 
     End Function
     ''' <summary>
@@ -727,6 +727,7 @@ Public Class frmProFeedback
     ''' The comment list depends on the tab, because the buying and selling filters differ.
     ''' </summary>
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        FirstRun = True
         FillFeedbackCombo()
     End Sub
 

@@ -174,8 +174,8 @@ Public Class SoldTests
             run("SaveFeedbackText", {"Quick payment, thank you"})
             run("FillFeedbackCombo", Nothing)
             Assert.Contains("Quick payment, thank you", frm.cmbComment.Items.Cast(Of Object).Select(Function(x) CStr(x)))
-            ' Random (Positive) reads it after opening its list.
-            run("GetNextFeedback", Nothing)
+            ' Random (Positive) gives it from the first call on, and again after the last one.
+            Assert.Equal("Quick payment, thank you", run("GetNextFeedback", Nothing))
             Assert.Equal("Quick payment, thank you", run("GetNextFeedback", Nothing))
         End Using
     End Sub
