@@ -6,21 +6,6 @@ Imports eBay.Service.Core.Soap
 ' editor, the Delete cell of Load Previous Item, the Schedule screen's Delete Selected, and the stats chart.
 Public Class ScreensTests
 
-    ' Answers the next message box the program shows, as the user would.
-    Private Shared Sub AnswerNextMessageBox(ByVal answer As DialogResult)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then
-                                       t.Stop()
-                                       f.DialogResult = answer
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
     ' Listed on the site and read back by cSellingStatus as the Selling view's Refresh does.
     Private Shared Function ListAndFetch(ByVal ctx As ApiContext, ByVal title As String) As String
         Dim it As New ItemType With {.Title = title, .ListingType = ListingTypeCodeType.Chinese, .ListingDuration = "Days_7", .Quantity = 1, .Currency = CurrencyCodeType.USD}

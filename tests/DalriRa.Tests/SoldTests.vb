@@ -144,13 +144,7 @@ Public Class SoldTests
             Assert.True(frm.radSendeBayMsgs.Checked)
             frm.rtbMessage.Text = "Thank you, I will buy it."
             ' Send, its message box answered as the user does.
-            Dim ok As New Timer With {.Interval = 100}
-            AddHandler ok.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then ok.Stop() : f.DialogResult = DialogResult.OK : Exit For
-                                    Next
-                                End Sub
-            ok.Start()
+            AnswerNextMessageBox(DialogResult.OK)
             GetType(frmReply).GetMethod("tsbSend_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.tsbSend, EventArgs.Empty})
         End Using
         Dim got As MemberMessageExchangeTypeCollection = New eBay.Service.Call.GetMemberMessagesCall(seller2).GetMemberMessages(id, MessageTypeCodeType.All, MessageStatusTypeCodeType.CustomCode, False, Date.MinValue, Date.MinValue, Nothing, "", "seller1")

@@ -34,6 +34,21 @@ Friend Module TestData
         Return ctx
     End Function
 
+    ' Answers the next message box the program shows, as the user would.
+    Sub AnswerNextMessageBox(ByVal answer As Windows.Forms.DialogResult)
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                                   If f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then
+                                       t.Stop()
+                                       f.DialogResult = answer
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
     ' A Private step of modInitialize, run as the program's start runs it.
     Sub RunStartupStep(ByVal name As String)
         GetType(modInitialize).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
