@@ -251,7 +251,7 @@ Public Class LabelPrint
         LabelPosX = labelNum Mod m_NumLabelsX
 
         Xpos.X = (m_labelsX * xFactor + (m_labelWidth * xFactor + m_labelsXGap * xFactor) * LabelPosX) + (m_labelTextXPad * xFactor)
-        Xpos.Y = (LabelPosY * 2 * yFactor)
+        Xpos.Y = (m_labelsY * yFactor + (LabelPosY * m_labelHeight + m_labelsYGap) * yFactor) + (2 * yFactor)
 
         Return Xpos
 
