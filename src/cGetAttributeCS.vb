@@ -273,8 +273,9 @@ Public Class cGetAttributeCS
                 ID = GetId(sTest)
                 LabelVisible = GetValue(sTest, "labelvisible")
                 Dim lgCheckValue As Long = GetValue(sTest, "parentAttrId")
-                ' When parentAttrId is absent, lgParent keeps its previous value. That value may
-                ' come from an earlier attribute or from a dependency's parentValueId.
+                ' When parentAttrId is absent, the attribute has no parent and its values are
+                ' stored with ParentID 0.
+                lgParent = 0
                 If lgCheckValue > -999 Then
                     lgParent = lgCheckValue
                 End If

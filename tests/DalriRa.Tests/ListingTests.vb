@@ -214,6 +214,20 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub AnItemSpecificWithoutAParentAfterOneWithAParentStoresNoParentForItsValues()
+        NewDataFolder("listing")
+        Dim extra As XElement = XElement.Parse("<CharacteristicsSet id='9005' order='5'><DomainName><![CDATA[Cars]]></DomainName><CharacteristicsList><Attribute id='502' labelvisible='1' parentAttrId='501'><Type><![CDATA[1]]></Type><Label><![CDATA[Model]]></Label><ValueList count='1'><Value id='5021'><Name><![CDATA[Mini]]></Name></Value></ValueList></Attribute><Attribute id='503' labelvisible='1'><Type><![CDATA[1]]></Type><Label><![CDATA[Colour]]></Label><ValueList count='1'><Value id='5031'><Name><![CDATA[Red]]></Name></Value></ValueList></Attribute></CharacteristicsList></CharacteristicsSet>")
+        StandIn.SiteData.Element("CharacteristicSets").Element("Characteristics").Add(extra)
+        Try
+            Assert.True(New cGetAttributeCS With {.Context = Seller()}.GetAttributeCSWriteDB())
+        Finally
+            extra.Remove()
+        End Try
+        Assert.Equal(501, CInt(cDatabase.GetScalar("Select ParentID from CatsAttributeValues where FieldAttributeID=5021")))
+        Assert.Equal(0, CInt(cDatabase.GetScalar("Select ParentID from CatsAttributeValues where FieldAttributeID=5031")))
+    End Sub
+
+    <Fact>
     Public Sub AReopenedListingKeepsItsShipToLocationsAndCondition()
         NewDataFolder("listing")
         ' The ship-to choices come from the web service's list when the screen opens.
