@@ -392,6 +392,9 @@ Public Class AddVerifyItem
 
         'cross border trade
         If ItemDetails.internationalVisibility Then Item.CrossBorderTrade = New StringCollection
+        ' The region named is the one across the border from the listing's site.
+        If ItemDetails.internationalVisibility And (Context.Site = SiteCodeType.UK Or Context.Site = SiteCodeType.Ireland) Then Item.CrossBorderTrade.Add("North America")
+        If ItemDetails.internationalVisibility And (Context.Site = SiteCodeType.US Or Context.Site = SiteCodeType.Canada) Then Item.CrossBorderTrade.Add("UK")
 
     End Sub
 

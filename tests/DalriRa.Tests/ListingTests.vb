@@ -461,4 +461,13 @@ Public Class ListingTests
         Assert.Equal(CurrencyCodeType.GBP, item.m_Item.ShippingDetails.InsuranceFee.currencyID)
     End Sub
 
+    <Fact>
+    Public Sub AUKListingShownAcrossTheBorderNamesNorthAmerica()
+        Dim ctx As ApiContext = NewSeller("listing", SiteCodeType.UK)
+        [Global].TemplateItem = cTemplates.TemplateListingType.MultiplePics
+        [Global].SelectedPics = {New cAddItem.MultiPicsType With {.RemoteFilename = "http://127.0.0.1/coin.jpg"}}
+        Dim item As ItemType = New AddVerifyItem With {.Context = ctx}.GetItem(New AddVerifyItem.AddItemType With {.internationalVisibility = True})
+        Assert.Equal({"North America"}, item.CrossBorderTrade)
+    End Sub
+
 End Class
