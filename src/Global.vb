@@ -1060,6 +1060,7 @@ Module [Global]
 
         oImage = System.Drawing.Image.FromFile(Filename)
         oImage.Save(inStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+        oImage.Dispose()
         transData = inStream.ToArray()
 
 
