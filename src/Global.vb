@@ -1096,6 +1096,7 @@ Module [Global]
                 Dim r As New RotateImage()
 
                 Dim CurrentImage As Image = tempImage.Clone
+                tempImage.Dispose()
                 tempImage = r.DoRotate(CurrentImage, DescRItems(Index).ImageRotated)
                 CurrentImage = tempImage.Clone
                 tempImage.Dispose()
@@ -1136,6 +1137,7 @@ Module [Global]
                 Dim r As New RotateImage()
 
                 Dim CurrentImage As Image = tempImage.Clone
+                tempImage.Dispose()
                 tempImage = r.DoRotate(CurrentImage, SelectedRpics(Index).Rotate)
                 CurrentImage = tempImage.Clone
                 tempImage.Dispose()
