@@ -114,7 +114,7 @@ Public Class ProcessFiles
         Dim tmpimage As Bitmap
 
             'get only filename from full path
-            Dim x As Integer = FileArray(CurrentFileIndex).Filename.LastIndexOf("\")
+            Dim x As Integer = FileArray(CurrentFileIndex).Filename.LastIndexOf(IO.Path.DirectorySeparatorChar)
             filename = FileArray(CurrentFileIndex).Filename.Substring(x + 1, FileArray(CurrentFileIndex).Filename.Length - (x + 1))
 
 

@@ -369,6 +369,19 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub APictureChosenAloneIsPreparedInTheUploadFolderUnderItsOwnName()
+        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
+        Using b As New Drawing.Bitmap(64, 48)
+            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' As frmSelectPictures' OK prepares the one picture chosen for an item of the listing.
+        [Global].FileArray = {New [Global].OriginalType With {.Filename = f}}
+        Dim prepared As String = New ProcessFiles().ProcessFileToEbay(0, 0)
+        Assert.Equal("c:\DalriRa\UploadImages\coin_resized.jpg", prepared)
+        Assert.True(IO.File.Exists(prepared))
+    End Sub
+
+    <Fact>
     Public Sub APhotoTakenUpsideDownIsPreparedToo()
         Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
         Dim ms As New IO.MemoryStream
