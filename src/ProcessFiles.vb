@@ -153,19 +153,21 @@ Public Class ProcessFiles
 
             End Try
         End If
+        Dim saved As Boolean = False
         Try
             ReturnedImage.Save("c:\DalriRa\UploadImages\" & filename.Replace(".", "_resized."), System.Drawing.Imaging.ImageFormat.Jpeg)
-
+            saved = True
         Catch ex As Exception
 
         End Try
         'add to modified array for display only
         ModArray(ImageIndex) = "c:\DalriRa\UploadImages\" & filename.Replace(".", "_resized.")
+        If Not saved Then ModArray(ImageIndex) = ""
 
         tmpimage.Dispose()
         ReturnedImage.Dispose()
         Application.DoEvents()
-        ' Returns the path stored in ModArray, even if saving failed.
+        ' Returns the path stored in ModArray, which is "" when saving failed.
         Return ModArray(ImageIndex)
     End Function
 End Class

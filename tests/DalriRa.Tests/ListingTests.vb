@@ -382,6 +382,20 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub APictureThatCannotBeSavedInTheUploadFolderIsNotGivenAsPrepared()
+        Dim dir As String = NewDataFolder("listing")
+        Dim f As String = IO.Path.Combine(dir, "coin.jpg")
+        Using b As New Drawing.Bitmap(64, 48)
+            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' A folder already holds the prepared copy's name, so the copy can't be written there.
+        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "c:\DalriRa\UploadImages\coin_resized.jpg"))
+        [Global].FileArray = {New [Global].OriginalType With {.Filename = f}}
+        Assert.Equal("", New ProcessFiles().ProcessFileToEbay(0, 0))
+        Assert.Equal("", [Global].ModArray(0))
+    End Sub
+
+    <Fact>
     Public Sub APhotoTakenUpsideDownIsPreparedToo()
         Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
         Dim ms As New IO.MemoryStream
