@@ -1102,6 +1102,7 @@ Module [Global]
                 tempImage.Dispose()
 
                 DescRItems(Index).PicImageFilename = Replace(DescRItems(Index).PicImageFilename, "_resized", "_resizedRotated")
+                If InStr(DescRItems(Index).PicImageFilename, "Rotated") = 0 Then DescRItems(Index).PicImageFilename = "c:\DalriRa\UploadImages\" & IO.Path.GetFileName(DescRItems(Index).PicImageFilename).Replace(".", "_resizedRotated.")
 
                 CurrentImage.Save(DescRItems(Index).PicImageFilename)
                 CurrentImage.Dispose()

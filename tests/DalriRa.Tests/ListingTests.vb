@@ -396,6 +396,20 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub ATurnedItemPictureIsSentWithoutTurningTheSellersOwnFile()
+        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
+        Using b As New Drawing.Bitmap(64, 48)
+            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' An item of a multi-item listing as Add Item keeps it: the seller's own picture, turned a quarter.
+        Dim items() As cTemplates.DescItemsType = {New cTemplates.DescItemsType With {.PicImageFilename = f, .ImageRotated = 90}, Nothing}
+        [Global].SendImageToHost(items, f, 0, "coin.jpg")
+        Using kept As Drawing.Image = Drawing.Image.FromFile(f)
+            Assert.Equal(New Drawing.Size(64, 48), kept.Size)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub APhotoTakenUpsideDownIsPreparedToo()
         Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
         Dim ms As New IO.MemoryStream
