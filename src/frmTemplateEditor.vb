@@ -273,6 +273,7 @@ Public Class frmTemplateEditor
         db.UpdateAdd("ListCount", 0)
         result = db.CreateWrite("Templates", "")
         If result.RecordsAffected = 1 Then
+            currentTemplateId = newTemplateId
             MsgBox("Template Added")
         Else
 

@@ -438,6 +438,46 @@ Public Class ListingTests
         End Try
     End Sub
 
+    ' Answers what the template editor asks, as the user would: the new template's name, the file typed into the
+    ' file dialog, and each message read.
+    Private Shared Function AnswerTemplateEditor(ByVal name As String, Optional ByVal file As String = "") As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If TypeOf f Is frmTemplateEditorDialog Then
+                                       CType(f, frmTemplateEditorDialog).txtTemplateName.Text = name
+                                       CType(f, frmTemplateEditorDialog).btnOK.PerformClick()
+                                   ElseIf f.Modal AndAlso f.GetType.Name.Contains("MessageBox") Then
+                                       f.DialogResult = DialogResult.OK
+                                   ElseIf f.Modal Then
+                                       f.ActiveControl.Text = file
+                                       f.AcceptButton.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TemplateEditorSavesANewTemplateAgainIntoTheSameRow()
+        NewDataFolder("listing")
+        Dim answers As Timer = AnswerTemplateEditor("Shop")
+        Dim frm As New frmTemplateEditor
+        frm.Show()
+        Try
+            frm.html1.InnerHtml = "<p>{MP_TEXT}</p>"
+            frm.SaveTemplateToolStripMenuItem.PerformClick()
+            frm.html1.InnerHtml = "<p>{MP_TEXT} and more</p>"
+            frm.SaveTemplateToolStripMenuItem.PerformClick()
+            Assert.Equal(1, CInt(cDatabase.GetScalar("Select count(*) from Templates where TemplateId >= 100000")))
+            Assert.Equal("<p>{MP_TEXT} and more</p>", cDatabase.GetScalar("Select TemplateString from Templates where TemplateId >= 100000"))
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PicturesInSlotsApartEachTakeTheSizeOfTheirOwnGalleryImage()
         Dim dir As String = NewDataFolder("listing")
