@@ -19,7 +19,7 @@ Public Class frmTemplateEditor
                 ReadInFile(Filename)
                 ' The folder is stored for the next dialog: "C:\a\b.html" has its last "\" at 5,
                 ' so Mid(…,1,4) gives "C:\a".
-                My.Settings.InitialTemplatesDir = Mid(Filename, 1, InStrRev(Filename, "\") - 1)
+                My.Settings.InitialTemplatesDir = Mid(Filename, 1, InStrRev(Filename, IO.Path.DirectorySeparatorChar) - 1)
                 My.Settings.Save()
             End If
         End If
