@@ -17,6 +17,8 @@ Public Class frmTemplateEditor
         If Not Filename = "" Then
             If IO.File.Exists(Filename) Then
                 ReadInFile(Filename)
+                ' A file from disk is a new template, so the next save inserts a row of its own.
+                currentTemplateId = 0
                 ' The folder is stored for the next dialog: "C:\a\b.html" has its last "\" at 5,
                 ' so Mid(…,1,4) gives "C:\a".
                 My.Settings.InitialTemplatesDir = Mid(Filename, 1, InStrRev(Filename, IO.Path.DirectorySeparatorChar) - 1)

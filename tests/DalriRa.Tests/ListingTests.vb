@@ -479,6 +479,35 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub TemplateEditorSavesAFileOpenedAfterATemplateAsANewTemplate()
+        Dim dir As String = NewDataFolder("listing")
+        Dim db As New cDatabase
+        db.UpdateInit()
+        db.UpdateAdd("TemplateId", 100000)
+        db.UpdateAdd("PicFilename", "/My Templates/Shop.jpg")
+        db.UpdateAdd("TemplateString", "<p>{MP_TEXT}</p>")
+        db.CreateWrite("Templates", "")
+        Dim file As String = IO.Path.Combine(dir, "other.html")
+        IO.File.WriteAllText(file, "<p>{MP_TEXT} other</p>")
+        Global.DalriRa.My.MySettings.Default.InitialTemplatesDir = dir
+        Dim answers As Timer = AnswerTemplateEditor("Other", file)
+        Dim frm As New frmTemplateEditor
+        frm.Show()
+        Try
+            ' Edit Existing Template lists the saved template; it is opened, then the file from disk.
+            GetType(frmTemplateEditor).GetMethod("EditExistingTemplateToolStripMenuItem_MouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+            frm.EditExistingTemplateToolStripMenuItem.DropDownItems(0).PerformClick()
+            frm.OpenTemplateToolStripMenuItem.PerformClick()
+            frm.SaveTemplateToolStripMenuItem.PerformClick()
+            Assert.Equal("<p>{MP_TEXT}</p>", cDatabase.GetScalar("Select TemplateString from Templates where TemplateId = 100000"))
+            Assert.Equal("<p>{MP_TEXT} other</p>", cDatabase.GetScalar("Select TemplateString from Templates where TemplateId = 100001"))
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PicturesInSlotsApartEachTakeTheSizeOfTheirOwnGalleryImage()
         Dim dir As String = NewDataFolder("listing")
         ' A gallery fragment from the web service whose images carry a size token each.
