@@ -784,7 +784,7 @@ Public Class cTemplates
 
         Dim MultiPicsPart As String
         If Not ADORes.EOF Then
-            MultiPicsPart = ADORes.Fields("MultiPicsIndex").Value
+            MultiPicsPart = IIf(ADORes.Fields("MultiPicsIndex").Value Is DBNull.Value, "", ADORes.Fields("MultiPicsIndex").Value)
         Else
             Return ""
         End If
@@ -1314,7 +1314,7 @@ Public Class cTemplates
 
             Dim MultiPicsPart As String
             If Not ADORes.EOF Then
-                MultiPicsPart = ADORes.Fields("MultiPicsIndex").Value
+                MultiPicsPart = IIf(ADORes.Fields("MultiPicsIndex").Value Is DBNull.Value, "", ADORes.Fields("MultiPicsIndex").Value)
             Else
                 Return ""
             End If

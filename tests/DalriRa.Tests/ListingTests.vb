@@ -530,6 +530,21 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub ATemplateInfoRowWithoutTheGalleryFragmentFetchesItBeforeBuilding()
+        Dim dir As String = NewDataFolder("listing")
+        ' The row as the 24-picture gallery's download makes it where none stands: the other fragment empty.
+        [Global].cnn.Execute("Delete from TemplateInfo")
+        Assert.True(cTemplates.GetGalleryView24())
+        Dim f As String = IO.Path.Combine(dir, "0_resized.jpg")
+        Dim img As New Drawing.Bitmap(64, 48)
+        img.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
+        Dim pics(23) As cAddItem.MultiPicsType
+        pics(0) = New cAddItem.MultiPicsType With {.Filename = f, .LocalFilename = f, .PicImage = img}
+        Dim html As String = New cTemplates().AddTemplateItemMultiPics(New cTemplates.TemplateItemType With {.AuctionTitle = "Silver penny coin", .MainText = "A fine penny."}, pics, "<html>{AUCTION_TITLE}{MP_TEXT}{IMAGE_GALLERY}</html>", False, False)
+        Assert.Contains("Silver penny coin", html)
+    End Sub
+
+    <Fact>
     Public Sub AMultipleItemsTemplateWithNoItemsBuildsNoDescription()
         NewDataFolder("listing")
         ' No items (none, or the spare last slot alone): no description is built, as for a missing picture.
