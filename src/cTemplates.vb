@@ -248,7 +248,7 @@ Public Class cTemplates
         Dim ws As New DalriRa.DalriRaWS.Service1()
 
         ' The date goes to the service as a two-digit year, month and day joined by slashes.
-        Dim LastUpdateString As String = Format(LastUpdate, "yy/MM/dd")
+        Dim LastUpdateString As String = Format(LastUpdate, "yy\/MM\/dd")
 
         Try
             ' The full list gets a 120 s limit; the single-fragment calls use 30 s.

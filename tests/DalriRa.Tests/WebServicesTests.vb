@@ -194,6 +194,20 @@ Public Class WebServicesTests
     End Sub
 
     <Fact>
+    Public Sub UpdateTemplatesSendsTheLastDateWithSlashesInAnyCulture()
+        NewDataFolder("webservices")
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            ' German dates are written with dots; a date after the catalogue's templates finds none new.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Assert.Null(New cTemplates().LoadAllTemplates(#1/1/2027#, False))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            [Global].cnn.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RequestingATrialIsRefusedAndTheFormStaysOpen()
         Dim dir As String = NewDataFolder("webservices")
         Try
