@@ -326,7 +326,7 @@ Public Class cTemplates
 
         ' An upper bound of 0 means a single element, and that is treated the same as no
         ' templates.
-        If templates.GetUpperBound(0) = 0 Then Return Nothing
+        If templates Is Nothing OrElse templates.GetUpperBound(0) = 0 Then Return Nothing
 
         LoadTemplatesPopular = templates
 
