@@ -48,7 +48,7 @@ Public Class frmTemplatesAdmin
                 ReadInFile(Filename)
 
                 ''''' Save the directory that the file was opened app for user's convenience
-                My.Settings.InitialTemplatesDir = Mid(Filename, 1, InStrRev(Filename, "\") - 1)
+                My.Settings.InitialTemplatesDir = Mid(Filename, 1, InStrRev(Filename, IO.Path.DirectorySeparatorChar) - 1)
                 My.Settings.Save()
             End If
         End If

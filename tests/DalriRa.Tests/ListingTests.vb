@@ -508,6 +508,23 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub TemplatesAdminKeepsTheFolderOfATemplateChosenFromDisk()
+        Dim dir As String = NewDataFolder("listing")
+        Dim file As String = IO.Path.Combine(dir, "other.html")
+        IO.File.WriteAllText(file, "<p>{MP_TEXT}</p>")
+        Dim answers As Timer = AnswerTemplateEditor("", file)
+        Dim frm As New frmTemplatesAdmin
+        frm.Show()
+        Try
+            frm.btnChooseTemplate.PerformClick()
+            Assert.Equal(dir, Global.DalriRa.My.MySettings.Default.InitialTemplatesDir)
+        Finally
+            answers.Stop()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PicturesInSlotsApartEachTakeTheSizeOfTheirOwnGalleryImage()
         Dim dir As String = NewDataFolder("listing")
         ' A gallery fragment from the web service whose images carry a size token each.
