@@ -369,8 +369,9 @@ Public Class ListingTests
     End Sub
 
     <Fact>
-    Public Sub APictureChosenAloneIsPreparedInTheUploadFolderUnderItsOwnName()
-        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
+    Public Sub APictureChosenAloneIsPreparedInTheUploadFolderUnderItsOwnNameOrGivenAsNone()
+        Dim dir As String = NewDataFolder("listing")
+        Dim f As String = IO.Path.Combine(dir, "coin.jpg")
         Using b As New Drawing.Bitmap(64, 48)
             b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
         End Using
@@ -379,18 +380,9 @@ Public Class ListingTests
         Dim prepared As String = New ProcessFiles().ProcessFileToEbay(0, 0)
         Assert.Equal("c:\DalriRa\UploadImages\coin_resized.jpg", prepared)
         Assert.True(IO.File.Exists(prepared))
-    End Sub
-
-    <Fact>
-    Public Sub APictureThatCannotBeSavedInTheUploadFolderIsNotGivenAsPrepared()
-        Dim dir As String = NewDataFolder("listing")
-        Dim f As String = IO.Path.Combine(dir, "coin.jpg")
-        Using b As New Drawing.Bitmap(64, 48)
-            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
-        ' A folder already holds the prepared copy's name, so the copy can't be written there.
-        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "c:\DalriRa\UploadImages\coin_resized.jpg"))
-        [Global].FileArray = {New [Global].OriginalType With {.Filename = f}}
+        ' A folder now holds the prepared copy's name, so the copy can't be written there.
+        IO.File.Delete(prepared)
+        IO.Directory.CreateDirectory(IO.Path.Combine(dir, prepared))
         Assert.Equal("", New ProcessFiles().ProcessFileToEbay(0, 0))
         Assert.Equal("", [Global].ModArray(0))
     End Sub
