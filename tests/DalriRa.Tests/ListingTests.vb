@@ -356,12 +356,18 @@ Public Class ListingTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub APictureChosenForTheListingIsPreparedInTheUploadFolderUnderItsOwnName()
-        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
+    ' A small picture of the seller's, coin.jpg, in the folder given.
+    Private Shared Function NewCoinPicture(ByVal dir As String) As String
+        Dim f As String = IO.Path.Combine(dir, "coin.jpg")
         Using b As New Drawing.Bitmap(64, 48)
             b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
         End Using
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub APictureChosenForTheListingIsPreparedInTheUploadFolderUnderItsOwnName()
+        Dim f As String = NewCoinPicture(NewDataFolder("listing"))
         ' As frmSelectPictures' OK prepares each chosen picture; the listing uploads that copy.
         Dim prepared As String = New ProcessFiles().ProcessFileToEbay(f)
         Assert.Equal("c:\DalriRa\UploadImages\coin_resized.jpg", prepared)
@@ -371,10 +377,7 @@ Public Class ListingTests
     <Fact>
     Public Sub APictureChosenAloneIsPreparedInTheUploadFolderUnderItsOwnNameOrGivenAsNone()
         Dim dir As String = NewDataFolder("listing")
-        Dim f As String = IO.Path.Combine(dir, "coin.jpg")
-        Using b As New Drawing.Bitmap(64, 48)
-            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
+        Dim f As String = NewCoinPicture(dir)
         ' As frmSelectPictures' OK prepares the one picture chosen for an item of the listing.
         [Global].FileArray = {New [Global].OriginalType With {.Filename = f}}
         Dim prepared As String = New ProcessFiles().ProcessFileToEbay(0, 0)
@@ -389,10 +392,7 @@ Public Class ListingTests
 
     <Fact>
     Public Sub ATurnedItemPictureIsSentWithoutTurningTheSellersOwnFile()
-        Dim f As String = IO.Path.Combine(NewDataFolder("listing"), "coin.jpg")
-        Using b As New Drawing.Bitmap(64, 48)
-            b.Save(f, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
+        Dim f As String = NewCoinPicture(NewDataFolder("listing"))
         ' An item of a multi-item listing as Add Item keeps it: the seller's own picture, turned a quarter.
         Dim items() As cTemplates.DescItemsType = {New cTemplates.DescItemsType With {.PicImageFilename = f, .ImageRotated = 90}, Nothing}
         [Global].SendImageToHost(items, f, 0, "coin.jpg")
