@@ -197,17 +197,22 @@ Public Class ListingTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub AnItemSpecificAfterATextFieldKeepsItsOwnValues()
-        NewDataFolder("listing")
-        ' A set whose text field comes with an empty value list, ahead of a drop-down, as the site sends it.
-        Dim extra As XElement = XElement.Parse("<CharacteristicsSet id='9004' order='4'><DomainName><![CDATA[Stamps]]></DomainName><PresentationInstruction><Row><Widget id='401' row='1'><Input type='textfield'></Input></Widget><Widget id='402' row='1'><Input type='dropdown'></Input></Widget></Row></PresentationInstruction><CharacteristicsList><Attribute id='401' labelvisible='1'><Type><![CDATA[2]]></Type><Label><![CDATA[Year]]></Label><ValueList count='0'></ValueList></Attribute><Attribute id='402' labelvisible='1'><Type><![CDATA[1]]></Type><Label><![CDATA[Grade]]></Label><ValueList count='2'><Value id='4021'><Name><![CDATA[Mint]]></Name></Value><Value id='4022'><Name><![CDATA[Used]]></Name></Value></ValueList></Attribute></CharacteristicsList></CharacteristicsSet>")
+    ' Downloads the item specifics as the first-run wizard does, with one more characteristics set from the site.
+    Private Shared Sub DownloadItemSpecificsWith(ByVal characteristics As String)
+        Dim extra As XElement = XElement.Parse(characteristics)
         StandIn.SiteData.Element("CharacteristicSets").Element("Characteristics").Add(extra)
         Try
             Assert.True(New cGetAttributeCS With {.Context = Seller()}.GetAttributeCSWriteDB())
         Finally
             extra.Remove()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnItemSpecificAfterATextFieldKeepsItsOwnValues()
+        NewDataFolder("listing")
+        ' A set whose text field comes with an empty value list, ahead of a drop-down, as the site sends it.
+        DownloadItemSpecificsWith("<CharacteristicsSet id='9004' order='4'><DomainName><![CDATA[Stamps]]></DomainName><PresentationInstruction><Row><Widget id='401' row='1'><Input type='textfield'></Input></Widget><Widget id='402' row='1'><Input type='dropdown'></Input></Widget></Row></PresentationInstruction><CharacteristicsList><Attribute id='401' labelvisible='1'><Type><![CDATA[2]]></Type><Label><![CDATA[Year]]></Label><ValueList count='0'></ValueList></Attribute><Attribute id='402' labelvisible='1'><Type><![CDATA[1]]></Type><Label><![CDATA[Grade]]></Label><ValueList count='2'><Value id='4021'><Name><![CDATA[Mint]]></Name></Value><Value id='4022'><Name><![CDATA[Used]]></Name></Value></ValueList></Attribute></CharacteristicsList></CharacteristicsSet>")
         Dim grade As Object = cDatabase.GetScalar("Select ID from CatsAttributes where AttributeId=402")
         Assert.NotNull(grade)
         Assert.Equal(2, CInt(cDatabase.GetScalar("Select count(*) from CatsAttributeValues where ID=" & grade.ToString)))
@@ -216,13 +221,7 @@ Public Class ListingTests
     <Fact>
     Public Sub AnItemSpecificWithoutAParentAfterOneWithAParentStoresNoParentForItsValues()
         NewDataFolder("listing")
-        Dim extra As XElement = XElement.Parse("<CharacteristicsSet id='9005' order='5'><DomainName><![CDATA[Cars]]></DomainName><CharacteristicsList><Attribute id='502' labelvisible='1' parentAttrId='501'><Type><![CDATA[1]]></Type><Label><![CDATA[Model]]></Label><ValueList count='1'><Value id='5021'><Name><![CDATA[Mini]]></Name></Value></ValueList></Attribute><Attribute id='503' labelvisible='1'><Type><![CDATA[1]]></Type><Label><![CDATA[Colour]]></Label><ValueList count='1'><Value id='5031'><Name><![CDATA[Red]]></Name></Value></ValueList></Attribute></CharacteristicsList></CharacteristicsSet>")
-        StandIn.SiteData.Element("CharacteristicSets").Element("Characteristics").Add(extra)
-        Try
-            Assert.True(New cGetAttributeCS With {.Context = Seller()}.GetAttributeCSWriteDB())
-        Finally
-            extra.Remove()
-        End Try
+        DownloadItemSpecificsWith("<CharacteristicsSet id='9005' order='5'><DomainName><![CDATA[Cars]]></DomainName><CharacteristicsList><Attribute id='502' labelvisible='1' parentAttrId='501'><Type><![CDATA[1]]></Type><Label><![CDATA[Model]]></Label><ValueList count='1'><Value id='5021'><Name><![CDATA[Mini]]></Name></Value></ValueList></Attribute><Attribute id='503' labelvisible='1'><Type><![CDATA[1]]></Type><Label><![CDATA[Colour]]></Label><ValueList count='1'><Value id='5031'><Name><![CDATA[Red]]></Name></Value></ValueList></Attribute></CharacteristicsList></CharacteristicsSet>")
         Assert.Equal(501, CInt(cDatabase.GetScalar("Select ParentID from CatsAttributeValues where FieldAttributeID=5021")))
         Assert.Equal(0, CInt(cDatabase.GetScalar("Select ParentID from CatsAttributeValues where FieldAttributeID=5031")))
     End Sub
